@@ -1,0 +1,50 @@
+Partial Class Configure
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkPromptForEnet As System.Windows.Forms.CheckBox
+    Friend WithEvents gbCalDispBalGain As System.Windows.Forms.GroupBox
+    Friend WithEvents gbCalCaptTon As System.Windows.Forms.GroupBox
+    Friend WithEvents btnCaptureLoad As System.Windows.Forms.Button
+    Friend WithEvents btnApplyPPT As System.Windows.Forms.Button
+    Friend WithEvents gbCalZeroBal As System.Windows.Forms.GroupBox
+    Friend WithEvents cbCalVoltage As System.Windows.Forms.ComboBox
+    Friend WithEvents tmrAZError As System.Windows.Forms.Timer
+    Friend WithEvents gbCalStyle As System.Windows.Forms.GroupBox
+    Friend WithEvents rbCalMethodGain As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCalMethodPPT As System.Windows.Forms.RadioButton
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents txtDesiredAngle As System.Windows.Forms.TextBox
+    Friend WithEvents btnSetAngle As System.Windows.Forms.Button
+    Friend WithEvents txtSlimIP_Oct4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSlimIP_Oct3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSlimIP_Oct2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents txtSlimIP_Oct1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSubMsk_Oct1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents txtSubMsk_Oct2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents txtSubMsk_Oct3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents txtSubMsk_Oct4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGateway_Oct1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents txtGateway_Oct2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents txtGateway_Oct3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents txtGateway_Oct4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPLCIP_Oct1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents txtPLCIP_Oct2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents txtPLCIP_Oct3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPLCIP_Oct4 As System.Windows.Forms.TextBox
+    Friend WithEvents btnRemoteIPAddr As System.Windows.Forms.Button
+    Friend WithEvents btnGatewayAddr As System.Windows.Forms.Button
+    Friend WithEvents btnRemoteSubnet As System.Windows.Forms.Button
+    Friend WithEvents btnPLCIPAddr As System.Windows.Forms.Button
+End Class

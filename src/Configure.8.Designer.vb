@@ -1,0 +1,64 @@
+Partial Class Configure
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnCalibrate As System.Windows.Forms.Button
+    Friend WithEvents btnAlarm As System.Windows.Forms.Button
+    Friend WithEvents btnSoftware As System.Windows.Forms.Button
+    Friend WithEvents grpSettings As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkEnableVirtualKeypad As System.Windows.Forms.CheckBox
+    Friend WithEvents chkExternalJob As System.Windows.Forms.CheckBox
+    Friend WithEvents chkResetAlarmsPass As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOperatorResetAlarms As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSetupDataEntry As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDataLogging As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox15 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtMaximizerApp As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents grpCalibration As System.Windows.Forms.GroupBox
+    Friend WithEvents btnShowBalance As System.Windows.Forms.Button
+    Friend WithEvents grpAlarms As System.Windows.Forms.GroupBox
+    Friend WithEvents txtMaximizerLabel As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel1_Label As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents txtChannel4_Label As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtChannel3_Label As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents txtChannel2_Label As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtChannel0_Label As System.Windows.Forms.TextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnBrowseAppPath As System.Windows.Forms.Button
+    Friend WithEvents chkExternalApp As System.Windows.Forms.CheckBox
+    Friend WithEvents OpenAppDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents btnComms As System.Windows.Forms.Button
+    Friend WithEvents btnBypass As System.Windows.Forms.Button
+    Friend WithEvents grpBypass As System.Windows.Forms.GroupBox
+    Friend WithEvents grpComms As System.Windows.Forms.GroupBox
+
+    Friend WithEvents btnHighS4_Byp As System.Windows.Forms.Button
+    Friend WithEvents btnHighS3_Byp As System.Windows.Forms.Button
+    Friend WithEvents btnHighS2_Byp As System.Windows.Forms.Button
+    Friend WithEvents btnHighS1_Byp As System.Windows.Forms.Button
+    Friend WithEvents btnHighS0_Byp As System.Windows.Forms.Button
+    Friend WithEvents lblAlmHiSPOuter As System.Windows.Forms.Label
+    Friend WithEvents btnCCM4_Byp As System.Windows.Forms.Button
+    Friend WithEvents btnCCM3_Byp As System.Windows.Forms.Button
+    Friend WithEvents btnCCM2_Byp As System.Windows.Forms.Button
+    Friend WithEvents btnCCM1_Byp As System.Windows.Forms.Button
+    Friend WithEvents btnCCM0_Byp As System.Windows.Forms.Button
+    Friend WithEvents lblAlmCCMOuter As System.Windows.Forms.Label
+    Friend WithEvents lblRF As System.Windows.Forms.Label
+    Friend WithEvents btnCap4_Byp As System.Windows.Forms.Button
+    Friend WithEvents btnCap3_Byp As System.Windows.Forms.Button
+    Friend WithEvents btnCap2_Byp As System.Windows.Forms.Button
+    Friend WithEvents btnCap1_Byp As System.Windows.Forms.Button
+    Friend WithEvents btnCap0_Byp As System.Windows.Forms.Button
+    Friend WithEvents lblAlmCapOuter As System.Windows.Forms.Label
+    Friend WithEvents lblLF As System.Windows.Forms.Label
+    Friend WithEvents lblRR As System.Windows.Forms.Label
+    Friend WithEvents lblTotal As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,60 @@
+Partial Class Setpoints
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents gbRevSetptOuter As System.Windows.Forms.GroupBox
+    Friend WithEvents txtRevS_CH4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRevS_CH3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRevS_CH2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRevS_CH1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRevS_CH0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents gbRevTonsOuter As System.Windows.Forms.GroupBox
+    Friend WithEvents txtRevT_CH4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRevT_CH3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRevT_CH2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRevT_CH1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRevT_CH0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents gbLowPct As System.Windows.Forms.GroupBox
+    Friend WithEvents txtLowP_CH4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLowP_CH3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLowP_CH2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLowP_CH1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLowP_CH0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents gbHighPct As System.Windows.Forms.GroupBox
+    Friend WithEvents txtHighP_CH4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHighP_CH3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHighP_CH2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHighP_CH1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHighP_CH0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtLS_CH4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLS_CH3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLS_CH2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLS_CH1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLS_CH0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents gbBench As System.Windows.Forms.GroupBox
+    Friend WithEvents txtBench_CH4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBench_CH3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBench_CH2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBench_CH1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBench_CH0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtPeak_CH4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPeak_CH3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPeak_CH2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPeak_CH1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPeak_CH0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtHS_CH4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHS_CH3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHS_CH2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHS_CH1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHS_CH0 As System.Windows.Forms.TextBox
+
+End Class

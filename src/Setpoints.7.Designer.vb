@@ -1,0 +1,53 @@
+Partial Class Setpoints
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblCH4 As System.Windows.Forms.Label
+    Friend WithEvents lblCH3 As System.Windows.Forms.Label
+    Friend WithEvents lblCH2 As System.Windows.Forms.Label
+    Friend WithEvents lblCH0 As System.Windows.Forms.Label
+    Friend WithEvents lblCH1 As System.Windows.Forms.Label
+    Friend WithEvents btnApply As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents TBCNTRL_Setpoints As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents gbEnvSP_CH0 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtChannel0_Low_Zone5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel0_Low_Zone4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel0_Low_Zone3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel0_Low_Zone2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel0_Low_Zone1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtChannel0_High_Zone5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel0_High_Zone4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel0_High_Zone3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel0_High_Zone2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel0_High_Zone1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtStopDeg_Zone4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtStopDeg_Zone3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtStopDeg_Zone2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtStopDeg_Zone1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents gbEnvSP_CH1 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtChannel1_Low_Zone5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel1_Low_Zone4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel1_Low_Zone3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel1_Low_Zone2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel1_Low_Zone1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtChannel1_High_Zone5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel1_High_Zone4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel1_High_Zone3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel1_High_Zone2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtChannel1_High_Zone1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents gbEnvSP_CH2 As System.Windows.Forms.GroupBox
+End Class

@@ -1,0 +1,75 @@
+Option Explicit On
+
+Imports System.IO
+Imports MySql.Data.MySqlClient
+
+Partial Public Class Signature
+    Inherits Form
+
+#Region "Non-sub Methods"
+    Private Sub Move_Files(sourceDir As String, destDir As String, fileExt As String)
+        '=========================================================================
+        '=========================================================================
+        Try
+            ' Subfolders are searched too, but each file lands directly in the backup folder, so
+            ' files with the same name overwrite one another there.
+            For Each Dir As String In My.Computer.FileSystem.GetFiles(sourceDir, FileIO.SearchOption.SearchAllSubDirectories, "*." + fileExt)
+
+                Dim File As String = Path.GetFileName(Dir)
+                ' Path.Combine drops sourceDir when destDir is a rooted path; a relative destDir
+                ' ends up inside sourceDir.
+                My.Computer.FileSystem.MoveFile(Dir, Path.Combine(sourceDir, destDir, File), True)
+            Next
+            ' This is a case-sensitive match anywhere in the path, so every folder path containing
+            ' "HardHit" is kept.
+            If sourceDir.Contains("HardHit") Then
+                'DO NOT DELETE
+            Else
+                ' This throws if subfolders or files of other types remain, and the message box
+                ' reports it.
+                My.Computer.FileSystem.DeleteDirectory(sourceDir, FileIO.DeleteDirectoryOption.ThrowIfDirectoryNonEmpty)
+            End If
+        Catch ex As Exception
+            ' Any failure stops the remaining moves, and files already moved stay moved.
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Move_Files() Error")
+        End Try
+    End Sub
+
+    Private Sub Move_Directories(sourceDir As String, destDir As String)
+        '============================================================================
+        '============================================================================
+        Dim File As String, Dir As String
+        Dim sub_source_dir As String, sub_dest_dir As String
+        Dim sub_dir_new As DirectoryInfo
+        Try
+            'move files from the top directory
+            For Each Dir In My.Computer.FileSystem.GetFiles(sourceDir, FileIO.SearchOption.SearchTopLevelOnly, "*.*")
+                File = Path.GetFileName(Dir)
+                My.Computer.FileSystem.MoveFile(Dir, Path.Combine(sourceDir, destDir, File), True)
+            Next
+            'move files in sub directories
+            For Each Dir In My.Computer.FileSystem.GetDirectories(sourceDir, FileIO.SearchOption.SearchTopLevelOnly, "*")
+                sub_dir_new = New DirectoryInfo(Dir)
+                sub_source_dir = sourceDir + "\" + sub_dir_new.Name
+                sub_dest_dir = destDir + "\" + sub_dir_new.Name
+                'create same directory in the Backup folder
+                If My.Computer.FileSystem.DirectoryExists(sub_dest_dir) Then
+                Else
+                    My.Computer.FileSystem.CreateDirectory(sub_dest_dir)
+                End If
+                ' Only files at the top of each subfolder move, so deeper folders make the delete
+                ' below throw.
+                For Each sub_Dir_Files As String In My.Computer.FileSystem.GetFiles(sub_source_dir, FileIO.SearchOption.SearchTopLevelOnly, "*.*")
+                    File = Path.GetFileName(sub_Dir_Files)
+                    My.Computer.FileSystem.MoveFile(sub_Dir_Files, Path.Combine(sub_source_dir, sub_dest_dir, File), True)
+                Next
+                My.Computer.FileSystem.DeleteDirectory(sub_source_dir, FileIO.DeleteDirectoryOption.ThrowIfDirectoryNonEmpty)
+            Next
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Move_Directories() Error")
+        End Try
+    End Sub
+
+#End Region
+
+End Class

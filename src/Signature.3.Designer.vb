@@ -1,0 +1,4 @@
+Partial Class Signature
+    Inherits System.Windows.Forms.Form
+
+End Class

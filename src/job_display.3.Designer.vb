@@ -1,0 +1,57 @@
+Partial Class job_display
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txte_z1_l_0 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z2_l_0 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z3_l_0 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z4_l_0 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z5_l_0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents txte_z1_l_4 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z2_l_4 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z3_l_4 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z4_l_4 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z5_l_4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents txte_z1_l_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z2_l_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z3_l_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z4_l_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z5_l_3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents txte_z1_l_2 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z2_l_2 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z3_l_2 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z4_l_2 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z5_l_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents txte_z1_l_1 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z2_l_1 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z3_l_1 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z4_l_1 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_z5_l_1 As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txte_rs_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_rs_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_rs_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_rs_8 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_rs_9 As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txte_bench_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_bench_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_bench_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_bench_8 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_bench_9 As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txte_lper_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_lper_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_lper_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_lper_8 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_lper_9 As System.Windows.Forms.TextBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents txte_hper_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_hper_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_hper_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txte_hper_8 As System.Windows.Forms.TextBox
+End Class
