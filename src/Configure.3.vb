@@ -20,7 +20,7 @@ Partial Public Class Configure
     ''' in the no-comms case and sets bPLC_Comm_Enabled, bPLC_Full_Comms, iPLC_Address, b1MegShunt,
     ''' iCalUpdateCnt and the address values.
     ''' </summary>
-    Private Sub Configure_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Configure_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim i As Integer 'loop variable for handling channels
 
         AddHandler MouseDown, New MouseEventHandler(AddressOf MouseDownHandling)

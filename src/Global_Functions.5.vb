@@ -85,7 +85,7 @@ Partial Module Global_Functions
         Try
             ' Only the section header depends on this check. The Name line below always carries
             ' the bolster suffix.
-            If Job_Settings.Item(0) = "Job #" Then
+            If Job_Settings(0) = "Job #" Then
                 sJobSettings.WriteLine("[" & OPC_Job & "]")
             Else
                 sJobSettings.WriteLine("[" & OPC_Job & "_" & OPC_Bolster & "]")

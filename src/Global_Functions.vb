@@ -23,8 +23,6 @@ Partial Module Global_Functions
     ''' ANSI entry point. The three sizes come back through the ByRef Long arguments, and a zero
     ''' return means the call failed.
     ''' </summary>
-    Public Declare Function GetDiskFreeSpaceEx Lib "kernel32" Alias _
-"GetDiskFreeSpaceExA" (ByVal lpDirectoryName As String, ByRef lpFreeBytesAvailableToMe As Long, ByRef lpTotalNumberOfBytes As Long, ByRef lpTotalNumberOfFreeBytes As Long) As Integer
 
     Public Sub ReadUserINI()
         Dim sec_name As String

@@ -13,15 +13,12 @@ Module Global_Variables
     ''' This blocks the calling thread for the given number of milliseconds. On the Windows Forms UI
     ''' thread, the window neither repaints nor handles input for that time.
     ''' </summary>
-    Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
 
     ''' <summary>
     ''' This is the ANSI entry point, while the reader below is the wide one, so values written here
     ''' pass through the system code page. Text that code page cannot hold will not read back
     ''' unchanged.
     ''' </summary>
-    Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" _
-    (ByVal lpSectionName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Long
 
     ''' <summary>
     ''' nSize counts characters. The call copies at most nSize - 1 characters plus a terminating
@@ -29,8 +26,6 @@ Module Global_Variables
     ''' pass a string at least nSize long and keep only that many leading characters. With nSize 255
     ''' and a 300-character value, 254 characters come back and the rest is lost.
     ''' </summary>
-    Declare Unicode Function GetPrivateProfileString Lib "kernel32" _
-  Alias "GetPrivateProfileStringW" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Int32, ByVal lpFileName As String) As Int32
     '^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^
 
     '*************************************************************************************************************************************
@@ -98,6 +93,7 @@ Module Global_Variables
     Public map_CaptureMode As Integer
     Public map_TonMode As Integer
     Public map_TriggerMode As Integer
+    Public map_CalibrationVoltage As Integer
     Public map_TonFilter As Integer
     Public map_RsvrStatus As Integer
     Public map_Baud As Integer
@@ -891,6 +887,7 @@ Module Global_Variables
     Public iEnvelopePer(5, 1, 9) As Integer
     Public iZoneStop(4) As Integer
 
+    Public Const MAXINDEX As Integer = 15
     Public bCaptureMode(15) As Boolean
 
     Public Monitor_Mode(15) As Boolean

@@ -50,7 +50,7 @@ Partial Public Class Main
             Dim arrayByte() As Byte = {0, 0, 0, 0}
             ' Adding 48 turns a value 0–9 into ASCII '0'–'9'. An address above 9 gives a non-digit
             ' character.
-            bHexBytes(0) = Chr(Slim_Address + 48)
+            bHexBytes(0) = AscW(Chr(Slim_Address + 48))
             bHexBytes(1) = &H2B
             ' ASCII fields start at indexes 2, 8, 14, 20 and 26. Each holds a marker byte, the
             ' channel digit, then four value characters. The digits are &H30–&H34 here and
@@ -60,38 +60,38 @@ Partial Public Class Main
             arrayByte = IntTo4Bytes(0)
             ' Each byte from IntTo4Bytes is shifted by 48, so only per-byte values 0–9 come out as
             ' digits.
-            bHexBytes(4) = Chr(arrayByte(0) + 48)
-            bHexBytes(5) = Chr(arrayByte(1) + 48)
-            bHexBytes(6) = Chr(arrayByte(2) + 48)
-            bHexBytes(7) = Chr(arrayByte(3) + 48)
+            bHexBytes(4) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(5) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(6) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(7) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(8) = &H47
             bHexBytes(9) = &H31
             arrayByte = IntTo4Bytes(0)
-            bHexBytes(10) = Chr(arrayByte(0) + 48)
-            bHexBytes(11) = Chr(arrayByte(1) + 48)
-            bHexBytes(12) = Chr(arrayByte(2) + 48)
-            bHexBytes(13) = Chr(arrayByte(3) + 48)
+            bHexBytes(10) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(11) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(12) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(13) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(14) = &H47
             bHexBytes(15) = &H32
             arrayByte = IntTo4Bytes(0)
-            bHexBytes(16) = Chr(arrayByte(0) + 48)
-            bHexBytes(17) = Chr(arrayByte(1) + 48)
-            bHexBytes(18) = Chr(arrayByte(2) + 48)
-            bHexBytes(19) = Chr(arrayByte(3) + 48)
+            bHexBytes(16) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(17) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(18) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(19) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(20) = &H47
             bHexBytes(21) = &H33
             arrayByte = IntTo4Bytes(0)
-            bHexBytes(22) = Chr(arrayByte(0) + 48)
-            bHexBytes(23) = Chr(arrayByte(1) + 48)
-            bHexBytes(24) = Chr(arrayByte(2) + 48)
-            bHexBytes(25) = Chr(arrayByte(3) + 48)
+            bHexBytes(22) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(23) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(24) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(25) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(26) = &H47
             bHexBytes(27) = &H34
             arrayByte = IntTo4Bytes(0)
-            bHexBytes(28) = Chr(arrayByte(0) + 48)
-            bHexBytes(29) = Chr(arrayByte(1) + 48)
-            bHexBytes(30) = Chr(arrayByte(2) + 48)
-            bHexBytes(31) = Chr(arrayByte(3) + 48)
+            bHexBytes(28) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(29) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(30) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(31) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(32) = &H47
             bHexBytes(33) = &H27
             bHexBytes(34) = &H28
@@ -153,43 +153,43 @@ Partial Public Class Main
             CalculateRecieveBytes()
         Else
             Dim arrayByte() As Byte = {0, 0, 0, 0}
-            bHexBytes(0) = Chr(Slim_Address + 48)
+            bHexBytes(0) = AscW(Chr(Slim_Address + 48))
             bHexBytes(1) = &H2B
             bHexBytes(2) = &H47
             bHexBytes(3) = &H35
             arrayByte = IntTo4Bytes(0)
-            bHexBytes(4) = Chr(arrayByte(0) + 48)
-            bHexBytes(5) = Chr(arrayByte(1) + 48)
-            bHexBytes(6) = Chr(arrayByte(2) + 48)
-            bHexBytes(7) = Chr(arrayByte(3) + 48)
+            bHexBytes(4) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(5) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(6) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(7) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(8) = &H47
             bHexBytes(9) = &H36
             arrayByte = IntTo4Bytes(0)
-            bHexBytes(10) = Chr(arrayByte(0) + 48)
-            bHexBytes(11) = Chr(arrayByte(1) + 48)
-            bHexBytes(12) = Chr(arrayByte(2) + 48)
-            bHexBytes(13) = Chr(arrayByte(3) + 48)
+            bHexBytes(10) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(11) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(12) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(13) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(14) = &H47
             bHexBytes(15) = &H37
             arrayByte = IntTo4Bytes(0)
-            bHexBytes(16) = Chr(arrayByte(0) + 48)
-            bHexBytes(17) = Chr(arrayByte(1) + 48)
-            bHexBytes(18) = Chr(arrayByte(2) + 48)
-            bHexBytes(19) = Chr(arrayByte(3) + 48)
+            bHexBytes(16) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(17) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(18) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(19) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(20) = &H47
             bHexBytes(21) = &H38
             arrayByte = IntTo4Bytes(0)
-            bHexBytes(22) = Chr(arrayByte(0) + 48)
-            bHexBytes(23) = Chr(arrayByte(1) + 48)
-            bHexBytes(24) = Chr(arrayByte(2) + 48)
-            bHexBytes(25) = Chr(arrayByte(3) + 48)
+            bHexBytes(22) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(23) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(24) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(25) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(26) = &H47
             bHexBytes(27) = &H39
             arrayByte = IntTo4Bytes(0)
-            bHexBytes(28) = Chr(arrayByte(0) + 48)
-            bHexBytes(29) = Chr(arrayByte(1) + 48)
-            bHexBytes(30) = Chr(arrayByte(2) + 48)
-            bHexBytes(31) = Chr(arrayByte(3) + 48)
+            bHexBytes(28) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(29) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(30) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(31) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(32) = &H47
             bHexBytes(33) = &H27
             bHexBytes(34) = &H28
@@ -247,44 +247,44 @@ Partial Public Class Main
             CalculateRecieveBytes()
         Else
             Dim arrayByte() As Byte = {0, 0, 0, 0}
-            bHexBytes(0) = Chr(Slim_Address + 48)
+            bHexBytes(0) = AscW(Chr(Slim_Address + 48))
             bHexBytes(1) = &H2B
             bHexBytes(2) = &H4B
             bHexBytes(3) = &H30
             ' map_Capacity(n) is sent for channel n, in channel order 0–4.
             arrayByte = IntTo4Bytes(map_Capacity(0))
-            bHexBytes(4) = Chr(arrayByte(0) + 48)
-            bHexBytes(5) = Chr(arrayByte(1) + 48)
-            bHexBytes(6) = Chr(arrayByte(2) + 48)
-            bHexBytes(7) = Chr(arrayByte(3) + 48)
+            bHexBytes(4) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(5) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(6) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(7) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(8) = &H4B
             bHexBytes(9) = &H31
             arrayByte = IntTo4Bytes(map_Capacity(1))
-            bHexBytes(10) = Chr(arrayByte(0) + 48)
-            bHexBytes(11) = Chr(arrayByte(1) + 48)
-            bHexBytes(12) = Chr(arrayByte(2) + 48)
-            bHexBytes(13) = Chr(arrayByte(3) + 48)
+            bHexBytes(10) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(11) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(12) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(13) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(14) = &H4B
             bHexBytes(15) = &H32
             arrayByte = IntTo4Bytes(map_Capacity(2))
-            bHexBytes(16) = Chr(arrayByte(0) + 48)
-            bHexBytes(17) = Chr(arrayByte(1) + 48)
-            bHexBytes(18) = Chr(arrayByte(2) + 48)
-            bHexBytes(19) = Chr(arrayByte(3) + 48)
+            bHexBytes(16) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(17) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(18) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(19) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(20) = &H4B
             bHexBytes(21) = &H33
             arrayByte = IntTo4Bytes(map_Capacity(3))
-            bHexBytes(22) = Chr(arrayByte(0) + 48)
-            bHexBytes(23) = Chr(arrayByte(1) + 48)
-            bHexBytes(24) = Chr(arrayByte(2) + 48)
-            bHexBytes(25) = Chr(arrayByte(3) + 48)
+            bHexBytes(22) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(23) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(24) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(25) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(26) = &H4B
             bHexBytes(27) = &H34
             arrayByte = IntTo4Bytes(map_Capacity(4))
-            bHexBytes(28) = Chr(arrayByte(0) + 48)
-            bHexBytes(29) = Chr(arrayByte(1) + 48)
-            bHexBytes(30) = Chr(arrayByte(2) + 48)
-            bHexBytes(31) = Chr(arrayByte(3) + 48)
+            bHexBytes(28) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(29) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(30) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(31) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(32) = &H4B
             bHexBytes(33) = &H27
             bHexBytes(34) = &H28
@@ -337,44 +337,44 @@ Partial Public Class Main
             CalculateRecieveBytes()
         Else
             Dim arrayByte() As Byte = {0, 0, 0, 0}
-            bHexBytes(0) = Chr(Slim_Address + 48)
+            bHexBytes(0) = AscW(Chr(Slim_Address + 48))
             bHexBytes(1) = &H2B
             bHexBytes(2) = &H4B
             bHexBytes(3) = &H35
             ' map_Capacity(5) through map_Capacity(9) fill the five fields in order.
             arrayByte = IntTo4Bytes(map_Capacity(5))
-            bHexBytes(4) = Chr(arrayByte(0) + 48)
-            bHexBytes(5) = Chr(arrayByte(1) + 48)
-            bHexBytes(6) = Chr(arrayByte(2) + 48)
-            bHexBytes(7) = Chr(arrayByte(3) + 48)
+            bHexBytes(4) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(5) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(6) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(7) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(8) = &H4B
             bHexBytes(9) = &H36
             arrayByte = IntTo4Bytes(map_Capacity(6))
-            bHexBytes(10) = Chr(arrayByte(0) + 48)
-            bHexBytes(11) = Chr(arrayByte(1) + 48)
-            bHexBytes(12) = Chr(arrayByte(2) + 48)
-            bHexBytes(13) = Chr(arrayByte(3) + 48)
+            bHexBytes(10) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(11) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(12) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(13) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(14) = &H4B
             bHexBytes(15) = &H37
             arrayByte = IntTo4Bytes(map_Capacity(7))
-            bHexBytes(16) = Chr(arrayByte(0) + 48)
-            bHexBytes(17) = Chr(arrayByte(1) + 48)
-            bHexBytes(18) = Chr(arrayByte(2) + 48)
-            bHexBytes(19) = Chr(arrayByte(3) + 48)
+            bHexBytes(16) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(17) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(18) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(19) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(20) = &H4B
             bHexBytes(21) = &H38
             arrayByte = IntTo4Bytes(map_Capacity(8))
-            bHexBytes(22) = Chr(arrayByte(0) + 48)
-            bHexBytes(23) = Chr(arrayByte(1) + 48)
-            bHexBytes(24) = Chr(arrayByte(2) + 48)
-            bHexBytes(25) = Chr(arrayByte(3) + 48)
+            bHexBytes(22) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(23) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(24) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(25) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(26) = &H4B
             bHexBytes(27) = &H39
             arrayByte = IntTo4Bytes(map_Capacity(9))
-            bHexBytes(28) = Chr(arrayByte(0) + 48)
-            bHexBytes(29) = Chr(arrayByte(1) + 48)
-            bHexBytes(30) = Chr(arrayByte(2) + 48)
-            bHexBytes(31) = Chr(arrayByte(3) + 48)
+            bHexBytes(28) = AscW(Chr(arrayByte(0) + 48))
+            bHexBytes(29) = AscW(Chr(arrayByte(1) + 48))
+            bHexBytes(30) = AscW(Chr(arrayByte(2) + 48))
+            bHexBytes(31) = AscW(Chr(arrayByte(3) + 48))
             bHexBytes(32) = &H47
             bHexBytes(33) = &H27
             bHexBytes(34) = &H28
@@ -573,7 +573,7 @@ Partial Public Class Main
 
             CalculateRecieveBytes()
         Else
-            bHexBytes(0) = Chr(Slim_Address + 48)
+            bHexBytes(0) = AscW(Chr(Slim_Address + 48))
             bHexBytes(1) = &H2B
             bHexBytes(2) = &H58
             bHexBytes(3) = &H30
@@ -658,7 +658,7 @@ Partial Public Class Main
 
             CalculateRecieveBytes()
         Else
-            bHexBytes(0) = Chr(Slim_Address + 48)
+            bHexBytes(0) = AscW(Chr(Slim_Address + 48))
             bHexBytes(1) = &H2B
             bHexBytes(2) = &H58
             ' The channel digits run from &H35 to &H39 for channels 5–9.

@@ -39,6 +39,7 @@ Partial Public Class Main
             map_AutosetMode = Map(7, 7) >> 8
             map_TonFilter = Map(7, 7) And &HFF
             map_TriggerMode = Map(8, 7) >> 8
+            map_CalibrationVoltage = Map(11, 8) >> 8
             map_STINo = Map(5, 14)
             map_PartCntUpper = Map(11, 26)
             map_PartCntLower = Map(11, 27)

@@ -12,8 +12,6 @@ Imports System.IO.Ports
 Partial Public Class Main
 	Inherits System.Windows.Forms.Form
 	
-    Private Declare Function ShowWindow Lib "user32" (ByVal handle As IntPtr, ByVal nCmdShow As Integer) As Integer
-    Private Declare Function SetForegroundWindow Lib "user32" (ByVal handle As IntPtr) As Integer
 
     Public Sub Refresh_Screen()
         'Resize the screen if running full screen 10/5/2020

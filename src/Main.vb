@@ -316,19 +316,12 @@ Partial Public Class Main
     ''' A nonzero bInvert toggles the caption and taskbar flash once per call; zero returns it to
     ''' its normal state.
     ''' </summary>
-    Public Declare Function FlashWindow Lib "user32" Alias "FlashWindow" (ByVal hwnd As IntPtr, ByVal bInvert As Integer) As Integer
-    Private Declare Function ShowWindow Lib "user32" (ByVal handle As IntPtr, ByVal nCmdShow As Integer) As Integer
-    Private Declare Function SetForegroundWindow Lib "user32" (ByVal handle As IntPtr) As Integer
 
     ''' <summary>
     ''' The W entry point counts nSize and the result in characters. It writes into
     ''' lpReturnedString, so callers pass a string already padded to at least nSize characters and
     ''' cut it at the returned length.
     ''' </summary>
-    Public Declare Unicode Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringW" _
-        (ByVal lpApplicationName As String, ByVal lpKeyName As String, _
-        ByVal lpDefault As String, ByVal lpReturnedString As String, _
-        ByVal nSize As Int32, ByVal lpFileName As String) As Int32
 
     ''' <summary>
     ''' The WithEvents controls, timers and serial port are Nothing until InitializeComponent runs,

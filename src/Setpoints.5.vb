@@ -15,6 +15,63 @@ Partial Public Class Setpoints
 #Region "Buttons"
 
     ''' <summary>
+    ''' Apply handler, the counterpart of Cancel. It takes the edited boxes into Write_Map in the
+    ''' rows Setpoints_Page_Send writes (16 high/low %, 17 reverse, 22 high set, 23 low set, 40-44
+    ''' zone high/low %, 45 stop degrees), flags bSend_Data so SendSerial sends them, stores them
+    ''' in the loaded job by the Job_Settings(1) save rule, then returns the screen to normal.
+    ''' </summary>
+    Private Sub btnApply_Click(sender As Object, e As EventArgs) Handles btnApply.Click
+
+        Dim HS() As TextBox = {txtHS_CH0, txtHS_CH1, txtHS_CH2, txtHS_CH3, txtHS_CH4, txtHS_CH5, txtHS_CH6, txtHS_CH7, txtHS_CH8, txtHS_CH9}
+        Dim LS() As TextBox = {txtLS_CH0, txtLS_CH1, txtLS_CH2, txtLS_CH3, txtLS_CH4, txtLS_CH5, txtLS_CH6, txtLS_CH7, txtLS_CH8, txtLS_CH9}
+        Dim RevS() As TextBox = {txtRevS_CH0, txtRevS_CH1, txtRevS_CH2, txtRevS_CH3, txtRevS_CH4, txtRevS_CH5, txtRevS_CH6, txtRevS_CH7, txtRevS_CH8, txtRevS_CH9}
+        Dim HighP() As TextBox = {txtHighP_CH0, txtHighP_CH1, txtHighP_CH2, txtHighP_CH3, txtHighP_CH4, txtHighP_CH5, txtHighP_CH6, txtHighP_CH7, txtHighP_CH8, txtHighP_CH9}
+        Dim LowP() As TextBox = {txtLowP_CH0, txtLowP_CH1, txtLowP_CH2, txtLowP_CH3, txtLowP_CH4, txtLowP_CH5, txtLowP_CH6, txtLowP_CH7, txtLowP_CH8, txtLowP_CH9}
+        Dim ZoneHigh(,) As TextBox = {{txtChannel0_High_Zone1, txtChannel0_High_Zone2, txtChannel0_High_Zone3, txtChannel0_High_Zone4, txtChannel0_High_Zone5}, {txtChannel1_High_Zone1, txtChannel1_High_Zone2, txtChannel1_High_Zone3, txtChannel1_High_Zone4, txtChannel1_High_Zone5}, {txtChannel2_High_Zone1, txtChannel2_High_Zone2, txtChannel2_High_Zone3, txtChannel2_High_Zone4, txtChannel2_High_Zone5}, {txtChannel3_High_Zone1, txtChannel3_High_Zone2, txtChannel3_High_Zone3, txtChannel3_High_Zone4, txtChannel3_High_Zone5}, {txtChannel4_High_Zone1, txtChannel4_High_Zone2, txtChannel4_High_Zone3, txtChannel4_High_Zone4, txtChannel4_High_Zone5}, {txtChannel5_High_Zone1, txtChannel5_High_Zone2, txtChannel5_High_Zone3, txtChannel5_High_Zone4, txtChannel5_High_Zone5}, {txtChannel6_High_Zone1, txtChannel6_High_Zone2, txtChannel6_High_Zone3, txtChannel6_High_Zone4, txtChannel6_High_Zone5}, {txtChannel7_High_Zone1, txtChannel7_High_Zone2, txtChannel7_High_Zone3, txtChannel7_High_Zone4, txtChannel7_High_Zone5}, {txtChannel8_High_Zone1, txtChannel8_High_Zone2, txtChannel8_High_Zone3, txtChannel8_High_Zone4, txtChannel8_High_Zone5}, {txtChannel9_High_Zone1, txtChannel9_High_Zone2, txtChannel9_High_Zone3, txtChannel9_High_Zone4, txtChannel9_High_Zone5}}
+        Dim ZoneLow(,) As TextBox = {{txtChannel0_Low_Zone1, txtChannel0_Low_Zone2, txtChannel0_Low_Zone3, txtChannel0_Low_Zone4, txtChannel0_Low_Zone5}, {txtChannel1_Low_Zone1, txtChannel1_Low_Zone2, txtChannel1_Low_Zone3, txtChannel1_Low_Zone4, txtChannel1_Low_Zone5}, {txtChannel2_Low_Zone1, txtChannel2_Low_Zone2, txtChannel2_Low_Zone3, txtChannel2_Low_Zone4, txtChannel2_Low_Zone5}, {txtChannel3_Low_Zone1, txtChannel3_Low_Zone2, txtChannel3_Low_Zone3, txtChannel3_Low_Zone4, txtChannel3_Low_Zone5}, {txtChannel4_Low_Zone1, txtChannel4_Low_Zone2, txtChannel4_Low_Zone3, txtChannel4_Low_Zone4, txtChannel4_Low_Zone5}, {txtChannel5_Low_Zone1, txtChannel5_Low_Zone2, txtChannel5_Low_Zone3, txtChannel5_Low_Zone4, txtChannel5_Low_Zone5}, {txtChannel6_Low_Zone1, txtChannel6_Low_Zone2, txtChannel6_Low_Zone3, txtChannel6_Low_Zone4, txtChannel6_Low_Zone5}, {txtChannel7_Low_Zone1, txtChannel7_Low_Zone2, txtChannel7_Low_Zone3, txtChannel7_Low_Zone4, txtChannel7_Low_Zone5}, {txtChannel8_Low_Zone1, txtChannel8_Low_Zone2, txtChannel8_Low_Zone3, txtChannel8_Low_Zone4, txtChannel8_Low_Zone5}, {txtChannel9_Low_Zone1, txtChannel9_Low_Zone2, txtChannel9_Low_Zone3, txtChannel9_Low_Zone4, txtChannel9_Low_Zone5}}
+        Dim StopDeg() As TextBox = {txtStopDeg_Zone1, txtStopDeg_Zone2, txtStopDeg_Zone3, txtStopDeg_Zone4}
+
+        Try
+            ' Same scaling as Send_Job_Settings: full capacity is 1024 * 10^Hardware_DP_Int
+            ' counts. Percentages are packed high % in the upper byte and low % in the lower
+            ' byte, the way Update_Setpoints_Screen unpacks them.
+            For iChannel = 0 To ColumnIndexer
+                Write_Map(iChannel, 16) = (CInt(Val(HighP(iChannel).Text)) << 8) Or CInt(Val(LowP(iChannel).Text))
+                Write_Map(iChannel, 17) = Math.Round(Val(RevS(iChannel).Text) * 1024 * (10 ^ Hardware_DP_Int) / map_Capacity(iChannel), Hardware_DP_Int)
+                Write_Map(iChannel, 22) = Math.Round(Val(HS(iChannel).Text) * 1024 * (10 ^ Hardware_DP_Int) / map_Capacity(iChannel), Hardware_DP_Int)
+                Write_Map(iChannel, 23) = Math.Round(Val(LS(iChannel).Text) * 1024 * (10 ^ Hardware_DP_Int) / map_Capacity(iChannel), Hardware_DP_Int)
+                For iZone = 0 To 4
+                    Write_Map(iChannel, 40 + iZone) = (CInt(Val(ZoneHigh(iChannel, iZone).Text)) << 8) Or CInt(Val(ZoneLow(iChannel, iZone).Text))
+                Next
+            Next
+            For iZone = 0 To 3
+                Write_Map(iZone, 45) = CInt(Val(StopDeg(iZone).Text))
+            Next
+            ' Raised only after every word is in place; SendSerial sends page 3 before any write bit.
+            bSend_Data = True
+
+            ' Same save rule as the Configure mode buttons: "Always" saves, "Prompt" asks, any
+            ' other value saves nothing.
+            If Job_Settings(1) = "Prompt" Or Job_Settings(1) = "Always" Then
+                If Len(Job_Setpoints(199)) > 0 Then
+                    If Job_Settings(1) = "Always" OrElse MessageBox.Show("Do you want to save these settings to current job " & If(Job_Settings(0) = "Number", Main.txtJobNumber.Text, Main.txtJobName.Text), "Save Job Settings", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                        Update_Job()
+                    End If
+                Else
+                    MessageBox.Show("Can't update setpoints. No job loaded.", "Can't update setpoints.", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+            End If
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+
+        ' The fields go back to White and the main window is unlocked exactly as Cancel does; the
+        ' next poll then shows what the monitor holds.
+        btnCancel_Click(sender, e)
+
+    End Sub
+
+    ''' <summary>
     ''' Cancel handler that sets every limit field's background back to White: high set, low set,
     ''' high %, low % and reverse for channels 0–9 (50 boxes), the four zone stop degrees, and the
     ''' high and low limit for each of channels 0–9 in zones 1–5 (100 boxes), 154 boxes in all. A

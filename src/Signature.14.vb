@@ -644,4 +644,20 @@ Partial Public Class Signature
 
     End Sub
 
+    Private Sub btnDegreeMinus10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDegreeMinus10.Click
+
+        iDetail_Degree = iDetail_Degree - 10
+        If iDetail_Degree < iDegree_Min Then
+            iDetail_Degree = iDegree_Min
+        ElseIf iDetail_Degree > iDegree_Min + 249 Then
+            iDetail_Degree = iDegree_Min + 249
+        End If
+
+        trkBarCursor.Value = iDetail_Degree - iDegree_Min
+
+        Call SignatureDetails()
+        pbxSignature.Invalidate()
+
+    End Sub
+
 End Class

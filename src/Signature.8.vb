@@ -262,6 +262,193 @@ Partial Public Class Signature
 
 #End Region
 
+#Region "Envelope/Pause/Alarm/Legend"
+    Private Sub btnEnvelope_Click(sender As Object, e As EventArgs) Handles btnEnvelope.Click
+        ' Same toggle as the overlay button: the text names what the next click does.
+        If bDrawEnvelope Then
+            bDrawEnvelope = False
+            btnEnvelope.Text = Sig_btn_Show
+        Else
+            bDrawEnvelope = True
+            btnEnvelope.Text = Sig_btn_Hide
+        End If
+        pbxSignature.Invalidate()
+    End Sub
+
+    Private Sub btnPause_Click(sender As Object, e As EventArgs) Handles btnPause.Click
+        ' Screen_Update_Pause is the flag opening a file sets; orange shows the paused state.
+        If Screen_Update_Pause Then
+            Screen_Update_Pause = False
+            btnPause.BackColor = SystemColors.ButtonFace
+        Else
+            Screen_Update_Pause = True
+            btnPause.BackColor = Color.Orange
+        End If
+    End Sub
+
+    Private Sub btnRecallAlarmSig_Click(sender As Object, e As EventArgs) Handles btnRecallAlarmSig.Click
+        ' Bit 59 fetches the alarm signature, as tmrAlarm_Tick does. Monitor_Recall makes
+        ' Signature_Update show it and pause, as a recall from the monitor does.
+        Monitor_Recall = True
+        Write_bits(59) = True
+    End Sub
+
+    Private Sub btnSigLegendHide_Click(sender As Object, e As EventArgs) Handles btnSigLegendHide.Click
+        pnlSigLegendTitleBar.Visible = False
+        pnlSigLegend.Visible = False
+        pnlSigLegendInner.Visible = False
+    End Sub
+#End Region
+
+#Region "Drawing"
+    Private Sub pbxSignature_Paint(sender As Object, e As PaintEventArgs) Handles pbxSignature.Paint
+        Draw_Signature(e.Graphics, pbxSignature.ClientRectangle)
+    End Sub
+
+    Private Sub PrintDocument1_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Draw_Signature(e.Graphics, e.MarginBounds)
+    End Sub
+
+    ''' <summary>
+    ''' Draws the view chosen by pbxSignature.Tag: 0 the four corners in quadrants (LR, RR, LF,
+    ''' RF), 1 all corners in one plot with the legend colours, 2 the total, 3 to 6 one corner.
+    ''' cmdOuter/cmdInner pick channels 0-4 and/or the inner channels 5-9.
+    ''' </summary>
+    Private Sub Draw_Signature(ByVal g As Graphics, ByVal r As Rectangle)
+        Dim bOuter As Boolean = (cmdOuter.Tag = 1)
+        Dim bInner As Boolean = (cmdInner.Tag = 1) And (iChannels_To_Draw > 4)
+        Dim iOuterMax As Integer = Math.Min(iChannels_To_Draw, 4)
+        Dim iView As Integer = CInt(Val(pbxSignature.Tag & ""))
+        Dim chans As New List(Of Integer)
+
+        Using bg As New SolidBrush(pbxSignature.BackColor)
+            g.FillRectangle(bg, r)
+        End Using
+
+        If iChannels_To_Draw = 0 Then iView = 2
+        Select Case iView
+            Case 1
+                For iCh = 1 To iChannels_To_Draw
+                    If iCh <> 5 And ((iCh < 5 And bOuter) Or (iCh > 5 And bInner)) Then chans.Add(iCh)
+                Next
+                Draw_Sig_Panel(g, r, chans, True)
+            Case 2 To 6
+                ' Total is corner 0; views 3 to 6 are corners 1 to 4.
+                Dim iCorner As Integer = iView - 2
+                If bOuter And iCorner <= iOuterMax Then chans.Add(iCorner)
+                If bInner And iCorner + 5 <= iChannels_To_Draw Then chans.Add(iCorner + 5)
+                Draw_Sig_Panel(g, r, chans, False)
+            Case Else
+                For iCorner = 1 To 4
+                    chans = New List(Of Integer)
+                    If bOuter And iCorner <= iOuterMax Then chans.Add(iCorner)
+                    If bInner And iCorner + 5 <= iChannels_To_Draw Then chans.Add(iCorner + 5)
+                    Dim q As New Rectangle(r.Left + If(iCorner Mod 2 = 0, r.Width \ 2, 0), r.Top + If(iCorner > 2, r.Height \ 2, 0), r.Width \ 2, r.Height \ 2)
+                    Draw_Sig_Panel(g, q, chans, False)
+                Next
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Tons at point k (0 to 249) of one curve. Curve words are 1024 = 0 tons and 2048 = full
+    ''' capacity, as SignatureDetails reads them; other-format signal rows are already counts.
+    ''' </summary>
+    Private Function Sig_Point_Tons(ByVal curve(,) As Integer, ByVal iCh As Integer, ByVal k As Integer) As Double
+        Dim idx As Integer = If(bTimeBased, k, k + 35)
+        If curve Is iSignature_Curve And Not Talsaro_Signature Then Return iSignature(iCh, idx, 0) / 10 ^ Updated_DP
+        Return Capacity(iCh) / 10 ^ Updated_DP * (curve(iCh, idx) - 1024) / 1024
+    End Function
+
+    ''' <summary>
+    ''' A raw word of 0 (-100 % of capacity) means no sample yet, so it is not drawn.
+    ''' </summary>
+    Private Function Sig_Point_Valid(ByVal curve(,) As Integer, ByVal iCh As Integer, ByVal k As Integer) As Boolean
+        If curve Is iSignature_Curve And Not Talsaro_Signature Then Return True
+        Return curve(iCh, If(bTimeBased, k, k + 35)) <> 0
+    End Function
+
+    Private Sub Draw_Sig_Panel(ByVal g As Graphics, ByVal r As Rectangle, ByVal chans As List(Of Integer), ByVal bAll As Boolean)
+        Dim curves As New List(Of Integer(,))
+        Dim curvePens As New List(Of Pen)
+        Dim owners As New List(Of Integer)
+        Dim yMin As Double = 0
+        Dim yMax As Double = 1
+
+        ' Curves in drawing order: envelope bands, CCM, overlay, then the signal on top.
+        For Each iCh In chans
+            If bDrawEnvelope Then
+                curves.Add(iHighEnv_Curve) : curvePens.Add(shadeEnvPen) : owners.Add(iCh)
+                curves.Add(iLowEnv_Curve) : curvePens.Add(shadeEnvPen) : owners.Add(iCh)
+                curves.Add(iHighEnv_Curve) : curvePens.Add(Pens.SteelBlue) : owners.Add(iCh)
+                curves.Add(iLowEnv_Curve) : curvePens.Add(Pens.SteelBlue) : owners.Add(iCh)
+            End If
+            If Talsaro_Signature And bDrawSignature(1) And Not bAll Then
+                curves.Add(iCCM_Curve) : curvePens.Add(shadeCCMPen) : owners.Add(iCh)
+            End If
+            If bOverlay Then
+                curves.Add(iOverlay_Curve) : curvePens.Add(ThickerBlueSig) : owners.Add(iCh)
+            End If
+            curves.Add(iSignature_Curve) : owners.Add(iCh)
+            If bAll Then
+                curvePens.Add(ThickerSig_All(iCh))
+            Else
+                curvePens.Add(If(iCh > 4, ThickerInnerSig, ThickerBlackSig))
+            End If
+        Next
+
+        ' The scale covers every drawn point and the high setpoint, with 10 % head room.
+        For n = 0 To curves.Count - 1
+            For k = 0 To 249
+                If Sig_Point_Valid(curves(n), owners(n), k) Then
+                    yMax = Math.Max(yMax, Sig_Point_Tons(curves(n), owners(n), k))
+                    yMin = Math.Min(yMin, Sig_Point_Tons(curves(n), owners(n), k))
+                End If
+            Next
+        Next
+        For Each iCh In chans
+            yMax = Math.Max(yMax, HiSetpt(iCh) / 10 ^ Updated_DP)
+        Next
+        yMax = yMax * 1.1
+
+        ' Plot area inside the panel, leaving room for the axis labels.
+        Dim p As New Rectangle(r.Left + 45, r.Top + 8, Math.Max(r.Width - 55, 10), Math.Max(r.Height - 28, 10))
+        Dim xOf = Function(k As Double) CSng(p.Left + k * p.Width / 249)
+        Dim yOf = Function(v As Double) CSng(p.Bottom - (v - yMin) * p.Height / (yMax - yMin))
+
+        For n = 1 To 9
+            g.DrawLine(FaintGridPen, p.Left + n * p.Width \ 10, p.Top, p.Left + n * p.Width \ 10, p.Bottom)
+            g.DrawLine(FaintGridPen, p.Left, p.Top + n * p.Height \ 10, p.Right, p.Top + n * p.Height \ 10)
+        Next
+        g.DrawRectangle(MajorGridPen, p)
+        g.DrawLine(MajorGridPen, p.Left, yOf(0), p.Right, yOf(0))
+        For n = 0 To 5
+            Dim iAxis As Integer = iDegree_Min + n * 50
+            If bTimeBased Then iAxis = n * 50 * nTmSigInverval
+            g.DrawString(iAxis.ToString, pbxSignature.Font, graphLabelBrush, xOf(n * 50) - 10, p.Bottom + 2)
+            g.DrawString(Format(yMin + n * (yMax - yMin) / 5, Sig_DP_String), pbxSignature.Font, graphLabelBrush, r.Left + 1, yOf(yMin + n * (yMax - yMin) / 5) - 7)
+        Next
+
+        ' High and low setpoint lines.
+        For Each iCh In chans
+            If HiSetpt(iCh) <> 0 Then g.DrawLine(Pens.Red, p.Left, yOf(HiSetpt(iCh) / 10 ^ Updated_DP), p.Right, yOf(HiSetpt(iCh) / 10 ^ Updated_DP))
+            If LoSetpt(iCh) <> 0 Then g.DrawLine(Pens.DarkOrange, p.Left, yOf(LoSetpt(iCh) / 10 ^ Updated_DP), p.Right, yOf(LoSetpt(iCh) / 10 ^ Updated_DP))
+        Next
+
+        For n = 0 To curves.Count - 1
+            Dim pts As New List(Of PointF)
+            For k = 0 To 249
+                If Sig_Point_Valid(curves(n), owners(n), k) Then pts.Add(New PointF(xOf(k), yOf(Sig_Point_Tons(curves(n), owners(n), k))))
+            Next
+            If pts.Count > 1 Then g.DrawLines(curvePens(n), pts.ToArray)
+        Next
+
+        ' Detail cursor at iDetail_Degree, the point the +/-1, +/-10 buttons and track bar move.
+        If iDetail_Degree >= iDegree_Min And iDetail_Degree <= iDegree_Min + 249 Then
+            g.DrawLine(Pens.DarkGreen, xOf(iDetail_Degree - iDegree_Min), p.Top, xOf(iDetail_Degree - iDegree_Min), p.Bottom)
+        End If
+    End Sub
+#End Region
+
 #Region "Signature Display Initializtion"
 
     Sub Signature_Update()

@@ -6,7 +6,7 @@ Imports SoftwareToolbox
 Partial Public Class job_display
     Inherits System.Windows.Forms.Form
 
-    Private Sub job_display_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub job_display_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         AddHandler MouseDown, AddressOf Global_Functions.MouseDownHandling
         Call MouseDownSetting(Me)
 
