@@ -12,7 +12,7 @@ Partial Public Class Main
     ''' SerialPort raises DataReceived on a worker thread, not the UI thread, so handlers must
     ''' marshal back before touching labels such as lblSPM.
     ''' </summary>
-    Public WithEvents Serial As System.IO.Ports.SerialPort
+    Public WithEvents Serial As MonoSerialPort
     Public WithEvents tmrNetWatch As System.Windows.Forms.Timer
 
     ''' <summary>

@@ -509,6 +509,9 @@ Partial Public Class Main
                                  End Using
                              Catch ex As OperationCanceledException
                                  Return
+                             Catch ex As ThreadAbortException
+                                 ' Mono aborts this pool thread when the program exits.
+                                 Return
                              Catch ex As Exception
                                  ' Any other error is shown and the loop goes on with a new
                                  ' server, so one failed message does not stop listening.

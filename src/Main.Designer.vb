@@ -18,7 +18,7 @@ Partial Public Class Main
         Me.tmrDaily = New System.Windows.Forms.Timer(Me.components)
         Me.tmrMaintenance_CSV = New System.Windows.Forms.Timer(Me.components)
         Me.tmrMaintenance_SWSX = New System.Windows.Forms.Timer(Me.components)
-        Me.Serial = New System.IO.Ports.SerialPort(Me.components)
+        Me.Serial = New MonoSerialPort(Me.components)
         Me.BkgndWorker_CSV_Maint = New System.ComponentModel.BackgroundWorker()
         Me.BkgndWorker_SWSX_Maint = New System.ComponentModel.BackgroundWorker()
         Me.DataSet1 = New System.Data.DataSet()

@@ -28,8 +28,6 @@ Public Class MonitorMap
     ReadOnly Banks As New Dictionary(Of Integer, Integer())
     ReadOnly History As New List(Of Integer(,))  ' raw curves of past strokes, newest first
     Dim AlarmCurves As Integer(,)
-    ReadOnly LastPeak(9) As Integer
-    ReadOnly LastReverse(9) As Integer
 
     Public Sub New(address As Integer, channels As Integer)
         Regs(5, 4) = address << 8                   ' address << 8 | baud code 0 (38400)
@@ -37,6 +35,7 @@ Public Class MonitorMap
         Regs(0, 7) = (channels - 1) << 8            ' MaxChan: 4 = total + 4 corners, 9 = two slides
         Regs(1, 7) = 1                              ' press type 0, one decimal place
         Regs(5, 7) = 51                             ' threshold, 5 % of capacity
+        Regs(7, 7) = &H200                          ' autoset on: learning sets the setpoints
         SetNetwork("127.0.0.1", 31000, "255.255.255.0", "0.0.0.0")
         For ch = 0 To 9
             Dim tons As Integer = If(ch = 0 Or ch = 5, 2000, 500)
@@ -174,8 +173,8 @@ Public Class MonitorMap
     End Function
 
     ' What the monitor does on its own after a write: a reset request clears the alarms, a relearn
-    ' request is taken, and an alarm whose condition no longer holds (a setpoint was moved past
-    ' the last peak) goes out.
+    ' request is taken, and a setpoint alarm whose setpoint was moved past the peak that raised it
+    ' goes out.
     Private Sub AfterWrite()
         Dim mode = Regs(0, 5) >> 8
         If (mode And ModeReset) <> 0 Then
@@ -186,10 +185,8 @@ Public Class MonitorMap
             Console.WriteLine("reset: alarms cleared")
         End If
         For ch = 0 To 9
-            If (Regs(ch, 19) And AlarmHigh) <> 0 AndAlso LastPeak(ch) <= Regs(ch, 22) Then Regs(ch, 19) = Regs(ch, 19) And Not AlarmHigh
-            If (Regs(ch, 19) And AlarmLow) <> 0 AndAlso LastPeak(ch) >= Regs(ch, 23) Then Regs(ch, 19) = Regs(ch, 19) And Not AlarmLow
-            If (Regs(ch, 18) And AlarmHigh) <> 0 AndAlso LastPeak(ch) <= Zero Then Regs(ch, 18) = Regs(ch, 18) And Not AlarmHigh
-            If (Regs(ch, 18) And AlarmLow) <> 0 AndAlso LastReverse(ch) <= Regs(ch, 17) Then Regs(ch, 18) = Regs(ch, 18) And Not AlarmLow
+            If (Regs(ch, 19) And AlarmHigh) <> 0 AndAlso Regs(ch, 36) <= Regs(ch, 22) Then Regs(ch, 19) = Regs(ch, 19) And Not AlarmHigh
+            If (Regs(ch, 19) And AlarmLow) <> 0 AndAlso Regs(ch, 37) >= Regs(ch, 23) Then Regs(ch, 19) = Regs(ch, 19) And Not AlarmLow
         Next
         SetMode((mode And Not (ModeReset Or ModeRelearn Or ModeAlarm)) Or If(AnyAlarm(), ModeAlarm, 0))
     End Sub
@@ -198,7 +195,8 @@ Public Class MonitorMap
     ''' Takes the load curves of one stroke in tons (channel 0..9, point 0..249) and does what the
     ''' monitor does at the end of a stroke: raw curves through each channel's capacity, peak and
     ''' level rows, highest/lowest, counters, and alarms against the setpoints (setpoint alarms
-    ''' are off in setup mode). In learn mode the stroke becomes the benchmark.
+    ''' are off in setup mode). In learn mode the stroke becomes the benchmark and, with autoset on,
+    ''' the setpoints are set the autoset % (of the peak, or of capacity) around the peak.
     ''' </summary>
     Public Sub RecordStroke(load As Double(,), strokesPerMinute As Integer)
         SyncLock Me
@@ -215,8 +213,6 @@ Public Class MonitorMap
                     peak = Math.Max(peak, raw(ch, k) - Zero)
                     reverse = Math.Max(reverse, Zero - raw(ch, k))
                 Next
-                LastPeak(ch) = peak
-                LastReverse(ch) = reverse
                 If ch > maxChan Then Continue For
                 Regs(ch, 25) = peak
                 Regs(ch, 26) = Math.Max(0, raw(ch, 180 - 4 - FirstAngle) - Zero)    ' 4 degrees before bottom
@@ -229,7 +225,15 @@ Public Class MonitorMap
                 Regs(ch, 33) = Math.Max(Regs(ch, 33), peak)
                 Regs(ch, 34) = Math.Min(Regs(ch, 34), peak)
                 Regs(ch, 35) = peak
-                If (mode And ModeLearn) <> 0 Then Regs(ch, 24) = peak
+                Dim autoset = Regs(7, 7) >> 8
+                If (mode And ModeLearn) <> 0 Then
+                    Regs(ch, 24) = peak
+                    If (autoset And 2) <> 0 Then
+                        Dim band = If((autoset And 8) <> 0, Zero, peak) * Regs(ch, 16) \ 100
+                        Regs(ch, 22) = peak + band
+                        Regs(ch, 23) = Math.Max(0, peak - band)
+                    End If
+                End If
                 If peak > Zero Then
                     Regs(ch, 18) = Regs(ch, 18) Or AlarmHigh : Regs(ch, 90) += 1 : Regs(ch, 31) = peak : alarm = True
                 End If
