@@ -14,6 +14,7 @@ Public Class HandlerTests
     Public Sub An_applied_high_setpoint_goes_into_the_setpoint_frame_and_the_job_file()
         StartMain()
         Dim frame As Byte() = OnUi(Function()
+                                       Forms.Main.btnSetpoints.Enabled = True ' as after a login
                                        Forms.Main.btnSetpoints.PerformClick()
                                        Dim sp = Child(Of ZenleTro.Setpoints)()
                                        ZenleTro.ColumnIndexer = 4 : ZenleTro.ColumnNumber = 5
