@@ -87,7 +87,7 @@ Partial Class AboutBox
         Me.MinimizeBox = False
         Me.Name = "AboutBox"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "About"
         Me.ResumeLayout(False)
 

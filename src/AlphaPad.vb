@@ -13,8 +13,8 @@ Public Class AlphaPad
         btnClr.Text = Alpha_btn_Clr
         btnCaps.Text = Alpha_btn_CAP
         btnSpace.Text = Alpha_btn_Space
-        'Scale the keyboard with the main window (same factors as Main.Resize_Screen)...
-        xResize_Keypad = xResize
+        'Scale the keyboard to the width of the main window and with its height factor (Main.Resize_Screen)...
+        xResize_Keypad = (Main.Width - (Me.Width - Me.ClientSize.Width)) / Orig_Alphapad_Size_X
         yResize_Keypad = yResize
         If xResize_Keypad = 0 Then xResize_Keypad = 1
         If yResize_Keypad = 0 Then yResize_Keypad = 1

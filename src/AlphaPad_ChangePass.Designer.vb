@@ -594,8 +594,7 @@ Partial Class AlphaPad_ChangePass
         '
         'AlphaPad_ChangePass
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1024, 445)
         Me.Controls.Add(Me.txtEntry)
         Me.Controls.Add(Me.rdMaster)

@@ -15,8 +15,8 @@ Public Class AlphaPad_ChangePass
         rdMaster.Text = Alpha_rd_Master
         rdSetup.Text = Alpha_rd_Setup
         rdOperator.Text = Alpha_rd_Operator
-        'Scale the keyboard with the main window (same factors as Main.Resize_Screen)...
-        xResize_Keypad = xResize
+        'Scale the keyboard to the width of the main window and with its height factor (Main.Resize_Screen)...
+        xResize_Keypad = (Main.Width - (Me.Width - Me.ClientSize.Width)) / Orig_Alphapad_Size_X
         yResize_Keypad = yResize
         If xResize_Keypad = 0 Then xResize_Keypad = 1
         If yResize_Keypad = 0 Then yResize_Keypad = 1

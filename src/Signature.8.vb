@@ -264,12 +264,13 @@ Partial Public Class Signature
 
 #Region "Envelope/Pause/Alarm/Legend"
     Private Sub btnEnvelope_Click(sender As Object, e As EventArgs) Handles btnEnvelope.Click
-        ' Same toggle as the overlay button: the text names what the next click does.
-        If bDrawEnvelope Then
-            bDrawEnvelope = False
+        ' Tag 1 = envelopes drawn, as Main sets it with the enveloping state; the text names
+        ' what the next click does (Main.5.vb btnSignature_Click uses the same rule).
+        If btnEnvelope.Tag = 1 Then
+            btnEnvelope.Tag = 0
             btnEnvelope.Text = Sig_btn_Show
         Else
-            bDrawEnvelope = True
+            btnEnvelope.Tag = 1
             btnEnvelope.Text = Sig_btn_Hide
         End If
         pbxSignature.Invalidate()
@@ -376,7 +377,7 @@ Partial Public Class Signature
 
         ' Curves in drawing order: envelope bands, CCM, overlay, then the signal on top.
         For Each iCh In chans
-            If bDrawEnvelope Then
+            If btnEnvelope.Tag = 1 Then
                 curves.Add(iHighEnv_Curve) : curvePens.Add(shadeEnvPen) : owners.Add(iCh)
                 curves.Add(iLowEnv_Curve) : curvePens.Add(shadeEnvPen) : owners.Add(iCh)
                 curves.Add(iHighEnv_Curve) : curvePens.Add(Pens.SteelBlue) : owners.Add(iCh)
@@ -424,7 +425,7 @@ Partial Public Class Signature
         For n = 0 To 5
             Dim iAxis As Integer = iDegree_Min + n * 50
             If bTimeBased Then iAxis = n * 50 * nTmSigInverval
-            g.DrawString(iAxis.ToString, pbxSignature.Font, graphLabelBrush, xOf(n * 50) - 10, p.Bottom + 2)
+            g.DrawString(iAxis.ToString, pbxSignature.Font, graphLabelBrush, xOf(n * 50) - If(n = 5, 24, 10), p.Bottom + 2)
             g.DrawString(Format(yMin + n * (yMax - yMin) / 5, Sig_DP_String), pbxSignature.Font, graphLabelBrush, r.Left + 1, yOf(yMin + n * (yMax - yMin) / 5) - 7)
         Next
 

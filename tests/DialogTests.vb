@@ -17,8 +17,10 @@ Public Class DialogTests
 
     Private Sub RestoreDataDir()
         OnUi(Sub()
+                 ZenleTro.strMonModel = ""
                  ZenleTro.Data_Dir = ProgramDir
                  Forms.Configure.ReadSoftwareINI(True)
+                 Forms.Configure.cbMonitorModel.SelectedItem = ZenleTro.strMonModel
                  Forms.Configure.ReadHardwareINI()
              End Sub)
     End Sub
@@ -28,7 +30,11 @@ Public Class DialogTests
         StartMain()
         Dim dir = UseDataDir("FirstRunTest")
         Try
-            OnUi(Sub() ZenleTro.strMonModelChosen = "")
+            ' As on a first start: no model read yet, none chosen.
+            OnUi(Sub()
+                     ZenleTro.strMonModel = ""
+                     ZenleTro.strMonModelChosen = ""
+                 End Sub)
             ' ChooseTonnageMonitor waits (pumping messages) until the dialog is answered.
             Dim choosing = Task.Run(Sub() OnUi(Sub() Forms.Main.ChooseTonnageMonitor()))
             Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of ZenleTro.ChooseMonitor).Any(), 10))

@@ -15,6 +15,9 @@ Public Class HardHitTests
                  Dim tonnage As ZenleTro.Tonnage = GetType(ZenleTro.Main).GetField("Child_Tonnage", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main)
                  Dim peaks As Decimal() = GetType(ZenleTro.Main).GetField("Tonnage_Peak", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main)
                  Software_Press_Name = press
+                 Software_Network_Connections(1) = "127.0.0.1"
+                 Software_Network_Connections(2) = "talsaro"
+                 Software_Network_Connections(3) = "talsaro"
                  iNum_Channels = 4
                  tonnage.lblTotal_Status.Text = ""
                  tonnage.lblLR_Status.Text = "High Setpoint Alarm"
