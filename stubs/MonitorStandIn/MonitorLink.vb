@@ -1,4 +1,3 @@
-Imports System.IO.Ports
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Threading
@@ -13,7 +12,9 @@ Public Class MonitorLink
     Const GapMs As Integer = 20
     ReadOnly Monitor As MonitorMap
     Dim Listener As TcpListener
-    Dim Port As SerialPort
+    Dim Port As IO.Stream
+    ReadOnly Pending As New List(Of Byte)
+    Dim LastArrival As DateTime
     Dim Running As Boolean = True
 
     Public Sub New(monitor As MonitorMap)
@@ -70,41 +71,59 @@ Public Class MonitorLink
         Console.WriteLine("client gone")
     End Sub
 
-    ''' <summary>Opens the serial port (e.g. one end of a socat pty pair) and serves it.</summary>
+    ''' <summary>
+    ''' Serves a serial device such as one end of a socat pty pair, opened as the device file
+    ''' (Mono's SerialPort cannot open a pseudo-terminal, which has no modem lines). A reader thread
+    ''' collects what arrives; this loop cuts a frame at the idle gap.
+    ''' </summary>
     Public Sub OpenSerial(path As String)
-        Port = New SerialPort(path, 38400, Parity.None, 8, StopBits.One)
-        Port.Open()
+        Port = New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite, 1)
+        Dim reader As New Thread(AddressOf SerialReceive) With {.IsBackground = True}
+        reader.Start()
         Dim t As New Thread(AddressOf SerialLoop) With {.IsBackground = True}
         t.Start()
     End Sub
 
-    Private Sub SerialLoop()
+    Private Sub SerialReceive()
         Dim buf(65535) As Byte
+        Try
+            Do
+                Dim n = Port.Read(buf, 0, buf.Length)
+                If n <= 0 Then Exit Do
+                SyncLock Pending
+                    Pending.AddRange(buf.Take(n))
+                    LastArrival = DateTime.Now
+                End SyncLock
+            Loop
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub SerialLoop()
         While Running
-            Try
-                If Port.BytesToRead = 0 Then
-                    Thread.Sleep(2)
-                    Continue While
+            Dim frame As Byte() = Nothing
+            SyncLock Pending
+                If Pending.Count > 0 AndAlso (DateTime.Now - LastArrival).TotalMilliseconds >= GapMs Then
+                    frame = Pending.ToArray()
+                    Pending.Clear()
                 End If
-                Dim frame As New List(Of Byte)
-                While Port.BytesToRead > 0
-                    Dim n = Port.Read(buf, 0, Math.Min(buf.Length, Port.BytesToRead))
-                    frame.AddRange(buf.Take(n))
-                    Thread.Sleep(GapMs)
-                End While
-                Dim reply = Monitor.Handle(frame.ToArray())
-                If reply IsNot Nothing Then Port.Write(reply, 0, reply.Length)
-            Catch ex As Exception
-                Console.WriteLine("serial: " & ex.Message)
-                Thread.Sleep(500)
-            End Try
+            End SyncLock
+            If frame Is Nothing Then
+                Thread.Sleep(2)
+                Continue While
+            End If
+            Dim reply = Monitor.Handle(frame)
+            If reply IsNot Nothing Then
+                Port.Write(reply, 0, reply.Length)
+                Port.Flush()
+            End If
         End While
     End Sub
 
     Public Sub Close()
         Running = False
         If Listener IsNot Nothing Then Listener.Stop()
-        If Port IsNot Nothing AndAlso Port.IsOpen Then Port.Close()
+        If Port IsNot Nothing Then Port.Close()
     End Sub
 
 End Class
