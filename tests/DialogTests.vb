@@ -18,7 +18,7 @@ Public Class DialogTests
     Private Sub RestoreDataDir()
         OnUi(Sub()
                  ZenleTro.strMonModel = ""
-                 ZenleTro.Data_Dir = ProgramDir
+                 ZenleTro.Data_Dir = DataDir
                  Forms.Configure.ReadSoftwareINI(True)
                  Forms.Configure.cbMonitorModel.SelectedItem = ZenleTro.strMonModel
                  Forms.Configure.ReadHardwareINI()
