@@ -24,6 +24,7 @@ Public Class IniAndOpcTests
 
     <Fact>
     Public Sub OPC_job_tag_in_the_tag_file_loads_that_job()
+        StartMain()
         Dim dir = Path.Combine(Path.GetTempPath(), "zt_opc_" & Guid.NewGuid.ToString("N"))
         Environment.SetEnvironmentVariable("ZENLETRO_OPC_DIR", Path.Combine(dir, "tags"))
         Directory.CreateDirectory(Path.Combine(dir, "Job"))
