@@ -59,12 +59,7 @@ Public Class MembersTests
                                        map_Capacity(2) = 1000
                                        map_Capacity(3) = 75
                                        map_Capacity(4) = 9999
-                                       Try
-                                           main.Clear_LowestLoad_0_4()
-                                       Catch ex As NotImplementedException
-                                           ' Mono's SerialPort has no ReceivedBytesThreshold setter;
-                                           ' the frame is complete before that line.
-                                       End Try
+                                       main.Clear_LowestLoad_0_4()
                                        Return CType(Field(main, "bHexBytes"), Byte()).Take(39).ToArray()
                                    End Function)
 
