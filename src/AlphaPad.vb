@@ -75,7 +75,7 @@ Public Class AlphaPad
     ''' Tag is read here, not in Load, because callers set it after Show. The keyboard is not closed
     ''' here: Main.Alphapad_Update closes it once the entry is accepted.
     ''' </summary>
-    Private Sub btnEnter_Click(sender As Object, e As EventArgs) Handles btnEnter.Click
+    Protected Overridable Sub btnEnter_Click(sender As Object, e As EventArgs) Handles btnEnter.Click
         Main.Alphapad_Update(CInt(Me.Tag), Me.txtEntry.Text)
     End Sub
 End Class
