@@ -217,7 +217,7 @@ Partial Public Class Main
             If iNum_Channels > 4 Then
 
                 If bStandardCal Then ' If the Standard Calibration is ticked (EZ3) then Display Cal values on main screen (EZ3)
-                    For X = 6 To iNum_Channels - 1
+                    For X = 6 To iNum_Channels
                         If Not map_TrackTons(X) <= 32767 Then
                             dCalVoltage(X) = ((map_TrackTons(X) - 32768 - 1024) * map_Capacity(X)) / 1024 / 10 ^ Hardware_DP_Int
                         Else
