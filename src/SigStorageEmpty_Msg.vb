@@ -1,3 +1,6 @@
+''' <summary>
+''' The storage warning of SigStorageLow_Msg, for the drive that is full.
+''' </summary>
 Public Class SigStorageEmpty_Msg
 
     ''' <summary>
@@ -7,10 +10,6 @@ Public Class SigStorageEmpty_Msg
     Private Sub SigStorageEmpty_Msg_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         lblMessage.Text = "Signature storage is full: 500 MB or less is free on the drive of " & Software_Sig_Dir & "." & _
             vbCrLf & vbCrLf & "Automatic signatures are no longer being saved. Free some space on the drive."
-    End Sub
-
-    Private Sub btnOK_Click(sender As System.Object, e As System.EventArgs) Handles btnOK.Click
-        Close()
     End Sub
 
 End Class
