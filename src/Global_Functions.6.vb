@@ -16,7 +16,7 @@ Partial Module Global_Functions
         Dim LowPercent As String
         Dim CheckJobNum As String
         Dim CheckLen As Integer
-        Dim DuplicateJob As String = "Yes"
+        Dim DuplicateJob As String = "No"
         Dim bRunAnyways As Integer = 0
         CheckJobNum = "000"
         Dim fExistingSize As String = ""

@@ -506,27 +506,7 @@ NextJobFile1:
             GetPrivateProfileString(Section_Name, Key_Name, S, sOutStr_Part(0), 4, TalsaRo_Part_INI_File)
             TalsaRo_Part_Variables(0) = Left$(sOutStr_Part(0), sOutStr_Part(0).Trim.Length - 1)
 
-            If My.Computer.FileSystem.FileExists(Data_Dir & "\Job\" & TalsaRo_Part_Variables(0) & ".dat") Then
-
-                Job_Loading = True
-
-                Load_Existing_Job(TalsaRo_Part_Variables(0))
-
-                Call Signature.Load_Learned_Signature(TalsaRo_Part_Variables(0))
-
-            End If
-
-            If Hardware_Serial Then
-                If Main.Serial.IsOpen Then
-                    Send_Job_Settings()
-                End If
-            Else
-                If Main.bTCPconnected Then
-                    Send_Job_Settings()
-                End If
-            End If
-
-            Write_Job_INI(TalsaRo_Part_Variables(0))
+            ReadJobINI_OPC(TalsaRo_Part_Variables(0))
 
             If Language = "English" Then
                 Write_Monitor_Window(TalsaRo_Part_Variables(0) & " was successfully loaded")

@@ -6,7 +6,8 @@
 ' server (for example "CimQuestInc.IGOPCAB.1.txt"), in the folder named by the environment
 ' variable ZENLETRO_OPC_DIR (default: the folder ZenleTro_OPC in the temp folder). A person or a
 ' test edits that file; the control reads it at the subscribed rate, calls the subscription
-' callback with each subscribed tag whose value changed, and Write stores a value there.
+' callback with each subscribed tag whose value changed (with no tags while the server has no
+' tag file: a server it cannot reach), and Write stores a value there.
 
 Namespace Global.SoftwareToolbox
 
@@ -144,8 +145,9 @@ Namespace Global.SoftwareToolbox
             End Sub
 
             ''' <summary>
-            ''' Reads the tag files and reports each subscribed tag whose value changed. A tick that
-            ''' comes while the callback still runs (for example behind a message box) is skipped.
+            ''' Reads the tag files and reports each subscribed tag whose value changed, or no tags for
+            ''' a server without a tag file. A tick that comes while the callback still runs (for
+            ''' example behind a message box) is skipped.
             ''' </summary>
             Private Sub tmrPoll_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrPoll.Tick
                 If bPolling Then Exit Sub
@@ -153,7 +155,10 @@ Namespace Global.SoftwareToolbox
                 Try
                     For Each S As Subscription In Subscriptions.ToArray
                         Dim Value As String = Read_Tag(S.Server, S.Tag_Name)
-                        If Value IsNot Nothing AndAlso Value <> S.Last_Value Then
+                        If Not System.IO.File.Exists(Tag_File(S.Server)) Then
+                            S.Last_Value = Nothing
+                            If Callback IsNot Nothing Then Callback(New ITagVTQ() {}, S.User_Tag)
+                        ElseIf Value IsNot Nothing AndAlso Value <> S.Last_Value Then
                             S.Last_Value = Value
                             If Callback IsNot Nothing Then Callback(New ITagVTQ() {New TagVTQ(Value)}, S.User_Tag)
                         End If
