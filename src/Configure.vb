@@ -19,10 +19,10 @@ Partial Public Class Configure
     Private Parse_Return As Object
     Private run_thru As Integer
     ''' <summary>
-    ''' Hex_Value and Ans_Dec are declared without bounds, so they stay Nothing until assigned or
-    ''' sized with ReDim. Indexing either one before then throws NullReferenceException.
+    ''' Ans_Dec is declared without bounds, so it stays Nothing until assigned or sized with ReDim.
+    ''' Indexing it before then throws NullReferenceException.
     ''' </summary>
-    Private Hex_Value() As String
+    Private Hex_Value(2) As String
     Private Dummy_Value As Integer
     ''' <summary>
     ''' Decimal stores base-10 digits exactly, so values kept here avoid the binary rounding a

@@ -392,28 +392,23 @@ Partial Public Class Main
 
                 Child_Job.txtJobDescription.Text = z
                 AlphaPad.Close()
-            ' When bLocalDBConnection is False, nothing is applied and AlphaPad stays open with no
-            ' message.
             Case 28 'Press Label 
 
-                If bLocalDBConnection = True Then
-                    ' DBNameValid checks z against Slim_Address before anything is saved.
-                    If DBNameValid(Slim_Address, z) = True Then
-                        Child_Configure.txtPress_Label.Text = z
-                        Child_Configure.WriteSoftwareINI()
+                ' DBNameValid checks z against Slim_Address only when there is a local database.
+                If bLocalDBConnection = False OrElse DBNameValid(Slim_Address, z) = True Then
+                    Child_Configure.txtPress_Label.Text = z
+                    Child_Configure.WriteSoftwareINI()
 
-                        Write_Monitor_Window("Press label changed to " & z)
-                        Write_Log("Press label changed to " & z)
+                    Write_Monitor_Window("Press label changed to " & z)
+                    Write_Log("Press label changed to " & z)
 
-                        Child_Configure.txtPress_Label.BackColor = Color.White 'recolor to white
-                        AlphaPad.Close()
-                    Else 'Invalid DB Name Entered
+                    Child_Configure.txtPress_Label.BackColor = Color.White 'recolor to white
+                    AlphaPad.Close()
+                Else 'Invalid DB Name Entered
 
-                        MsgBox("The entered name: " & z & vbCrLf & _
-                        "contains invalid characters." & vbCrLf & _
-                        "Please choose a different name.", MsgBoxStyle.Exclamation)
-                    End If
-
+                    MsgBox("The entered name: " & z & vbCrLf & _
+                    "contains invalid characters." & vbCrLf & _
+                    "Please choose a different name.", MsgBoxStyle.Exclamation)
                 End If
 
             ' This writes the same field as case 2 but logs nothing.

@@ -557,10 +557,9 @@ Partial Public Class Main
                                     Catch ex As Exception 'OK, it didn't switch. Maybe it's in use?
                                         MsgBox(ex.ToString)
                                     End Try
-
-                                    Write_bits(21) = False
                                 End If
                             End If
+                            Write_bits(21) = False
 
                             ' Write_bits(70) is Case 71, ChangeIPAddress. After that frame is
                             ' sent, an Ethernet session closes this form. A serial session keeps

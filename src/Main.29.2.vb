@@ -113,7 +113,7 @@ Partial Public Class Main
                 Write_Map(map_a, map_b) = Map(map_a, map_b)
             Next
         Next
-        If My.Computer.FileSystem.FileExists(Data_Dir & "\Talsaro_Job_Settings.ini") Then
+        If My.Computer.FileSystem.FileExists(Data_Dir & "\TalsaRo_Job_Settings.ini") Then
             Configure.ReadJobSettingsINI()
         Else
             MsgBox("Could Not Located Job Settings INI File")
