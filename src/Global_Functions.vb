@@ -19,11 +19,6 @@ Partial Module Global_Functions
     Private Job_Name_Changed As String
 
 
-    ''' <summary>
-    ''' ANSI entry point. The three sizes come back through the ByRef Long arguments, and a zero
-    ''' return means the call failed.
-    ''' </summary>
-
     Public Sub ReadUserINI()
         Dim sec_name As String
         Dim key_name As String

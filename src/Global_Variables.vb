@@ -9,23 +9,6 @@ Imports MySql.Data.MySqlClient
 ''' </summary>
 Module Global_Variables
 
-    ''' <summary>
-    ''' This blocks the calling thread for the given number of milliseconds. On the Windows Forms UI
-    ''' thread, the window neither repaints nor handles input for that time.
-    ''' </summary>
-
-    ''' <summary>
-    ''' This is the ANSI entry point, while the reader below is the wide one, so values written here
-    ''' pass through the system code page. Text that code page cannot hold will not read back
-    ''' unchanged.
-    ''' </summary>
-
-    ''' <summary>
-    ''' nSize counts characters. The call copies at most nSize - 1 characters plus a terminating
-    ''' null into lpReturnedString and returns the count copied, without the null. The caller must
-    ''' pass a string at least nSize long and keep only that many leading characters. With nSize 255
-    ''' and a 300-character value, 254 characters come back and the rest is lost.
-    ''' </summary>
     '^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^
 
     '*************************************************************************************************************************************

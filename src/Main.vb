@@ -313,17 +313,6 @@ Partial Public Class Main
     Const bitsperbyte As Integer = 8
 
     ''' <summary>
-    ''' A nonzero bInvert toggles the caption and taskbar flash once per call; zero returns it to
-    ''' its normal state.
-    ''' </summary>
-
-    ''' <summary>
-    ''' The W entry point counts nSize and the result in characters. It writes into
-    ''' lpReturnedString, so callers pass a string already padded to at least nSize characters and
-    ''' cut it at the returned length.
-    ''' </summary>
-
-    ''' <summary>
     ''' The WithEvents controls, timers and serial port are Nothing until InitializeComponent runs,
     ''' so nothing may touch them before this call.
     ''' </summary>

@@ -1,25 +1,18 @@
 ' Stand-in for the Windows API functions the program declared with "Declare ... Lib kernel32/user32"
-' (Global_Variables.vb: Sleep, WritePrivateProfileString, GetPrivateProfileString; Global_Functions.vb:
-' GetDiskFreeSpaceEx; Main.vb: FlashWindow, ShowWindow, SetForegroundWindow). Those libraries do
-' not exist under Mono, so the same names and signatures are given here in Visual Basic, as
+' and calls (Global_Variables.vb: WritePrivateProfileString, GetPrivateProfileString;
+' Global_Functions.vb: GetDiskFreeSpaceEx; Main.vb: ShowWindow, SetForegroundWindow). Those libraries
+' do not exist under Mono, so the same names and signatures are given here in Visual Basic, as
 ' members of Global_Variables, where callers (also Global_Variables.WritePrivateProfileString)
 ' reach them unchanged.
 
 Partial Module Global_Variables
 
     ''' <summary>
-    ''' Blocks the calling thread for the given number of milliseconds (kernel32 Sleep).
-    ''' </summary>
-    Sub Sleep(ByVal dwMilliseconds As Long)
-        System.Threading.Thread.Sleep(CInt(dwMilliseconds))
-    End Sub
-
-    ''' <summary>
     ''' Reads one key of an INI file as kernel32 GetPrivateProfileStringW does: section and key are
-    ''' matched without regard to case, the value is trimmed and loses one pair of enclosing quotes,
-    ''' and a missing file, section or key gives lpDefault. At most nSize - 1 characters and a null
-    ''' are written over the start of lpReturnedString (the rest of the caller's padded buffer stays
-    ''' as it was), and the number of characters copied, without the null, is returned.
+    ''' matched without regard to case, the value is trimmed, and a missing file, section or key
+    ''' gives lpDefault. At most nSize - 1 characters and a null are written over the start of
+    ''' lpReturnedString (the rest of the caller's padded buffer stays as it was), and the number
+    ''' of characters copied, without the null, is returned.
     ''' </summary>
     Function GetPrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByRef lpReturnedString As String, ByVal nSize As Int32, ByVal lpFileName As String) As Int32
         Dim Value As String = Nothing
@@ -28,17 +21,12 @@ Partial Module Global_Variables
 
         If Key_Line >= 0 Then
             Value = Lines(Key_Line).Substring(Lines(Key_Line).IndexOf("="c) + 1).Trim
-            If Value.Length > 1 AndAlso (Value(0) = """"c Or Value(0) = "'"c) AndAlso Value(Value.Length - 1) = Value(0) Then
-                Value = Value.Substring(1, Value.Length - 2)
-            End If
         Else
             ' Windows drops trailing blanks from the default.
-            Value = If(lpDefault, "").TrimEnd(" "c)
+            Value = lpDefault.TrimEnd(" "c)
         End If
-        If nSize <= 0 Then Return 0
         If Value.Length > nSize - 1 Then Value = Value.Substring(0, nSize - 1)
 
-        If lpReturnedString Is Nothing Then lpReturnedString = ""
         If lpReturnedString.Length > Value.Length + 1 Then
             lpReturnedString = Value & vbNullChar & lpReturnedString.Substring(Value.Length + 1)
         Else
@@ -50,8 +38,7 @@ Partial Module Global_Variables
     ''' <summary>
     ''' Writes one key of an INI file as kernel32 WritePrivateProfileStringA does: the file, section
     ''' and key are created when missing and the value replaced when present (matching without
-    ''' regard to case); a Nothing value deletes the key and a Nothing key deletes the whole
-    ''' section. Returns nonzero on success and 0 when the file cannot be written.
+    ''' regard to case). Returns nonzero on success and 0 when the file cannot be written.
     ''' </summary>
     Function WritePrivateProfileString(ByVal lpSectionName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Long
         Dim Lines As New List(Of String)(Ini_Read_Lines(lpFileName))
@@ -67,19 +54,13 @@ Partial Module Global_Variables
                 If Lines(I).Trim <> "" Then Last_Line = I
             Next I
 
-            If lpKeyName Is Nothing Then
-                Lines.RemoveRange(Section_Line, Last_Line - Section_Line + 1)
+            Key_Line = Ini_Find_Key(Lines.ToArray, Section_Line, lpKeyName)
+            If Key_Line >= 0 Then
+                Lines(Key_Line) = lpKeyName & "=" & lpString
             Else
-                Key_Line = Ini_Find_Key(Lines.ToArray, Section_Line, lpKeyName)
-                If lpString Is Nothing Then
-                    If Key_Line >= 0 Then Lines.RemoveAt(Key_Line)
-                ElseIf Key_Line >= 0 Then
-                    Lines(Key_Line) = lpKeyName & "=" & lpString
-                Else
-                    Lines.Insert(Last_Line + 1, lpKeyName & "=" & lpString)
-                End If
+                Lines.Insert(Last_Line + 1, lpKeyName & "=" & lpString)
             End If
-        ElseIf lpKeyName IsNot Nothing And lpString IsNot Nothing Then
+        Else
             Lines.Add("[" & lpSectionName & "]")
             Lines.Add(lpKeyName & "=" & lpString)
         End If
@@ -150,34 +131,20 @@ Partial Module Global_Variables
     End Function
 
     ''' <summary>
-    ''' user32 FlashWindow: a window cannot be flashed here, so this does nothing and reports that
-    ''' the window was not active.
-    ''' </summary>
-    Public Function FlashWindow(ByVal hwnd As IntPtr, ByVal bInvert As Integer) As Integer
-        Return 0
-    End Function
-
-    ''' <summary>
-    ''' user32 ShowWindow for a window of this program (other windows are left alone): 0 hides it,
-    ''' 3 shows it maximized, 2/6/7 minimize it, 9 restores a minimized window, anything else shows
-    ''' it. Returns nonzero when the window was visible before.
+    ''' user32 ShowWindow for a window of this program (other windows are left alone), with the two
+    ''' commands the program passes: 3 shows it maximized, 9 shows it and restores it when
+    ''' minimized. Returns nonzero when the window was visible before.
     ''' </summary>
     Function ShowWindow(ByVal handle As IntPtr, ByVal nCmdShow As Integer) As Integer
         Dim Window As Form = TryCast(Control.FromHandle(handle), Form)
         If Window Is Nothing Then Return 0
         Dim Was_Visible As Integer = If(Window.Visible, 1, 0)
-        Select Case nCmdShow
-            Case 0
-                Window.Hide()
-            Case 2, 6, 7
-                Window.WindowState = FormWindowState.Minimized
-            Case 3
-                Window.Show()
-                Window.WindowState = FormWindowState.Maximized
-            Case Else
-                Window.Show()
-                If nCmdShow = 9 And Window.WindowState = FormWindowState.Minimized Then Window.WindowState = FormWindowState.Normal
-        End Select
+        Window.Show()
+        If nCmdShow = 3 Then
+            Window.WindowState = FormWindowState.Maximized
+        ElseIf Window.WindowState = FormWindowState.Minimized Then
+            Window.WindowState = FormWindowState.Normal
+        End If
         Return Was_Visible
     End Function
 

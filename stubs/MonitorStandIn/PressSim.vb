@@ -29,10 +29,6 @@ Public Class PressSim
         Clock = New Timer(Sub(state) Stroke(), Nothing, Period, Period)
     End Sub
 
-    Public Sub [Stop]()
-        If Clock IsNot Nothing Then Clock.Dispose()
-    End Sub
-
     ''' <summary>Runs one stroke and hands its load curves to the monitor.</summary>
     Public Sub Stroke()
         Dim load(9, MonitorMap.Points - 1) As Double
