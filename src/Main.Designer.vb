@@ -390,7 +390,7 @@ Partial Public Class Main
         'Main
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1024, 735)
         Me.Controls.Add(Me.lblStatus)
         Me.Controls.Add(Me.imgTransmit)
@@ -418,6 +418,13 @@ Partial Public Class Main
         Me.Panel1.ResumeLayout(False)
         Me.Panel2.ResumeLayout(False)
         Me.ResumeLayout(False)
+
+        'Resize_Screen scales from the 6x13 design size. Under Mono the 8.25pt font measures 7x14, and
+        'AutoScaleMode.Font would enlarge Main and each child screen first, so Main is not font-scaled
+        'and the child screens are put back to their design size (a no-op where the font is 6x13).
+        For Each Child As Form In New Form() {Child_Tonnage, Child_Signature, Child_Setpoints, Child_Statistics, Child_Configure, Child_Job, Child_Checkout}
+            Child.Scale(New System.Drawing.SizeF(6.0! / Child.AutoScaleDimensions.Width, 13.0! / Child.AutoScaleDimensions.Height))
+        Next
 
         'Handlers that carry no Handles clause
         AddHandler Me.btnLogin.Click, AddressOf Me.btnLogin_Click
