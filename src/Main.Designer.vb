@@ -247,7 +247,7 @@ Partial Public Class Main
         Me.SLIM_Monitoring_Window.Location = New System.Drawing.Point(4, 596)
         Me.SLIM_Monitoring_Window.Name = "SLIM_Monitoring_Window"
         Me.SLIM_Monitoring_Window.ReadOnly = True
-        Me.SLIM_Monitoring_Window.Size = New System.Drawing.Size(450, 135)
+        Me.SLIM_Monitoring_Window.Size = New System.Drawing.Size(450, 100)
         Me.SLIM_Monitoring_Window.TabIndex = 13
         Me.SLIM_Monitoring_Window.Text = ""
         '
@@ -262,13 +262,13 @@ Partial Public Class Main
         Me.Panel1.Controls.Add(Me.txtJobDescription)
         Me.Panel1.Location = New System.Drawing.Point(458, 596)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(338, 135)
+        Me.Panel1.Size = New System.Drawing.Size(338, 100)
         Me.Panel1.TabIndex = 14
         '
         'Label1
         '
         Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.Location = New System.Drawing.Point(4, 12)
+        Me.Label1.Location = New System.Drawing.Point(4, 4)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(74, 26)
         Me.Label1.TabIndex = 0
@@ -278,7 +278,7 @@ Partial Public Class Main
         'Label2
         '
         Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label2.Location = New System.Drawing.Point(4, 52)
+        Me.Label2.Location = New System.Drawing.Point(4, 37)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(74, 26)
         Me.Label2.TabIndex = 1
@@ -288,7 +288,7 @@ Partial Public Class Main
         'Label5
         '
         Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label5.Location = New System.Drawing.Point(4, 92)
+        Me.Label5.Location = New System.Drawing.Point(4, 70)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(74, 26)
         Me.Label5.TabIndex = 2
@@ -300,7 +300,7 @@ Partial Public Class Main
         Me.txtJobNumber.BackColor = System.Drawing.Color.White
         Me.txtJobNumber.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.txtJobNumber.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtJobNumber.Location = New System.Drawing.Point(82, 12)
+        Me.txtJobNumber.Location = New System.Drawing.Point(82, 4)
         Me.txtJobNumber.Name = "txtJobNumber"
         Me.txtJobNumber.Size = New System.Drawing.Size(246, 26)
         Me.txtJobNumber.TabIndex = 3
@@ -311,7 +311,7 @@ Partial Public Class Main
         Me.txtJobName.BackColor = System.Drawing.Color.White
         Me.txtJobName.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.txtJobName.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtJobName.Location = New System.Drawing.Point(82, 52)
+        Me.txtJobName.Location = New System.Drawing.Point(82, 37)
         Me.txtJobName.Name = "txtJobName"
         Me.txtJobName.Size = New System.Drawing.Size(246, 26)
         Me.txtJobName.TabIndex = 4
@@ -322,7 +322,7 @@ Partial Public Class Main
         Me.txtJobDescription.BackColor = System.Drawing.Color.White
         Me.txtJobDescription.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.txtJobDescription.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtJobDescription.Location = New System.Drawing.Point(82, 92)
+        Me.txtJobDescription.Location = New System.Drawing.Point(82, 70)
         Me.txtJobDescription.Name = "txtJobDescription"
         Me.txtJobDescription.Size = New System.Drawing.Size(246, 26)
         Me.txtJobDescription.TabIndex = 5
@@ -337,13 +337,13 @@ Partial Public Class Main
         Me.Panel2.Controls.Add(Me.lblSPM)
         Me.Panel2.Location = New System.Drawing.Point(804, 596)
         Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(216, 135)
+        Me.Panel2.Size = New System.Drawing.Size(216, 100)
         Me.Panel2.TabIndex = 15
         '
         'Label4
         '
         Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label4.Location = New System.Drawing.Point(2, 24)
+        Me.Label4.Location = New System.Drawing.Point(2, 16)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(124, 26)
         Me.Label4.TabIndex = 0
@@ -353,7 +353,7 @@ Partial Public Class Main
         'lblResolverAngle
         '
         Me.lblResolverAngle.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblResolverAngle.Location = New System.Drawing.Point(130, 24)
+        Me.lblResolverAngle.Location = New System.Drawing.Point(130, 16)
         Me.lblResolverAngle.Name = "lblResolverAngle"
         Me.lblResolverAngle.Size = New System.Drawing.Size(80, 26)
         Me.lblResolverAngle.TabIndex = 1
@@ -363,7 +363,7 @@ Partial Public Class Main
         'Label3
         '
         Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label3.Location = New System.Drawing.Point(2, 80)
+        Me.Label3.Location = New System.Drawing.Point(2, 60)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(124, 26)
         Me.Label3.TabIndex = 2
@@ -373,7 +373,7 @@ Partial Public Class Main
         'lblSPM
         '
         Me.lblSPM.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblSPM.Location = New System.Drawing.Point(130, 80)
+        Me.lblSPM.Location = New System.Drawing.Point(130, 60)
         Me.lblSPM.Name = "lblSPM"
         Me.lblSPM.Size = New System.Drawing.Size(80, 26)
         Me.lblSPM.TabIndex = 3
@@ -391,7 +391,7 @@ Partial Public Class Main
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
-        Me.ClientSize = New System.Drawing.Size(1024, 735)
+        Me.ClientSize = New System.Drawing.Size(1024, 698)
         Me.Controls.Add(Me.lblStatus)
         Me.Controls.Add(Me.imgTransmit)
         Me.Controls.Add(Me.imgReceive)
