@@ -9,6 +9,8 @@ Partial Public Class Main
     Public Sub Update_TabControls(ByVal nChannels As Integer)
 
         Try
+            Child_Tonnage.pnl8.Visible = nChannels > 4
+            Child_Tonnage.pnl4.Visible = nChannels <= 4
             If nChannels > 4 Then
                 If Not Child_Setpoints.TBCNTRL_Setpoints.TabPages.Contains(Child_Setpoints.TabPage3) Then Child_Setpoints.TBCNTRL_Setpoints.TabPages.Insert(2, Child_Setpoints.TabPage3)
                 If Not Child_Setpoints.TBCNTRL_Setpoints.TabPages.Contains(Child_Setpoints.TabPage4) Then Child_Setpoints.TBCNTRL_Setpoints.TabPages.Insert(3, Child_Setpoints.TabPage4)
@@ -55,15 +57,6 @@ Partial Public Class Main
         bHexBytes(8) = &HD
 
         Select Case pollNum
-            Case 0
-                bHexBytes(2) = &H4E
-                Serial.ReceivedBytesThreshold = 25 + (iNum_Channels + 1) * 4
-                If iMonModel = 3 Then
-                    Serial.ReceivedBytesThreshold += 4
-                End If
-                If iMonModel = 2 Then
-                    Serial.ReceivedBytesThreshold += 4
-                End If
             Case 1
                 bHexBytes(2) = &H5E
                 Serial.ReceivedBytesThreshold = 41
