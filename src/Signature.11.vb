@@ -4,7 +4,7 @@ Partial Public Class Signature
     ''' <summary>
     ''' Saves the current learned curves as a new .sig file. It writes a header, one descriptor per
     ''' curve, then one data block per curve, appending each in that order to the same file. The
-    ''' layout depends on iChannels_To_Draw, bAutoSet(10) and iCaptureMode. byFile_Header,
+    ''' layout depends on iNum_Channels, bAutoSet(10) and iCaptureMode. byFile_Header,
     ''' byCurve_Single_Header and byCurve_Single_Data keep their contents between calls, so anything
     ''' not set here carries over.
     ''' </summary>
@@ -146,7 +146,7 @@ Partial Public Class Signature
         ' when iCaptureMode is 5. Groups are 3, 5, 8 or 10 curves. Counts per case (base, autoset,
         ' capture mode 5, both): 2 channels give 6, 15, 9, 18. 4 channels give 10, 25, 15, 30. 7
         ' channels give 16, 40, 24, 48. 9 channels give 20, 50, 30, 60.
-        Select Case iChannels_To_Draw
+        Select Case iNum_Channels
             Case 2
                 byFile_Header(188) = Convert.ToByte(2)
                 byFile_Header(189) = Convert.ToByte(1)
@@ -204,7 +204,7 @@ Partial Public Class Signature
         ReDim byCurve_Header(byFile_Header(192), 31)
         ReDim byCurve_Data(byFile_Header(192), 284, 1)
 
-        ' Dispatch is on the sum of bytes 188 to 191, not on iChannels_To_Draw. Two channels give
+        ' Dispatch is on the sum of bytes 188 to 191, not on iNum_Channels. Two channels give
         ' 2+1+0+0 = 3, four give 5, seven give 4+1+2+1 = 8 and nine give 4+1+4+1 = 10. In every
         ' branch the group size equals that sum. Changing any of those four bytes above changes
         ' which branch runs here and in the data section at 979. The two Selects must keep the
@@ -1087,7 +1087,7 @@ Partial Public Class Signature
             Case 4, 6, 7, 9
                 'As of now we do not support file types 4, 6, 7, or 9.
                 MessageBox.Show("Error Saving Signature.  Please Try Resaving.", "Saving Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            ' This is reached, for example, when iChannels_To_Draw matched no case and bytes 188
+            ' This is reached, for example, when iNum_Channels matched no case and bytes 188
             ' to 191 were all zero. The file still holds the header written at 163.
             Case Else
                 MessageBox.Show("Error Saving Signature.  Please Try Resaving.", "Saving Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
