@@ -51,7 +51,7 @@ Partial Public Class Main
             HardHit_Timestamp = Date.Now.ToString("yyyy-MM-dd HH:mm:ss")
             ' The second stamp swaps colons for hyphens because colons are not allowed in Windows
             ' file names; it becomes the .sig file name stored with the row.
-            HardHit_Timestamp_FileFormat = Date.Now.ToString("yyyy-MM-dd hh-mm-ss")
+            HardHit_Timestamp_FileFormat = Date.Now.ToString("yyyy-MM-dd HH-mm-ss")
 
             ' Empty or missing alarm text is stored as an empty string. Other text loses its last
             ' 6 characters, so a 10-character status keeps 4. Non-empty text shorter than 6
