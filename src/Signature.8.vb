@@ -429,10 +429,10 @@ Partial Public Class Signature
             g.DrawString(Format(yMin + n * (yMax - yMin) / 5, Sig_DP_String), pbxSignature.Font, graphLabelBrush, r.Left + 1, yOf(yMin + n * (yMax - yMin) / 5) - 7)
         Next
 
-        ' High and low setpoint lines.
+        ' High and low setpoint markers, when the setting shows them.
         For Each iCh In chans
-            If HiSetpt(iCh) <> 0 Then g.DrawLine(Pens.Red, p.Left, yOf(HiSetpt(iCh) / 10 ^ Updated_DP), p.Right, yOf(HiSetpt(iCh) / 10 ^ Updated_DP))
-            If LoSetpt(iCh) <> 0 Then g.DrawLine(Pens.DarkOrange, p.Left, yOf(LoSetpt(iCh) / 10 ^ Updated_DP), p.Right, yOf(LoSetpt(iCh) / 10 ^ Updated_DP))
+            If Software_Setpoint_Markers And HiSetpt(iCh) <> 0 Then g.DrawLine(shadeSetpointPen, p.Left, yOf(HiSetpt(iCh) / 10 ^ Updated_DP), p.Right, yOf(HiSetpt(iCh) / 10 ^ Updated_DP))
+            If Software_Setpoint_Markers And LoSetpt(iCh) <> 0 Then g.DrawLine(shadeSetpointPen, p.Left, yOf(LoSetpt(iCh) / 10 ^ Updated_DP), p.Right, yOf(LoSetpt(iCh) / 10 ^ Updated_DP))
         Next
 
         For n = 0 To curves.Count - 1
