@@ -27,7 +27,7 @@ Public Class DialogTests
 
     <Fact>
     Public Sub First_run_without_software_ini_writes_the_model_chosen_in_ChooseMonitor()
-        StartMain()
+        StartMain(Link.None)
         Dim dir = UseDataDir("FirstRunTest")
         Try
             ' As on a first start: no model read yet, none chosen.
@@ -55,7 +55,7 @@ Public Class DialogTests
 
     <Fact>
     Public Sub Comms_prompt_OK_writes_the_entered_address_to_the_hardware_ini()
-        StartMain()
+        StartMain(Link.None)
         Dim dir = UseDataDir("CommsPromptTest")
         Try
             ' As Main_Load does when Prompt_For_Comms and Ethernet are on.

@@ -1,41 +1,31 @@
-Imports System.Reflection
 Imports MySql.Data.MySqlClient
 
 ''' <summary>
-''' The hard-hit log against the MariaDB that .ci/run starts (src/Database/prepare-db); the test
-''' INI names its user, and Main_Load has created alnolor.hardhit.
+''' The hard-hit log against the MariaDB that .ci/run starts (src/Database/prepare-db): with
+''' Network on, Main_Load creates alnolor.hardhit and tmrAlarm writes a row for an alarm the
+''' monitor raised. The press name is the run's own, to find the row.
 ''' </summary>
 Public Class HardHitTests
 
     <Fact>
-    Public Sub An_alarm_writes_its_hard_hit_row()
-        Dim main = StartMain()
-        Dim press = "HH" & DateTime.Now.Ticks
-        OnUi(Sub()
-                 Dim tonnage As ZenleTro.Tonnage = GetType(ZenleTro.Main).GetField("Child_Tonnage", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main)
-                 Dim peaks As Decimal() = GetType(ZenleTro.Main).GetField("Tonnage_Peak", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main)
-                 Software_Press_Name = press
-                 Software_Network_Connections(1) = "127.0.0.1"
-                 Software_Network_Connections(2) = "talsaro"
-                 Software_Network_Connections(3) = "talsaro"
-                 iNum_Channels = 4
-                 tonnage.lblTotal_Status.Text = ""
-                 tonnage.lblLR_Status.Text = "High Setpoint Alarm"
-                 tonnage.lblRR_Status.Text = ""
-                 tonnage.lblLF_Status.Text = ""
-                 tonnage.lblRF_Status.Text = ""
-                 peaks(1) = 123.4D
-                 main.Update_Hardhit_Database()
-             End Sub)
+    Public Sub An_alarm_from_the_monitor_writes_its_hard_hit_row()
+        Dim pressName = "HH" & DateTime.Now.Ticks
+        Dim main = StartMain(settings:={"Network=True", "Network_Press_Name=" & pressName})
+        SyncLock Monitor
+            Monitor.Regs(1, 22) = 102                       ' CH1 high setpoint at 10 % of capacity
+        End SyncLock
+        Press.Stroke()
+        Dim tons = Format(Monitor.Regs(1, 25) * Monitor.Regs(1, 21) / 1024 / 10, "0.0")
 
         Using conn As New MySqlConnection("Database=alnolor;Data Source=127.0.0.1;User Id=talsaro;Password=talsaro"),
               cmd As New MySqlCommand("SELECT Corner_1_Alarm, Corner_1_Tonnage, Corner_2_Alarm, Corners FROM hardhit WHERE Press_Name = @press", conn)
-            cmd.Parameters.AddWithValue("@press", press)
+            cmd.Parameters.AddWithValue("@press", pressName)
             conn.Open()
+            Assert.True(WaitFor(Function() cmd.ExecuteScalar() IsNot Nothing, 10), "no hard-hit row")
             Using row = cmd.ExecuteReader()
                 Assert.True(row.Read())
-                Assert.Equal("High Setpoint", row.GetString(0))
-                Assert.Equal("123.4", row.GetString(1))
+                Assert.Equal("High", row.GetString(0))        ' "High Alarm" on the Tonnage screen
+                Assert.Equal(tons, row.GetString(1))
                 Assert.Equal("", row.GetString(2))
                 Assert.Equal(4, row.GetInt32(3))
             End Using

@@ -6,7 +6,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub Start_in_viewer_mode_writes_Viewer_Mode_in_the_status_bar()
-        Dim main = StartMain()
+        Dim main = StartMain(Link.None)
         Assert.Equal("Viewer Mode", OnUi(Function() main.lblStatus.Text))
     End Sub
 

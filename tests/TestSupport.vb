@@ -1,21 +1,98 @@
+Imports System.Reflection
 Imports System.Threading
+Imports MonitorStandIn
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Starts the program once for the whole run as it starts itself (My.Application.Run, which
-''' creates Main, shows it and runs its Load) on a UI thread of its own, so that the timers tick
-''' and the default instances (which VB keeps per thread) are the program's. Tests reach the forms
-''' only through OnUi.
+''' Starts the program once per test host as ./start does: the INI files in the run folder, the
+''' monitor stand-in in this process (serial over a socat pseudo-terminal pair, or TCP on a free
+''' port), then My.Application.Run (Main shown, its Load run) on a UI thread of its own, so that
+''' the timers tick and the default instances (which VB keeps per thread) are the program's.
+''' Tests reach the forms only through OnUi; tests/run gives each test class a host of its own.
 ''' </summary>
 Friend Module TestSupport
-    Private program As ZenleTro.Main
+    Public Enum Link
+        None
+        Serial
+        Tcp
+    End Enum
 
-    ''' <summary>The folder of ZenleTro.exe beside the tests.</summary>
+    Private program As ZenleTro.Main
+    Private socat As Process            ' kept: its input, held open here, keeps socat running
+
+    ''' <summary>The folder of ZenleTro.exe beside the tests (My.Application.Info.DirectoryPath under tests/run).</summary>
     Public ReadOnly ProgramDir As String = Path.GetDirectoryName(GetType(ZenleTro.Main).Assembly.Location)
 
-    ''' <summary>The program's data folder (Data_Dir) for the run.</summary>
+    ''' <summary>The program's data folder (Data_Dir), made anew for each test host.</summary>
     Public ReadOnly DataDir As String = Path.Combine(ProgramDir, "TestRun")
+
+    ''' <summary>The monitor stand-in the program is linked to; Press.Stroke() runs one press stroke.</summary>
+    Public Monitor As MonitorMap
+    Public Press As PressSim
+
+    ''' <summary>
+    ''' Starts the program once for the test host and returns Main; later calls return the same.
+    ''' settings are "Key=Value" lines that replace those of TestData/TalsaRo_Software.ini. A linked
+    ''' start returns once the program has read the monitor's full map.
+    ''' </summary>
+    Public Function StartMain(Optional linkTo As Link = Link.Serial, Optional channels As Integer = 5, Optional settings As String() = Nothing) As ZenleTro.Main
+        SyncLock GetType(TestSupport)
+            If program IsNot Nothing Then Return program
+            ' tests/run: My.Application.Info is ZenleTro.exe's only in a test domain of its own.
+            Assert.True(Assembly.GetEntryAssembly() Is Nothing And Environment.GetEnvironmentVariable("MONO_IOMAP") = "all", "Run the tests with tests/run")
+            If Directory.Exists(DataDir) Then Directory.Delete(DataDir, True)
+            Directory.CreateDirectory(Path.Combine(DataDir, "Job"))
+            Directory.CreateDirectory(Path.Combine(DataDir, "ExtData"))
+            Dim software = File.ReadAllText(Path.Combine(ProgramDir, "TestData", "TalsaRo_Software.ini")).Replace("@DATA_DIR@", DataDir)
+            For Each s In If(settings, {})
+                software = Text.RegularExpressions.Regex.Replace(software, "(?m)^" & s.Split("="c)(0) & "=.*$", s.Replace("$", "$$"))
+            Next
+            ' SetUpDataDirectory finds the INI beside the program and takes its Data_Dir.
+            File.WriteAllText(Path.Combine(ProgramDir, "TalsaRo_Software.ini"), software)
+            File.WriteAllText(Path.Combine(DataDir, "TalsaRo_Software.ini"), software)
+
+            Monitor = New MonitorMap(1, channels)
+            Press = New PressSim(Monitor, 3000, 7)
+            Dim standIn As New MonitorLink(Monitor)
+            Dim comPort = "COM1", tcpPort = 0
+            If linkTo = Link.Tcp Then
+                Assert.True(ZenleTro.Main.Connected, "The host name resolves to 127.0.0.1: run the TCP tests through tests/run")
+                tcpPort = standIn.ListenTcp(0)
+            ElseIf linkTo = Link.Serial Then
+                comPort = PtyPair(standIn)
+            End If
+            File.WriteAllText(Path.Combine(DataDir, "TalsaRo_Hardware.ini"),
+                "[Hardware]" & vbCrLf & "Serial Enable=" & (linkTo = Link.Serial) & vbCrLf & "Enet Enable=" & (linkTo = Link.Tcp) & vbCrLf &
+                "Com Port=" & comPort & vbCrLf & "Baud Rate=38400" & vbCrLf & "Remote IP=127.0.0.1" & vbCrLf &
+                "Remote Subnet=255.255.255.0" & vbCrLf & "Gateway IP=0.0.0.0" & vbCrLf & "TCP Port=" & tcpPort & vbCrLf & "Address=1" & vbCrLf)
+
+            Dim shown As New ManualResetEvent(False)
+            Dim ui As New Thread(Sub()
+                                     program = ZenleTro.My.MyProject.Forms.Main
+                                     AddHandler program.Shown, Sub() shown.Set()
+                                     ZenleTro.My.MyProject.Application.Run(New String() {})
+                                 End Sub)
+            ui.IsBackground = True
+            ui.SetApartmentState(ApartmentState.STA)
+            ui.Start()
+            Assert.True(shown.WaitOne(TimeSpan.FromSeconds(60)), "Main did not come up")
+            If linkTo <> Link.None Then Assert.True(WaitFor(Function() Not ZenleTro.FillMap, 30), "The program did not read the monitor's map")
+            Return program
+        End SyncLock
+    End Function
+
+    ' A socat pseudo-terminal pair as in ./start serial: the stand-in serves one end; returns the
+    ' device of the other end for the program's Com Port.
+    Private Function PtyPair(standIn As MonitorLink) As String
+        Dim prog = Path.Combine(DataDir, "ttyS_prog"), mon = Path.Combine(DataDir, "ttyS_mon")
+        ' socat ends with the test host: the shell stops it when its input (held by this process) closes.
+        socat = Process.Start(New ProcessStartInfo("sh", "-c ""socat pty,raw,echo=0,link=" & prog & " pty,raw,echo=0,link=" & mon & " & read x; kill $!""") With {.UseShellExecute = False, .RedirectStandardInput = True})
+        Assert.True(WaitUntil(Function() File.Exists(prog) And File.Exists(mon), 5), "socat made no pseudo-terminals")
+        standIn.OpenSerial(mon)
+        Dim readlink = Process.Start(New ProcessStartInfo("readlink", "-f " & prog) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Return readlink.StandardOutput.ReadToEnd().Trim()
+    End Function
 
     Public Sub OnUi(action As Action)
         StartMain().Invoke(action)
@@ -32,52 +109,65 @@ Friend Module TestSupport
         End Get
     End Property
 
-    ''' <summary>Lets the UI thread run (timers, polls) until cond holds or the time is up.</summary>
+    ''' <summary>The screen of type T that Main shows in its panel (after its button was clicked).</summary>
+    Public Function Screen(Of T As Form)() As T
+        Return OnUi(Function() program.MdiChildren.OfType(Of T)().First())
+    End Function
+
+    ''' <summary>Lets the UI thread run (timers, polls) until cond holds on it or the time is up.</summary>
     Public Function WaitFor(cond As Func(Of Boolean), seconds As Double) As Boolean
+        Return WaitUntil(Function() OnUi(cond), seconds)
+    End Function
+
+    ''' <summary>Waits off the UI thread until cond holds or the time is up.</summary>
+    Public Function WaitUntil(cond As Func(Of Boolean), seconds As Double) As Boolean
         Dim until = DateTime.Now.AddSeconds(seconds)
         Do
-            If OnUi(cond) Then Return True
+            If cond() Then Return True
             Thread.Sleep(100)
         Loop While DateTime.Now < until
         Return False
     End Function
 
     ''' <summary>
-    ''' Writes the software INI (Data_Dir = DataDir, ZT-SLIM, no comms prompt) into the program's
-    ''' ProgramData folder, where SetUpDataDirectory looks first, and into DataDir, with the
-    ''' hardware INI for the given link beside it.
+    ''' A click on a control the user can reach (visible and enabled): for a button or check box its
+    ''' Click, for other controls MouseDown then Click. Buttons can also use PerformClick.
     ''' </summary>
-    Public Sub WriteStartIni(enet As Boolean, port As Integer)
-        Dim info = ZenleTro.My.MyProject.Application.Info
-        Dim programData = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), info.CompanyName, info.ProductName)
-        Dim software = File.ReadAllText(Path.Combine(ProgramDir, "TestData", "TalsaRo_Software.ini")).Replace("@DATA_DIR@", DataDir)
-        Directory.CreateDirectory(programData)
-        Directory.CreateDirectory(DataDir)
-        File.WriteAllText(Path.Combine(programData, "TalsaRo_Software.ini"), software)
-        File.WriteAllText(Path.Combine(DataDir, "TalsaRo_Software.ini"), software)
-        File.WriteAllText(Path.Combine(DataDir, "TalsaRo_Hardware.ini"),
-            "[Hardware]" & vbCrLf & "Serial Enable=False" & vbCrLf & "Enet Enable=" & enet & vbCrLf &
-            "Com Port=COM1" & vbCrLf & "Baud Rate=38400" & vbCrLf & "Remote IP=127.0.0.1" & vbCrLf &
-            "Remote Subnet=255.255.255.0" & vbCrLf & "Gateway IP=0.0.0.0" & vbCrLf & "TCP Port=" & port & vbCrLf & "Address=1" & vbCrLf)
+    Public Sub ClickOn(c As Control)
+        OnUi(Sub()
+                 Assert.True(c.Visible And c.Enabled, c.Name & " cannot be clicked")
+                 Dim raise = Sub(name As String, e As EventArgs) GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+                 If Not TypeOf c Is ButtonBase Then raise("OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                 raise("OnClick", EventArgs.Empty)
+             End Sub)
     End Sub
 
-    ''' <summary>Starts the program once, in viewer mode (no monitor link), and returns Main.</summary>
-    Public Function StartMain() As ZenleTro.Main
-        SyncLock GetType(TestSupport)
-            If program Is Nothing Then
-                WriteStartIni(False, 0)
-                Dim shown As New ManualResetEvent(False)
-                Dim ui As New Thread(Sub()
-                                         program = ZenleTro.My.MyProject.Forms.Main
-                                         AddHandler program.Shown, Sub() shown.Set()
-                                         ZenleTro.My.MyProject.Application.Run(New String() {})
-                                     End Sub)
-                ui.IsBackground = True
-                ui.SetApartmentState(ApartmentState.STA)
-                ui.Start()
-                Assert.True(shown.WaitOne(TimeSpan.FromSeconds(60)), "Main did not come up")
-            End If
-            Return program
-        End SyncLock
+    ''' <summary>
+    ''' Runs action on the UI thread, answers the message box it shows with the button of that
+    ''' caption (OK, Yes, No) and returns the box's title and text.
+    ''' </summary>
+    Public Function Answer(action As Action, button As String) As String
+        Dim running = StartMain().BeginInvoke(action)
+        Dim box As Form = Nothing
+        Assert.True(WaitUntil(Function()
+                                  box = OnUi(Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm"))
+                                  Return box IsNot Nothing
+                              End Function, 10), "No message box came up")
+        Dim text = OnUi(Function() box.Text & ": " & box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box).ToString())
+        Dim choice = OnUi(Function() box.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = button))
+        Assert.True(choice IsNot Nothing, "No " & button & " button on " & text)
+        OnUi(Sub() choice.PerformClick())
+        program.EndInvoke(running)
+        Return text
     End Function
+
+    ''' <summary>Logs in as the user would: the Login button, the password typed on AlphaPad, Enter.</summary>
+    Public Sub Login(password As String)
+        OnUi(Sub()
+                 If ZenleTro.User_Logged_In Then program.btnLogin.PerformClick()
+                 program.btnLogin.PerformClick()
+                 ZenleTro.My.MyProject.Forms.AlphaPad.txtEntry.Text = password
+                 ZenleTro.My.MyProject.Forms.AlphaPad.btnEnter.PerformClick()
+             End Sub)
+    End Sub
 End Module

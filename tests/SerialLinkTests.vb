@@ -1,0 +1,19 @@
+''' <summary>
+''' The serial link as ./start serial makes it: the program opens its Com Port (one end of a socat
+''' pseudo-terminal pair) in Main_Load and polls the monitor stand-in on the other end.
+''' </summary>
+Public Class SerialLinkTests
+
+    <Fact>
+    Public Sub Strokes_reach_the_Tonnage_screen_over_the_serial_link()
+        StartMain(Link.Serial)
+        Assert.Contains("Serial port open: /dev/pts/", File.ReadAllText(Path.Combine(DataDir, "TalsaRo_Log.txt")))
+
+        For i = 1 To 2
+            Press.Stroke()
+            Dim tons = Format(Monitor.Regs(1, 25) * Monitor.Regs(1, 21) / 1024 / 10, "0.0")
+            Assert.True(WaitFor(Function() Screen(Of ZenleTro.Tonnage)().lblLR_Tonnage.Text = tons, 10), "CH1 shows " & tons)
+        Next
+    End Sub
+
+End Class
