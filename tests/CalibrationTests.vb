@@ -1,0 +1,35 @@
+''' <summary>
+''' Configure's Calibration page as Master: Show Gain opens the load-cell column; a load-cell value
+''' typed on NumPad (Tag 25) gives the channel's new gain from the gain and tonnage the page shows
+''' (load cell x gain / tonnage, one more decimal below a fifth of capacity); zero is refused.
+''' </summary>
+Public Class CalibrationTests
+
+    <Fact>
+    Public Sub A_load_cell_value_gives_the_new_gain_and_zero_is_refused()
+        Dim main = StartMain()
+        Login("m")
+        Press.Stroke()
+        OnUi(Sub() main.btnConfigure.PerformClick())
+        Dim configure = Screen(Of ZenleTro.Configure)()
+        ClickOn(configure.btnCalibrate)
+        ClickOn(configure.btnShowGain)
+        Dim tons = Format(Monitor.Regs(1, 25) * Monitor.Regs(1, 21) / 1024 / 10, "0.0")
+        Assert.True(WaitFor(Function() configure.txtLRtonnage.Text = tons And Val(configure.txtLRGain.Text) > 0, 5), "CH1 shows " & tons)
+        Dim typeLoadCell = Sub(keys As Func(Of ZenleTro.NumPad, Button()))
+                               ClickOn(configure.txtLRLoad_Cell)
+                               For Each key In OnUi(Function() keys(Forms.NumPad))
+                                   OnUi(Sub() key.PerformClick())
+                               Next
+                           End Sub
+
+        typeLoadCell(Function(pad) {pad.btn5, pad.btn0, pad.btn0, pad.btnEnter})
+        Dim gain = OnUi(Function() Val(configure.txtLRGain.Text))
+        Dim newGain = Math.Round(500 * gain / Val(tons), 2).ToString()
+        Assert.Equal(newGain, OnUi(Function() configure.NewGainCh1.Text))
+
+        Assert.Contains("Cannot Be Zero", Answer(Sub() typeLoadCell(Function(pad) {pad.btn0, pad.btnEnter}), "OK"))
+        Assert.Equal(newGain, OnUi(Function() configure.NewGainCh1.Text))
+    End Sub
+
+End Class
