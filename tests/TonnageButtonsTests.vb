@@ -1,0 +1,81 @@
+''' <summary>
+''' The Tonnage screen's buttons as each login level finds them, and what each one's write bit
+''' does on the monitor: Setup Mode (WB1/WB2, setup bit), Reverse Tonnage (the screen reads the
+''' reverse loads), Zero Display (WB20 clears the peaks or, in reverse, the reverse loads), Learn
+''' Mode (WB3/WB4, learn bit; then the learned signature is fetched and saved as
+''' Signature\<job>\L-<time>.sig) and Reset Monitor (WB0 clears the alarm). Five channels: the
+''' five-channel panel pnl4 is shown (issue 14.1).
+''' </summary>
+Public Class TonnageButtonsTests
+
+    <Fact>
+    Public Sub Tonnage_buttons_follow_the_login_level_and_reach_the_monitor()
+        Dim main = StartMain()
+        Dim ton = Screen(Of ZenleTro.Tonnage)()
+        Assert.True(OnUi(Function() ton.pnl4.Visible And Not ton.pnl8.Visible), "five channels: pnl4")
+        ' Setup, Learn, Reset, Zero, Reverse enabled.
+        Dim enabled = Function() OnUi(Function() {ton.btnSetup.Enabled, ton.btnLearn.Enabled, ton.btnReset.Enabled, ton.btnZeroDisplay.Enabled, ton.btnReverse.Enabled})
+        Assert.Equal({False, False, False, True, True}, enabled())
+        Login("o")
+        Assert.Equal({True, False, True, True, True}, enabled())     ' Operator_Reset on
+        Login("s")
+        Assert.Equal({True, True, True, True, True}, enabled())
+
+        Dim mode = Function()
+                       SyncLock Monitor
+                           Return Monitor.Regs(0, 5) >> 8 And 3               ' 1 setup, 2 learn
+                       End SyncLock
+                   End Function
+        ' A toggle button is orange while the monitor reports its mode on.
+        Dim toggled = Function(b As Button, bit As Integer) WaitUntil(Function() mode() = bit And OnUi(Function() b.BackColor = Drawing.Color.Orange) = (bit <> 0), 5)
+        ClickOn(ton.btnSetup)
+        Assert.True(toggled(ton.btnSetup, 1), "setup on")
+        ClickOn(ton.btnSetup)
+        Assert.True(toggled(ton.btnSetup, 0), "setup off")
+
+        Press.Stroke()
+        Dim shows = Function(row As Integer)
+                        Dim tons = Format(Monitor.Regs(1, row) * Monitor.Regs(1, 21) / 1024 / 10, "0.0")
+                        Return WaitFor(Function() ton.lblLR_Tonnage.Text = tons, 5)
+                    End Function
+        Assert.True(shows(25), "peak")
+        ClickOn(ton.btnReverse)
+        Assert.True(shows(32), "reverse load")
+        Assert.Equal(Drawing.Color.Magenta, OnUi(Function() ton.barWindow_LR.BackColor))
+        ClickOn(ton.btnZeroDisplay)
+        Assert.True(WaitUntil(Function() Monitor.Regs(1, 32) = 0, 5), "reverse zeroed")
+        Assert.NotEqual(0, Monitor.Regs(1, 25))
+        ClickOn(ton.btnReverse)
+        Assert.True(shows(25), "peak again")
+        ClickOn(ton.btnZeroDisplay)
+        Assert.True(WaitUntil(Function() Enumerable.Range(0, 5).All(Function(c) Monitor.Regs(c, 25) = 0), 5), "peaks zeroed")
+        Assert.True(WaitFor(Function() ton.lblLR_Tonnage.Text = "0.0", 5))
+
+        ' Learn, in a session whose Signatures screen was never opened (issue 14.2): No leaves the
+        ' monitor alone; Yes, a stroke, Learn again: the full learned file, with no message.
+        Assert.Contains("Learn New Benchmark", Answer(Sub() ton.btnLearn.PerformClick(), "No"))
+        Assert.False(OnUi(Function() ZenleTro.Write_bits(3)))
+        Answer(Sub() ton.btnLearn.PerformClick(), "Yes")
+        Assert.True(toggled(ton.btnLearn, 2), "learn on")
+        Press.Stroke()
+        ClickOn(ton.btnLearn)
+        Assert.True(toggled(ton.btnLearn, 0), "learn off")
+        Dim learned = Function() Directory.GetFiles(Path.Combine(DataDir, "Signature"), "L-*.sig", SearchOption.AllDirectories)
+        Assert.True(WaitUntil(Function() Directory.Exists(Path.Combine(DataDir, "Signature")) AndAlso learned().Length = 1, 10), "learned file")
+        WaitUntil(Function() New FileInfo(learned()(0)).Length = 5648, 2)
+        Assert.Equal(5648, New FileInfo(learned()(0)).Length)
+        Assert.Empty(OnUi(Function() Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()))
+
+        ' An alarm (CH1's high setpoint at 10 %): Reset clears it, for the Operator too.
+        Login("o")
+        SyncLock Monitor
+            Monitor.Regs(1, 22) = 102
+        End SyncLock
+        Press.Stroke()
+        Assert.True(WaitFor(Function() main.lblStatus.Text = "CH1 High Setpoint Alarm", 10))
+        ClickOn(ton.btnReset)
+        Assert.True(WaitFor(Function() main.lblStatus.Text = "No Faults Present", 5))
+        Assert.Equal(0, Monitor.Regs(1, 19) And &H400)
+    End Sub
+
+End Class
