@@ -10,8 +10,7 @@ Public Class AlarmBypassTests
     Public Sub Applied_envelope_bypass_and_stop_mode_reach_row_47_of_the_monitor()
         Dim main = StartMain()
         Login("m")
-        OnUi(Sub() main.btnConfigure.PerformClick())
-        Dim configure = Screen(Of ZenleTro.Configure)()
+        Dim configure = ShowConfigure()
         Dim row47 = Function() As Integer()
                         SyncLock Monitor
                             Return Enumerable.Range(0, 6).Select(Function(ch) Monitor.Regs(ch, 47)).ToArray()

@@ -38,8 +38,7 @@ Public Class AlarmTests
         ' As Master, a click on a box of Configure's user preferences.
         Dim toggle = Sub(check As Func(Of ZenleTro.Configure, CheckBox))
                            Login("m")
-                           OnUi(Sub() main.btnConfigure.PerformClick())
-                           Dim configure = Screen(Of ZenleTro.Configure)()
+                           Dim configure = ShowConfigure()
                            OnUi(Sub() configure.tabCtlSettings.SelectedTab = configure.tabPgUserPref)
                            ClickOn(check(configure))
                        End Sub

@@ -35,8 +35,7 @@ Public Class AutoSignatureTests
 
         ' As Master on Configure's settings: a limit of 0 refused, then Limit Signatures ticked.
         Login("m")
-        OnUi(Sub() main.btnConfigure.PerformClick())
-        Dim configure = Screen(Of ZenleTro.Configure)()
+        Dim configure = ShowConfigure()
         OnUi(Sub()
                  configure.btnSoftware.PerformClick()
                  configure.tabCtlSettings.SelectedTab = configure.tabPgUserPref

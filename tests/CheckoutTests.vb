@@ -16,8 +16,7 @@ Public Class CheckoutTests
                   End Function
         Dim hardwarePage = Function(code As String)
                                Login(code)
-                               OnUi(Sub() main.btnConfigure.PerformClick())
-                               Dim c = Screen(Of ZenleTro.Configure)()
+                               Dim c = ShowConfigure()
                                ClickOn(c.btnAlarm)
                                Return c
                            End Function

@@ -9,8 +9,7 @@ Public Class CommsTests
     Public Sub Baud_rate_and_TCP_IP_changes_reach_the_monitor_and_the_hardware_INI()
         Dim main = StartMain(Link.Tcp)
         Login("m")
-        OnUi(Sub() main.btnConfigure.PerformClick())
-        Dim configure = Screen(Of ZenleTro.Configure)()
+        Dim configure = ShowConfigure()
         Dim reg = Function(col As Integer, row As Integer)
                       SyncLock Monitor
                           Return Monitor.Regs(col, row)

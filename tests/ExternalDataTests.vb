@@ -9,8 +9,7 @@ Public Class ExternalDataTests
     Public Sub Files_in_ExtData_load_jobs_and_set_the_monitor_and_the_program_writes_its_data_there()
         Dim main = StartMain()
         Login("m")
-        OnUi(Sub() main.btnConfigure.PerformClick())
-        Dim configure = Screen(Of ZenleTro.Configure)()
+        Dim configure = ShowConfigure()
         OnUi(Sub()
                  configure.btnSoftware.PerformClick()
                  configure.tabCtlSettings.SelectedTab = configure.tabPgUserPref

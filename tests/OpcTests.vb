@@ -17,8 +17,7 @@ Public Class OpcTests
         Dim job = "Number=017|Name=Press|HighSet_1=400" & String.Concat(Enumerable.Range(0, 5).Select(Function(c) "|HighPer_" & c & "=10|LowPer_" & c & "=10"))
         File.WriteAllText(Path.Combine(DataDir, "Job", "017.Press.dat"), job.Replace("|", vbCrLf))
         Login("m")
-        OnUi(Sub() main.btnConfigure.PerformClick())
-        Dim configure = Screen(Of ZenleTro.Configure)()
+        Dim configure = ShowConfigure()
         OnUi(Sub()
                  configure.btnComms.PerformClick()
                  configure.CommNetTabCtrl.SelectedTab = configure.tabCommPLC

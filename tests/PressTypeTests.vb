@@ -10,8 +10,7 @@ Public Class PressTypeTests
     Public Sub First_Level_then_Standard_reach_the_monitor_and_show_back()
         Dim main = StartMain()
         Login("m")
-        OnUi(Sub() main.btnConfigure.PerformClick())
-        Dim configure = Screen(Of ZenleTro.Configure)()
+        Dim configure = ShowConfigure()
         ClickOn(configure.btnAlarm)
         Dim pressTypeAndCapture = Function()
                                       SyncLock Monitor

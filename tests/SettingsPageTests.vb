@@ -9,8 +9,7 @@ Public Class SettingsPageTests
     Public Sub Options_and_the_press_label_typed_on_the_keyboard_reach_the_software_INI()
         Dim main = StartMain()
         Login("m")
-        OnUi(Sub() main.btnConfigure.PerformClick())
-        Dim configure = Screen(Of ZenleTro.Configure)()
+        Dim configure = ShowConfigure()
         Dim ini = Function() File.ReadAllText(Path.Combine(DataDir, "TalsaRo_Software.ini"))
         OnUi(Sub() configure.tabCtlSettings.SelectedTab = configure.tabPgUserPref)
         ClickOn(configure.chkSetupDataEntry)                ' on in TestData

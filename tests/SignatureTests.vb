@@ -34,8 +34,7 @@ Public Class SignatureTests
         ' As Master, the press's position device set to the resolver whose crank angles the
         ' monitor's curves follow (the saves take their start angle from it).
         Login("m")
-        OnUi(Sub() main.btnConfigure.PerformClick())
-        Dim configure = Screen(Of ZenleTro.Configure)()
+        Dim configure = ShowConfigure()
         OnUi(Sub()
                  configure.btnAlarm.PerformClick()
                  configure.TabControl1.SelectedTab = configure.TabPage5

@@ -114,6 +114,12 @@ Friend Module TestSupport
         Return OnUi(Function() program.MdiChildren.OfType(Of T)().First())
     End Function
 
+    ''' <summary>Main's Configure button, as the user presses it; returns the Configure screen.</summary>
+    Public Function ShowConfigure() As ZenleTro.Configure
+        OnUi(Sub() program.btnConfigure.PerformClick())
+        Return Screen(Of ZenleTro.Configure)()
+    End Function
+
     ''' <summary>Lets the UI thread run (timers, polls) until cond holds on it or the time is up.</summary>
     Public Function WaitFor(cond As Func(Of Boolean), seconds As Double) As Boolean
         Return WaitUntil(Function() OnUi(cond), seconds)
