@@ -15,7 +15,8 @@ Public Class AutoSignatureTests
         Directory.CreateDirectory(sigDir)
         Dim folder = Path.Combine(sigDir, "AutoSave", "000")          ' no job loaded: job 000
         Dim files = Function(ext As String) If(Directory.Exists(folder), Directory.GetFiles(folder, "*." & ext).OrderBy(Function(f) f).ToArray(), {})
-        For i = 1 To 4
+        For strokes = 1 To 4
+            Dim i = strokes
             Press.Stroke()
             Assert.True(WaitUntil(Function() files("sig").Length = i And files("csv").Length = i, 10), i & " strokes saved")
             Threading.Thread.Sleep(1000)                        ' files are named to the second
