@@ -36,11 +36,7 @@ Public Class AutoSignatureTests
 
         ' As Master on Configure's settings: a limit of 0 refused, then Limit Signatures ticked.
         Login("m")
-        Dim configure = ShowConfigure()
-        OnUi(Sub()
-                 configure.btnSoftware.PerformClick()
-                 configure.tabCtlSettings.SelectedTab = configure.tabPgUserPref
-             End Sub)
+        Dim configure = ShowSettings()
         ClickOn(configure.txtSigLimit)
         Assert.Contains("between 1 and 25,000", Answer(Sub()
                                                            ZenleTro.My.MyProject.Forms.NumPad.btn0.PerformClick()

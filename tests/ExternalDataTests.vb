@@ -9,11 +9,7 @@ Public Class ExternalDataTests
     Public Sub Files_in_ExtData_load_jobs_and_set_the_monitor_and_the_program_writes_its_data_there()
         Dim main = StartMain()
         Login("m")
-        Dim configure = ShowConfigure()
-        OnUi(Sub()
-                 configure.btnSoftware.PerformClick()
-                 configure.tabCtlSettings.SelectedTab = configure.tabPgUserPref
-             End Sub)
+        Dim configure = ShowSettings()
         ClickOn(configure.chkExternalJob)
         Dim ext = Function(name As String) Path.Combine(DataDir, "ExtData", name)
         Dim drop = Sub(name As String, ini As String)

@@ -92,11 +92,7 @@ Public Class SignatureTests
                                         Return bmp
                                     End Function)
         Dim toggle = Sub()
-                         OnUi(Sub()
-                                  main.btnConfigure.PerformClick()
-                                  configure.btnSoftware.PerformClick()
-                                  configure.tabCtlSettings.SelectedTab = configure.tabPgUserPref
-                              End Sub)
+                         ShowSettings()
                          ClickOn(configure.chkSetpointMarkers)
                          OnUi(Sub() main.btnSignature.PerformClick())
                      End Sub

@@ -120,6 +120,16 @@ Friend Module TestSupport
         Return Screen(Of ZenleTro.Configure)()
     End Function
 
+    ''' <summary>Configure's Settings button and its User Preferences page; returns the Configure screen.</summary>
+    Public Function ShowSettings() As ZenleTro.Configure
+        Dim configure = ShowConfigure()
+        OnUi(Sub()
+                 configure.btnSoftware.PerformClick()
+                 configure.tabCtlSettings.SelectedTab = configure.tabPgUserPref
+             End Sub)
+        Return configure
+    End Function
+
     ''' <summary>Lets the UI thread run (timers, polls) until cond holds on it or the time is up.</summary>
     Public Function WaitFor(cond As Func(Of Boolean), seconds As Double) As Boolean
         Return WaitUntil(Function() OnUi(cond), seconds)
