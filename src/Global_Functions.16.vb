@@ -30,7 +30,7 @@ Partial Module Global_Functions
 
     Public Sub ExecuteSQLCommand(queryString As String)
 
-        Dim sqlServerConnection As New SqlClient.SqlConnection("Integrated Security=True; Initial Catalog=swline; Data Source=(LocalDB)\v11.0;")
+        Dim sqlServerConnection As New SqlClient.SqlConnection(Main.strSQLDataSourceConn)
         Dim sqlCommand As New SqlClient.SqlCommand(queryString, sqlServerConnection)
 
         Try

@@ -25,7 +25,7 @@ Partial Public Class Main
         splashScreen = New SplashScreen1
 
         'Ensure only one copy of TalsaRo runs at a time
-        mutex = New Mutex(True, "SW7mutex", True)
+        mutex = New MonoMutex(True, "SW7mutex", True)
 
 
         'Initialize variables
@@ -146,6 +146,10 @@ Partial Public Class Main
         strSQLDataSourceConn = "Integrated Security=True; " & _
             "Initial Catalog=swline; " & _
             "Data Source=(LocalDB)\v11.0;"
+        ' An instance's hardware INI may name the line database instead (key "Line Database").
+        Dim sLineDatabase As String = Space(512)
+        GetPrivateProfileString("Hardware", "Line Database", strSQLDataSourceConn, sLineDatabase, Len(sLineDatabase), Data_Dir & "\TalsaRo_Hardware.ini")
+        strSQLDataSourceConn = sLineDatabase.Substring(0, sLineDatabase.IndexOf(vbNullChar))
 
         'Choose tonnage monitor
         ChooseTonnageMonitor()

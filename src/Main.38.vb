@@ -370,7 +370,8 @@ Partial Public Class Main
         ' The login level stored in the database wins, and a mismatch logs the user in or out to
         ' match it.
         If DBValuesArray(1) <> User_Logged_Level Then
-            Login_Logout_With_DB(CStr(DBValuesArray(1)))
+            ' Levels 3, 2 and 1 log in as Master, Setup and Operator with their passwords; 0 logs out.
+            Login_Logout_With_DB(If(DBValuesArray(1) = 0, "0", Password(3 - DBValuesArray(1))))
         End If
 
     End Sub

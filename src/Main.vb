@@ -284,7 +284,7 @@ Partial Public Class Main
     Dim connRdr As SqlClient.SqlConnection = Nothing
     Dim connWrt As SqlClient.SqlConnection = Nothing
     Dim MyRdr As SqlClient.SqlDataReader = Nothing
-    Dim strSQLDataSourceConn As String
+    Public strSQLDataSourceConn As String
 
     Public bLocalLogin As Boolean = False
 
@@ -298,7 +298,7 @@ Partial Public Class Main
     ''' </summary>
     Dim ButtonColorNormal As KnownColor = KnownColor.ButtonFace
 
-    Dim mutex As System.Threading.Mutex
+    Dim mutex As MonoMutex
     ''' <summary>
     ''' A cancelled source cannot be reset; cancelling again needs a new instance.
     ''' </summary>
