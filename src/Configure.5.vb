@@ -331,6 +331,8 @@ Partial Public Class Configure
             s.WriteLine("Gateway IP=" & Hardware_Gateway_IP)
             s.WriteLine("TCP Port=" & Hardware_TCP_Port.ToString)
             s.WriteLine("Address=" & Slim_Address.ToString)
+            ' An instance keeps the line database it was started with (read in Main_Load).
+            If bLinePanel Then s.WriteLine("Line Database=" & Main.strSQLDataSourceConn)
 
             s.Close()
 

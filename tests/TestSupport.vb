@@ -24,8 +24,8 @@ Friend Module TestSupport
     ''' <summary>The folder of ZenleTro.exe beside the tests (My.Application.Info.DirectoryPath under tests/run).</summary>
     Public ReadOnly ProgramDir As String = Path.GetDirectoryName(GetType(ZenleTro.Main).Assembly.Location)
 
-    ''' <summary>The program's data folder (Data_Dir), made anew for each test host.</summary>
-    Public ReadOnly DataDir As String = Path.Combine(ProgramDir, "TestRun")
+    ''' <summary>The program's data folder (Data_Dir), made anew for each test host; an instance's (/a=N) is N.</summary>
+    Public DataDir As String = Path.Combine(ProgramDir, "TestRun")
 
     ''' <summary>The monitor stand-in the program is linked to; Press.Stroke() runs one press stroke.</summary>
     Public Monitor As MonitorMap
@@ -33,12 +33,18 @@ Friend Module TestSupport
 
     ''' <summary>
     ''' Starts the program once for the test host and returns Main; later calls return the same.
-    ''' settings are "Key=Value" lines that replace those of TestData/TalsaRo_Software.ini. A linked
-    ''' start returns once the program has read the monitor's full map.
+    ''' settings are "Key=Value" lines that replace those of TestData/TalsaRo_Software.ini, hardware
+    ''' lines are added to TalsaRo_Hardware.ini, args is the command line: with /a=N the program is
+    ''' instance N of a line (SetUpDataDirectory: data folder N beside the program, monitor address
+    ''' N). A linked start returns once the program has read the monitor's full map.
     ''' </summary>
-    Public Function StartMain(Optional linkTo As Link = Link.Serial, Optional channels As Integer = 5, Optional settings As String() = Nothing) As ZenleTro.Main
+    Public Function StartMain(Optional linkTo As Link = Link.Serial, Optional channels As Integer = 5, Optional settings As String() = Nothing,
+                              Optional args As String() = Nothing, Optional hardware As String() = Nothing) As ZenleTro.Main
         SyncLock GetType(TestSupport)
             If program IsNot Nothing Then Return program
+            args = If(args, {})
+            Dim instance = args.Where(Function(a) a.StartsWith("/a=")).Select(Function(a) CInt(a.Substring(3))).FirstOrDefault()
+            If instance > 0 Then DataDir = Path.Combine(ProgramDir, CStr(instance))
             ' tests/run: My.Application.Info is ZenleTro.exe's only in a test domain of its own.
             Assert.True(Assembly.GetEntryAssembly() Is Nothing And Environment.GetEnvironmentVariable("MONO_IOMAP") = "all", "Run the tests with tests/run")
             If Directory.Exists(DataDir) Then Directory.Delete(DataDir, True)
@@ -52,7 +58,7 @@ Friend Module TestSupport
             File.WriteAllText(Path.Combine(ProgramDir, "TalsaRo_Software.ini"), software)
             File.WriteAllText(Path.Combine(DataDir, "TalsaRo_Software.ini"), software)
 
-            Monitor = New MonitorMap(1, channels)
+            Monitor = New MonitorMap(Math.Max(instance, 1), channels)
             Press = New PressSim(Monitor, 3000, 7)
             Dim standIn As New MonitorLink(Monitor)
             Dim comPort = "COM1", tcpPort = 0
@@ -65,13 +71,14 @@ Friend Module TestSupport
             File.WriteAllText(Path.Combine(DataDir, "TalsaRo_Hardware.ini"),
                 "[Hardware]" & vbCrLf & "Serial Enable=" & (linkTo = Link.Serial) & vbCrLf & "Enet Enable=" & (linkTo = Link.Tcp) & vbCrLf &
                 "Com Port=" & comPort & vbCrLf & "Baud Rate=38400" & vbCrLf & "Remote IP=127.0.0.1" & vbCrLf &
-                "Remote Subnet=255.255.255.0" & vbCrLf & "Gateway IP=0.0.0.0" & vbCrLf & "TCP Port=" & tcpPort & vbCrLf & "Address=1" & vbCrLf)
+                "Remote Subnet=255.255.255.0" & vbCrLf & "Gateway IP=0.0.0.0" & vbCrLf & "TCP Port=" & tcpPort & vbCrLf & "Address=" & Math.Max(instance, 1) & vbCrLf &
+                String.Concat(If(hardware, {}).Select(Function(h) h & vbCrLf)))
 
             Dim shown As New ManualResetEvent(False)
             Dim ui As New Thread(Sub()
                                      program = ZenleTro.My.MyProject.Forms.Main
                                      AddHandler program.Shown, Sub() shown.Set()
-                                     ZenleTro.My.MyProject.Application.Run(New String() {})
+                                     ZenleTro.My.MyProject.Application.Run(args)
                                  End Sub)
             ui.IsBackground = True
             ui.SetApartmentState(ApartmentState.STA)
