@@ -60,6 +60,12 @@ Public Class LineDatabaseTests
         Assert.Equal("0", Row("UserLogLevel"))
         Login("m")
         Assert.Equal("3|0", Row("UserLogLevel, Idle"))
+
+        ' The Comms page rewrites the hardware INI (comm mode None): the line database stays named there.
+        Dim configure = ShowConfigure()
+        ClickOn(configure.btnComms)
+        Answer(Sub() configure.rbCommModeNone.PerformClick(), "OK")
+        Assert.Contains("Line Database=Data Source=127.0.0.1," & standIn & ";", File.ReadAllText(Path.Combine(DataDir, "TalsaRo_Hardware.ini")))
     End Sub
 
     <Fact>

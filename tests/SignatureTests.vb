@@ -31,19 +31,7 @@ Public Class SignatureTests
     <Fact>
     Public Sub Signatures_are_saved_opened_recalled_and_drawn_with_setpoint_markers()
         Dim main = StartMain()
-        ' As Master, the press's position device set to the resolver whose crank angles the
-        ' monitor's curves follow (the saves take their start angle from it).
-        Login("m")
-        Dim configure = ShowConfigure()
-        OnUi(Sub()
-                 configure.btnAlarm.PerformClick()
-                 configure.TabControl1.SelectedTab = configure.TabPage5
-             End Sub)
-        ClickOn(configure.btnResolver)
-        Assert.True(WaitFor(Function() ZenleTro.map_TriggerMode = 2, 5))
-        OnUi(Sub() main.btnSignature.PerformClick())
-        Dim sig = Screen(Of ZenleTro.Signature)()
-        Assert.True(WaitFor(Function() sig.lblFileName.Text.StartsWith("Downloaded"), 10), "the newest signature on opening")
+        Dim sig = ShowSignatures()
         ' A stroke and the download the screen asks for (its time, to the second, in the label);
         ' returns CH1's load at the cursor.
         Dim stroke = Function()
@@ -92,8 +80,7 @@ Public Class SignatureTests
                                         Return bmp
                                     End Function)
         Dim toggle = Sub()
-                         ShowSettings()
-                         ClickOn(configure.chkSetpointMarkers)
+                         ClickOn(ShowSettings().chkSetpointMarkers)
                          OnUi(Sub() main.btnSignature.PerformClick())
                      End Sub
         Dim shown = paint()

@@ -7,19 +7,8 @@ Public Class SingleInstanceTests
 
     <Fact>
     Public Sub A_second_start_hands_its_file_to_the_running_program_and_ends()
-        Dim main = StartMain()
-        ' The monitor's signatures follow the resolver (as in SignatureTests).
-        Login("m")
-        Dim configure = ShowConfigure()
-        OnUi(Sub()
-                 configure.btnAlarm.PerformClick()
-                 configure.TabControl1.SelectedTab = configure.TabPage5
-             End Sub)
-        ClickOn(configure.btnResolver)
-        Assert.True(WaitFor(Function() ZenleTro.map_TriggerMode = 2, 5))
-        OnUi(Sub() main.btnSignature.PerformClick())
-        Dim sig = Screen(Of ZenleTro.Signature)()
-        Assert.True(WaitFor(Function() sig.lblFileName.Text.StartsWith("Downloaded"), 10))
+        StartMain()
+        Dim sig = ShowSignatures()
         ' The signature shown, saved by the program; then a newer stroke's in its place.
         Dim file = Path.Combine(DataDir, "Handed.sig"), load = OnUi(Function() sig.lblLoad_Signal.Text)
         OnUi(Sub() sig.Save_Signature_File(file))

@@ -137,6 +137,26 @@ Friend Module TestSupport
         Return configure
     End Function
 
+    ''' <summary>
+    ''' As Master, the press's position device set to the resolver whose crank angles the monitor's
+    ''' curves follow (the saves take their start angle from it), then Main's Signatures button;
+    ''' returns the Signatures screen once it shows the newest signature.
+    ''' </summary>
+    Public Function ShowSignatures() As ZenleTro.Signature
+        Login("m")
+        Dim configure = ShowConfigure()
+        OnUi(Sub()
+                 configure.btnAlarm.PerformClick()
+                 configure.TabControl1.SelectedTab = configure.TabPage5
+             End Sub)
+        ClickOn(configure.btnResolver)
+        Assert.True(WaitFor(Function() ZenleTro.map_TriggerMode = 2, 5))
+        OnUi(Sub() program.btnSignature.PerformClick())
+        Dim sig = Screen(Of ZenleTro.Signature)()
+        Assert.True(WaitFor(Function() sig.lblFileName.Text.StartsWith("Downloaded"), 10), "the newest signature on opening")
+        Return sig
+    End Function
+
     ''' <summary>Lets the UI thread run (timers, polls) until cond holds on it or the time is up.</summary>
     Public Function WaitFor(cond As Func(Of Boolean), seconds As Double) As Boolean
         Return WaitUntil(Function() OnUi(cond), seconds)
