@@ -18,9 +18,7 @@ Public Class AlarmTests
     End Sub
 
     Private Shared Function MonitorAlarmed() As Boolean
-        SyncLock Monitor
-            Return (Monitor.Regs(0, 5) And &H2000) <> 0
-        End SyncLock
+        Return (Reg(0, 5) And &H2000) <> 0
     End Function
 
     <Fact>

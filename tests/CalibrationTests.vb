@@ -13,14 +13,9 @@ Public Class CalibrationTests
         Dim configure = ShowConfigure()
         ClickOn(configure.btnCalibrate)
         ClickOn(configure.btnShowGain)
-        Dim tons = Format(Monitor.Regs(1, 25) * Monitor.Regs(1, 21) / 1024 / 10, "0.0")
+        Dim tons = TestSupport.Tons(1)
         Assert.True(WaitFor(Function() configure.txtLRtonnage.Text = tons And Val(configure.txtLRGain.Text) > 0, 5), "CH1 shows " & tons)
-        Dim typeLoadCell = Sub(keys As Func(Of ZenleTro.NumPad, Button()))
-                               ClickOn(configure.txtLRLoad_Cell)
-                               For Each key In OnUi(Function() keys(Forms.NumPad))
-                                   OnUi(Sub() key.PerformClick())
-                               Next
-                           End Sub
+        Dim typeLoadCell = Sub(keys As Func(Of ZenleTro.NumPad, Button())) TypeOnNumPad(configure.txtLRLoad_Cell, keys)
 
         typeLoadCell(Function(pad) {pad.btn5, pad.btn0, pad.btn0, pad.btnEnter})
         Dim gain = OnUi(Function() Val(configure.txtLRGain.Text))

@@ -20,11 +20,7 @@ Public Class ChannelCountTests
             setpoints.TBCNTRL_Setpoints.TabPages.IndexOf(setpoints.TabPage3), setpoints.TBCNTRL_Setpoints.TabPages.IndexOf(setpoints.TabPage4),
             statistics.TBCNTRL_Statistics.TabPages.IndexOf(statistics.TabPage2), configure.TBCNTRL_Bypass.TabPages.IndexOf(configure.TabPage2),
             job.TabControl2.TabPages.IndexOf(job.TabPage4), job.TabControl2.TabPages.IndexOf(job.TabPage8)})
-        Dim channels = Function()
-                           SyncLock Monitor
-                               Return Monitor.Regs(0, 7) >> 8
-                           End SyncLock
-                       End Function
+        Dim channels = Function() Reg(0, 7) >> 8
         Assert.Equal({2, 3, 1, 1, 2, 3}, pages())
 
         OnUi(Sub()

@@ -9,11 +9,6 @@ Public Class CheckoutTests
     <Fact>
     Public Sub Checkout_track_tests_and_exit()
         Dim main = StartMain()
-        Dim reg = Function(col As Integer, row As Integer)
-                      SyncLock Monitor
-                          Return Monitor.Regs(col, row)
-                      End SyncLock
-                  End Function
         Dim hardwarePage = Function(code As String)
                                Login(code)
                                Dim c = ShowConfigure()
@@ -30,16 +25,16 @@ Public Class CheckoutTests
         ClickOn(checkout.btnTrackMode)
         Assert.True(WaitFor(Function() checkout.btnTrackMode.Text = "Track Mode Enabled", 5), "track mode from the monitor")
         ClickOn(checkout.btnOutputsTest)
-        Assert.True(WaitUntil(Function() reg(9, 5) >> 8 = 11, 5), "outputs test")
+        Assert.True(WaitUntil(Function() Reg(9, 5) >> 8 = 11, 5), "outputs test")
         ClickOn(checkout.btnOUT2)
-        Assert.True(WaitUntil(Function() reg(2, 4) >> 8 = 2, 5), "OUT2 on")
+        Assert.True(WaitUntil(Function() Reg(2, 4) >> 8 = 2, 5), "OUT2 on")
 
         Dim settings = Path.Combine(DataDir, "TalsaRo_Job_Settings.ini")
         File.WriteAllText(settings, File.ReadAllText(settings).Replace("Save=Always", "Save=Never"))
         Dim leaving = main.BeginInvoke(Sub() ClickOn(checkout.btnExit))
         Assert.True(leaving.AsyncWaitHandle.WaitOne(5000), "Exit Checkout brings no message")
         main.EndInvoke(leaving)
-        Assert.True(WaitUntil(Function() reg(9, 5) >> 8 = 0 And (reg(2, 7) And 2) = 0, 5), "function 0, track off")
+        Assert.True(WaitUntil(Function() Reg(9, 5) >> 8 = 0 And (Reg(2, 7) And 2) = 0, 5), "function 0, track off")
         Assert.Equal("Configure 5", OnUi(Function() main.ActiveMdiChild.GetType().Name & " " & ZenleTro.Page_ID))
         Assert.Equal("Never", OnUi(Function() ZenleTro.Job_Settings(1)))
     End Sub

@@ -10,42 +10,30 @@ Public Class CommsTests
         Dim main = StartMain(Link.Tcp)
         Login("m")
         Dim configure = ShowConfigure()
-        Dim reg = Function(col As Integer, row As Integer)
-                      SyncLock Monitor
-                          Return Monitor.Regs(col, row)
-                      End SyncLock
-                  End Function
         ClickOn(configure.btnComms)
         OnUi(Sub() configure.CommNetTabCtrl.SelectedTab = configure.tabCommSerial)
         ClickOn(configure.Radio57600)
-        Assert.True(WaitUntil(Function() (reg(5, 4) And &HFF) = 1, 5), "the baud code reaches the monitor")
+        Assert.True(WaitUntil(Function() (Reg(5, 4) And &HFF) = 1, 5), "the baud code reaches the monitor")
         ' The monitor's baud code changed behind the program: the page poll shows it, unless the
         ' baud write comes again and puts 1 back.
         SyncLock Monitor
             Monitor.Regs(5, 4) = (Monitor.Regs(5, 4) And &HFF00) Or 2
         End SyncLock
         Assert.True(WaitFor(Function() configure.Radio115.Checked, 5), "the page poll goes on")
-        Assert.Equal(2, reg(5, 4) And &HFF)
+        Assert.Equal(2, Reg(5, 4) And &HFF)
         OnUi(Sub() main.btnTonnage.PerformClick())
-        Press.Stroke()
-        Dim tons = Format(reg(1, 25) * reg(1, 21) / 1024 / 10, "0.0")
-        Assert.True(WaitFor(Function() Screen(Of ZenleTro.Tonnage)().lblLR_Tonnage.Text = tons, 10), "CH1 shows " & tons)
+        StrokeReachesTonnage()
 
         OnUi(Sub() main.btnConfigure.PerformClick())
         ClickOn(configure.btnComms)
         OnUi(Sub() configure.CommNetTabCtrl.SelectedTab = configure.tabCommTCP)
-        Dim typeOctet = Sub(keys As Func(Of ZenleTro.NumPad, Button()))
-                            ClickOn(configure.txtSlimIP_Oct4)
-                            For Each key In OnUi(Function() keys(Forms.NumPad))
-                                OnUi(Sub() key.PerformClick())
-                            Next
-                        End Sub
+        Dim typeOctet = Sub(keys As Func(Of ZenleTro.NumPad, Button())) TypeOnNumPad(configure.txtSlimIP_Oct4, keys)
         Assert.Contains("Must be 0 - 255", Answer(Sub() typeOctet(Function(pad) {pad.btn3, pad.btn0, pad.btn0, pad.btnEnter}), "OK"))
         Assert.Equal("1", OnUi(Function() configure.txtSlimIP_Oct4.Text))
         typeOctet(Function(pad) {pad.btn7, pad.btnEnter})
         Assert.Contains("TCP/IP Configuration has changed", Answer(Sub() configure.btnTCPupdate.PerformClick(), "OK"))
         Assert.Contains("Remote IP=127.0.0.7", File.ReadAllText(Path.Combine(DataDir, "TalsaRo_Hardware.ini")))
-        Assert.Equal(7, reg(6, 5) And &HFF)
+        Assert.Equal(7, Reg(6, 5) And &HFF)
         Assert.True(WaitUntil(Function() main.IsDisposed, 5), "the program closes")
     End Sub
 

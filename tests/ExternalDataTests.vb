@@ -16,11 +16,7 @@ Public Class ExternalDataTests
                        File.WriteAllText(ext(name), ini.Replace("|", vbCrLf))
                        Assert.True(WaitUntil(Function() Not File.Exists(ext(name)), 10), name & " was not taken")
                    End Sub
-        Dim monitorHas = Function(col As Integer, row As Integer, mask As Integer, value As Integer) WaitUntil(Function()
-                                                                                                                  SyncLock Monitor
-                                                                                                                      Return (Monitor.Regs(col, row) And mask) = value
-                                                                                                                  End SyncLock
-                                                                                                              End Function, 10)
+        Dim monitorHas = Function(col As Integer, row As Integer, mask As Integer, value As Integer) WaitUntil(Function() (Reg(col, row) And mask) = value, 10)
         Dim lookup = Function() File.ReadAllText(Path.Combine(DataDir, "TalsaRo_Job.ini"))
 
         ' Ext_Job.ini with an empty Job folder creates job 005 from the monitor's values and loads it.

@@ -22,11 +22,7 @@ Public Class HandlerTests
         Assert.Contains("No job loaded", Answer(Sub() sp.btnApply.PerformClick(), "OK"))
 
         ' Row 16: high % in the high byte.
-        Assert.True(WaitUntil(Function()
-                                  SyncLock Monitor
-                                      Return Monitor.Regs(0, 16) >> 8 = 20
-                                  End SyncLock
-                              End Function, 5))
+        Assert.True(WaitUntil(Function() Reg(0, 16) >> 8 = 20, 5))
     End Sub
 
     <Fact>

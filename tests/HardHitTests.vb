@@ -17,7 +17,7 @@ Public Class HardHitTests
             Monitor.Regs(1, 22) = 102                       ' CH1 high setpoint at 10 % of capacity
         End SyncLock
         Press.Stroke()
-        Dim tons = Format(Monitor.Regs(1, 25) * Monitor.Regs(1, 21) / 1024 / 10, "0.0")
+        Dim tons = TestSupport.Tons(1)
 
         Using conn As New MySqlConnection("Database=alnolor;Data Source=127.0.0.1;User Id=talsaro;Password=talsaro"),
               cmd As New MySqlCommand("SELECT Corner_1_Alarm, Corner_1_Tonnage, Corner_2_Alarm, Corners, Signature_Name FROM hardhit WHERE Press_Name = @press", conn)

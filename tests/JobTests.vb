@@ -59,11 +59,7 @@ Public Class JobTests
         tab(Function() jobs.TabPage1)
         OnUi(Sub() jobs.lstJob.SelectedItem = "005.Widget.dat")
         apply()
-        Assert.True(WaitUntil(Function()
-                                  SyncLock Monitor
-                                      Return Monitor.Regs(1, 22) = 819
-                                  End SyncLock
-                              End Function, 10), "CH1's high setpoint reaches the monitor")
+        Assert.True(WaitUntil(Function() Reg(1, 22) = 819, 10), "CH1's high setpoint reaches the monitor")
         Assert.Contains("Lookup=005.Widget", File.ReadAllLines(Path.Combine(DataDir, "TalsaRo_Job.ini")))
         tab(Function() jobs.TabPage3)
         OnUi(Sub() jobs.lstJobEdit.SelectedItem = "005.Widget.dat")

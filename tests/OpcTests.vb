@@ -32,11 +32,7 @@ Public Class OpcTests
         File.WriteAllText(Path.Combine(tags, "NoSuch.Server.txt"), "Device1.Job_Number=17" & vbCrLf)
         Assert.True(WaitFor(Function() configure.lblOPCStatus.Text = "Valid Connection" And configure.lblOPC_JobValue.Text = "17", 5))
         Assert.Contains("Lookup=017.Press", File.ReadAllLines(Path.Combine(DataDir, "TalsaRo_Job.ini")))
-        Assert.True(WaitUntil(Function()
-                                  SyncLock Monitor
-                                      Return Monitor.Regs(1, 22) = 819
-                                  End SyncLock
-                              End Function, 10), "the job's CH1 high setpoint, 400 of 500 tons, reaches the monitor")
+        Assert.True(WaitUntil(Function() Reg(1, 22) = 819, 10), "the job's CH1 high setpoint, 400 of 500 tons, reaches the monitor")
     End Sub
 
 End Class

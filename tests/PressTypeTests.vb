@@ -12,11 +12,7 @@ Public Class PressTypeTests
         Login("m")
         Dim configure = ShowConfigure()
         ClickOn(configure.btnAlarm)
-        Dim pressTypeAndCapture = Function()
-                                      SyncLock Monitor
-                                          Return {Monitor.Regs(1, 7) >> 8, Monitor.Regs(2, 7) >> 8}
-                                      End SyncLock
-                                  End Function
+        Dim pressTypeAndCapture = Function() {Reg(1, 7) >> 8, Reg(2, 7) >> 8}
         For Each choice In {New With {.Button = configure.btnFirstLevel, .Mode = 17, .FirstLevel = True},
                             New With {.Button = configure.btnStandard, .Mode = 0, .FirstLevel = False}}
             Assert.Contains("No job loaded", Answer(Sub() ClickOn(choice.Button), "OK"))

@@ -9,11 +9,8 @@ Public Class SerialLinkTests
         StartMain(Link.Serial)
         Assert.Contains("Serial port open: /dev/pts/", File.ReadAllText(Path.Combine(DataDir, "TalsaRo_Log.txt")))
 
-        For i = 1 To 2
-            Press.Stroke()
-            Dim tons = Format(Monitor.Regs(1, 25) * Monitor.Regs(1, 21) / 1024 / 10, "0.0")
-            Assert.True(WaitFor(Function() Screen(Of ZenleTro.Tonnage)().lblLR_Tonnage.Text = tons, 10), "CH1 shows " & tons)
-        Next
+        StrokeReachesTonnage()
+        StrokeReachesTonnage()
     End Sub
 
 End Class

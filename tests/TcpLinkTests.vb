@@ -11,11 +11,8 @@ Public Class TcpLinkTests
         Assert.Equal(4, OnUi(Function() ZenleTro.iNum_Channels))              ' from the monitor's map
         Assert.Equal(Monitor.Regs(5, 5), OnUi(Function() ZenleTro.Hardware_TCP_Port))
 
-        For i = 1 To 2
-            Press.Stroke()
-            Dim tons = Format(Monitor.Regs(1, 25) * Monitor.Regs(1, 21) / 1024 / 10, "0.0")
-            Assert.True(WaitFor(Function() Screen(Of ZenleTro.Tonnage)().lblLR_Tonnage.Text = tons, 10), "CH1 shows " & tons)
-        Next
+        StrokeReachesTonnage()
+        StrokeReachesTonnage()
     End Sub
 
 End Class

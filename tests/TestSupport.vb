@@ -31,6 +31,33 @@ Friend Module TestSupport
     Public Monitor As MonitorMap
     Public Press As PressSim
 
+    ''' <summary>A register of the monitor stand-in, read under its lock (its link thread writes them).</summary>
+    Public Function Reg(col As Integer, row As Integer) As Integer
+        SyncLock Monitor
+            Return Monitor.Regs(col, row)
+        End SyncLock
+    End Function
+
+    ''' <summary>A channel's tons as the program shows them: a register row's counts (the peak: 25) times its capacity / 1024, one decimal.</summary>
+    Public Function Tons(channel As Integer, Optional row As Integer = 25) As String
+        Return Format(Reg(channel, row) * Reg(channel, 21) / 1024 / 10, "0.0")
+    End Function
+
+    ''' <summary>One press stroke; waits until the Tonnage screen shows its CH1 peak.</summary>
+    Public Sub StrokeReachesTonnage()
+        Press.Stroke()
+        Dim ch1 = Tons(1)
+        Assert.True(WaitFor(Function() Screen(Of ZenleTro.Tonnage)().lblLR_Tonnage.Text = ch1, 10), "CH1 shows " & ch1)
+    End Sub
+
+    ''' <summary>Clicks a box that opens NumPad and presses the keys given on it.</summary>
+    Public Sub TypeOnNumPad(box As Control, keys As Func(Of ZenleTro.NumPad, Button()))
+        ClickOn(box)
+        For Each key In OnUi(Function() keys(Forms.NumPad))
+            OnUi(Sub() key.PerformClick())
+        Next
+    End Sub
+
     ''' <summary>
     ''' Starts the program once for the test host and returns Main; later calls return the same.
     ''' settings are "Key=Value" lines that replace those of TestData/TalsaRo_Software.ini, hardware

@@ -21,11 +21,7 @@ Public Class TonnageButtonsTests
         Login("s")
         Assert.Equal({True, True, True, True, True}, enabled())
 
-        Dim mode = Function()
-                       SyncLock Monitor
-                           Return Monitor.Regs(0, 5) >> 8 And 3               ' 1 setup, 2 learn
-                       End SyncLock
-                   End Function
+        Dim mode = Function() Reg(0, 5) >> 8 And 3               ' 1 setup, 2 learn
         ' A toggle button is orange while the monitor reports its mode on.
         Dim toggled = Function(b As Button, bit As Integer) WaitUntil(Function() mode() = bit And OnUi(Function() b.BackColor = Drawing.Color.Orange) = (bit <> 0), 5)
         ClickOn(ton.btnSetup)
@@ -35,8 +31,8 @@ Public Class TonnageButtonsTests
 
         Press.Stroke()
         Dim shows = Function(row As Integer)
-                        Dim tons = Format(Monitor.Regs(1, row) * Monitor.Regs(1, 21) / 1024 / 10, "0.0")
-                        Return WaitFor(Function() ton.lblLR_Tonnage.Text = tons, 5)
+                        Dim ch1 = Tons(1, row)
+                        Return WaitFor(Function() ton.lblLR_Tonnage.Text = ch1, 5)
                     End Function
         Assert.True(shows(25), "peak")
         ClickOn(ton.btnReverse)

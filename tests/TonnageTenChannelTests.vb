@@ -14,7 +14,7 @@ Public Class TonnageTenChannelTests
                                       ton.lblCH5_Tonnage, ton.lblCH6_Tonnage, ton.lblCH7_Tonnage, ton.lblCH8_Tonnage, ton.lblCH9_Tonnage})
         For i = 1 To 2
             Press.Stroke()
-            Dim tons = Enumerable.Range(0, 10).Select(Function(c) Format(Monitor.Regs(c, 25) * Monitor.Regs(c, 21) / 1024 / 10, "0.0")).ToArray()
+            Dim tons = Enumerable.Range(0, 10).Select(Function(c) TestSupport.Tons(c)).ToArray()
             Assert.True(WaitFor(Function() labels.Select(Function(l) l.Text).SequenceEqual(tons), 10), String.Join(" ", tons))
         Next
     End Sub
