@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The Statistics screen's Clear buttons: each clears its row of the monitor's statistics for
-''' CH0-4 (protocol.md §1.8, Write_bits 13-19). They are open from the Setup level up.
+''' CH0-4 (Write_bits 13-19). They are open from the Setup level up.
 ''' </summary>
 Public Class StatisticsTests
 

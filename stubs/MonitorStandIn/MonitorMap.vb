@@ -1,5 +1,5 @@
 ''' <summary>
-''' The tonnage monitor's memory and its rev2 binary link (shared notes, protocol.md §1.6, §1.7):
+''' The tonnage monitor's memory and its rev2 binary link:
 ''' the register map of 17 columns of 16-bit words that the program reads and writes, and the
 ''' curve memory of 5 curves x 250 words per bank. Handle takes one request frame and gives the
 ''' reply frame; RecordStroke takes the load curves of one press stroke and updates peaks,
@@ -269,7 +269,7 @@ Public Class MonitorMap
         End SyncLock
     End Sub
 
-    ' Curve bank by address high byte (protocol.md §1.8): live strokes &H06 + 3n / &H87 + 3n,
+    ' Curve bank by address high byte: live strokes &H06 + 3n / &H87 + 3n,
     ' alarm stroke &H51 / &HD2, position &H63 / &HE4, CCM &H66 / &HE7, high and low envelope
     ' &H69, &H6C / &HEA, &HED, benchmark &H6F / &HF0; the second of each pair holds channels 5-9.
     Private Function CurveBank(bank As Integer) As Integer()
