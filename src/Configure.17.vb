@@ -21,18 +21,18 @@ Partial Class Configure
         Global_Functions.Write_Monitor_Window("Comm Mode disabled.")
         Global_Functions.Write_Log("Comm Mode disabled.")
 
-        'warn user to restart program or reapply hardware settings
-        Dim themsg As String = "It Is Recommended That You Restart TalsaRo Now"
-        ' MessageBox.Show is modal. The timer and links below keep running until the operator
-        ' dismisses this box.
-        MessageBox.Show(themsg, "Communication Mode Changed", MessageBoxButtons.OK, MessageBoxIcon.Information)
-
         ' The timer is disabled before the links are stopped, so no tick of it runs after
         ' teardown.
         Main.tmrNetWatch.Enabled = False
         Global_Variables.ComStartStop = False
         Main.StopNetComms()
         If Main.Serial.IsOpen Then Main.Serial.Close()
+
+        'warn user to restart program or reapply hardware settings
+        Dim themsg As String = "It Is Recommended That You Restart TalsaRo Now"
+        ' MessageBox.Show is modal. It comes once the timer and links are stopped, so no poll runs
+        ' while it is up.
+        MessageBox.Show(themsg, "Communication Mode Changed", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         ' Every communications settings group is disabled so nothing can be edited while comms are
         ' off.

@@ -1,12 +1,13 @@
 ''' <summary>
 ''' Configure's Comms / Network page as Master over TCP: an octet over 255 typed on NumPad is
 ''' refused; a new baud rate is sent to the monitor once and the polls go on (issue 15.2); the
+''' comm mode None while an alarm stands closes the link and Ethernet reconnects (issue 24); the
 ''' TCP/IP update writes the hardware INI and the monitor's registers, then the program closes.
 ''' </summary>
 Public Class CommsTests
 
     <Fact>
-    Public Sub Baud_rate_and_TCP_IP_changes_reach_the_monitor_and_the_hardware_INI()
+    Public Sub Baud_rate_comm_mode_and_TCP_IP_changes_reach_the_monitor_and_the_hardware_INI()
         Dim main = StartMain(Link.Tcp)
         Login("m")
         Dim configure = ShowConfigure()
@@ -21,6 +22,21 @@ Public Class CommsTests
         End SyncLock
         Assert.True(WaitFor(Function() configure.Radio115.Checked, 5), "the page poll goes on")
         Assert.Equal(2, Reg(5, 4) And &HFF)
+        OnUi(Sub() main.btnTonnage.PerformClick())
+        StrokeReachesTonnage()
+
+        ' Comm mode None while an alarm stands (CH1's high setpoint at 10 %): the box comes once the
+        ' link is closed, and the program goes on answering; Ethernet again reconnects.
+        SyncLock Monitor
+            Monitor.Regs(1, 22) = 102
+        End SyncLock
+        Press.Stroke()
+        Assert.True(WaitFor(Function() main.lblStatus.Text = "CH1 High Setpoint Alarm", 10), "the alarm stands")
+        OnUi(Sub() main.btnConfigure.PerformClick())
+        ClickOn(configure.btnComms)
+        Assert.Contains("Communication Mode Changed", Answer(Sub() configure.rbCommModeNone.PerformClick(), "OK", 3))
+        Assert.False(OnUi(Function() main.bTCPconnected), "the link is closed")
+        Assert.Contains("Communication Mode Changed", Answer(Sub() configure.rbCommModeEnet.PerformClick(), "OK"))
         OnUi(Sub() main.btnTonnage.PerformClick())
         StrokeReachesTonnage()
 

@@ -214,15 +214,18 @@ Friend Module TestSupport
 
     ''' <summary>
     ''' Runs action on the UI thread, answers the message box it shows with the button of that
-    ''' caption (OK, Yes, No) and returns the box's title and text.
+    ''' caption (OK, Yes, No) and returns the box's title and text. With readSeconds the box stays
+    ''' up that long first, as the user reads it, and the program must go on answering.
     ''' </summary>
-    Public Function Answer(action As Action, button As String) As String
+    Public Function Answer(action As Action, button As String, Optional readSeconds As Double = 0) As String
         Dim running = StartMain().BeginInvoke(action)
         Dim box As Form = Nothing
         Assert.True(WaitUntil(Function()
                                   box = OnUi(Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm"))
                                   Return box IsNot Nothing
                               End Function, 10), "No message box came up")
+        Thread.Sleep(CInt(readSeconds * 1000))
+        Assert.True(StartMain().BeginInvoke(New Func(Of Boolean)(Function() True)).AsyncWaitHandle.WaitOne(5000), "The program no longer answers")
         Dim text = OnUi(Function() box.Text & ": " & box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box).ToString())
         Dim choice = OnUi(Function() box.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = button))
         Assert.True(choice IsNot Nothing, "No " & button & " button on " & text)
