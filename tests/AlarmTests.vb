@@ -6,17 +6,6 @@
 ''' </summary>
 Public Class AlarmTests
 
-    Const Named = "CH1 High Setpoint Alarm"
-
-    ' The monitor's CH1 high setpoint at 10 % of capacity, then a stroke.
-    Private Shared Sub RaiseAlarm()
-        SyncLock Monitor
-            Monitor.Regs(1, 22) = 102
-        End SyncLock
-        Press.Stroke()
-        Assert.True(WaitFor(Function() StartMain().lblStatus.Text = Named, 10), "the status bar names the alarm")
-    End Sub
-
     Private Shared Function MonitorAlarmed() As Boolean
         Return (Reg(0, 5) And &H2000) <> 0
     End Function

@@ -25,13 +25,9 @@ Public Class CommsTests
         OnUi(Sub() main.btnTonnage.PerformClick())
         StrokeReachesTonnage()
 
-        ' Comm mode None while an alarm stands (CH1's high setpoint at 10 %): the box comes once the
-        ' link is closed, and the program goes on answering; Ethernet again reconnects.
-        SyncLock Monitor
-            Monitor.Regs(1, 22) = 102
-        End SyncLock
-        Press.Stroke()
-        Assert.True(WaitFor(Function() main.lblStatus.Text = "CH1 High Setpoint Alarm", 10), "the alarm stands")
+        ' Comm mode None while an alarm stands: the box comes once the link is closed, and the
+        ' program goes on answering; Ethernet again reconnects.
+        RaiseAlarm()
         OnUi(Sub() main.btnConfigure.PerformClick())
         ClickOn(configure.btnComms)
         Assert.Contains("Communication Mode Changed", Answer(Sub() configure.rbCommModeNone.PerformClick(), "OK", 3))

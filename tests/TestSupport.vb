@@ -50,6 +50,15 @@ Friend Module TestSupport
         Assert.True(WaitFor(Function() Screen(Of ZenleTro.Tonnage)().lblLR_Tonnage.Text = ch1, 10), "CH1 shows " & ch1)
     End Sub
 
+    ''' <summary>The monitor's CH1 high setpoint at 10 % of capacity, then a stroke; waits until the status bar names the alarm.</summary>
+    Public Sub RaiseAlarm()
+        SyncLock Monitor
+            Monitor.Regs(1, 22) = 102
+        End SyncLock
+        Press.Stroke()
+        Assert.True(WaitFor(Function() program.lblStatus.Text = "CH1 High Setpoint Alarm", 10), "the status bar names the alarm")
+    End Sub
+
     ''' <summary>Clicks a box that opens NumPad and presses the keys given on it.</summary>
     Public Sub TypeOnNumPad(box As Control, keys As Func(Of ZenleTro.NumPad, Button()))
         ClickOn(box)

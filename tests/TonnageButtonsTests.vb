@@ -62,13 +62,9 @@ Public Class TonnageButtonsTests
         Assert.Equal(5648, New FileInfo(learned()(0)).Length)
         Assert.Empty(OnUi(Function() Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()))
 
-        ' An alarm (CH1's high setpoint at 10 %): Reset clears it, for the Operator too.
+        ' An alarm: Reset clears it, for the Operator too.
         Login("o")
-        SyncLock Monitor
-            Monitor.Regs(1, 22) = 102
-        End SyncLock
-        Press.Stroke()
-        Assert.True(WaitFor(Function() main.lblStatus.Text = "CH1 High Setpoint Alarm", 10))
+        RaiseAlarm()
         ClickOn(ton.btnReset)
         Assert.True(WaitFor(Function() main.lblStatus.Text = "No Faults Present", 5))
         Assert.Equal(0, Monitor.Regs(1, 19) And &H400)

@@ -4,8 +4,8 @@ Imports System.Threading
 
 ''' <summary>
 ''' The monitor's end of the link: a TCP server on 127.0.0.1 (the program is the TCP client) or a
-''' serial port. A request frame is every byte that arrives before an idle gap;
-''' its reply goes back in one write.
+''' serial port. A request frame is every byte that arrives before an idle gap; its reply goes back
+''' in one write.
 ''' </summary>
 Public Class MonitorLink
 
