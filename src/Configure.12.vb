@@ -26,7 +26,7 @@ Partial Public Class Configure
             End If
 
             'See if they have entered a valid zero
-            If Val(txtTurnsRatio.Text) = 0 Or txtTurnsRatio.Text = vbNullString Then
+            If Math.Round(Val(txtTurnsRatio.Text), 2) = 0 Or txtTurnsRatio.Text = vbNullString Then
                 MessageBox.Show("Turns Ratio Cannot Be Zero or Nothing", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
@@ -256,6 +256,9 @@ Partial Public Class Configure
     End Sub
 
     Private Sub txtCap4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCap4.KeyPress
+        'Bypass polling while this is going on
+        bBypass_Poll = True
+
         'Trap any unwanted key strokes
         e.Handled = TrapKey(Asc(e.KeyChar))
         txtCap4.BackColor = Color.Yellow
