@@ -344,7 +344,9 @@ Partial Public Class Configure
     ''' The entry must be at most 255, which fits one byte.
     ''' </summary>
     Private Sub Apply_STI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Apply_STI.Click
-        If CDbl(Me.STItxt.Text) > 255 Then
+        If Not IsNumeric(Me.STItxt.Text) Then
+            MessageBox.Show("STI Value must be a number.", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf CDbl(Me.STItxt.Text) > 255 Then
             MessageBox.Show("STI Value can not be greater than 255.", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             ' Splits the byte into nibbles. The high nibble goes to the low bits, the low nibble
