@@ -494,9 +494,9 @@ Partial Class Configure
                     Global_Functions.Write_Log("PLC Communication Disabled")
                 End If
 
-                ' Restores the normal login button only in partial mode, mirroring the lock set
-                ' when enabling.
-                If Not Global_Variables.bPLC_Full_Comms Then
+                ' Restores the normal login button in partial mode, or whenever the lock set when
+                ' enabling is still shown.
+                If Not Global_Variables.bPLC_Full_Comms OrElse Main.btnLogin.Text = "Logged In As" & vbNewLine & "Master (PLC)" Then
                     Main.btnLogin.Enabled = True
                     Main.btnLogin.Text = Global_Variables.Main_btn_Logout
                 End If
