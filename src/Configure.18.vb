@@ -241,9 +241,10 @@ Partial Public Class Configure
                 Main.bTCPconnected = False
                 Main.bRestartNetwork = True ' Let Net_Monitor thread run to get IP address.
                 Main.bNetworkConnected = False
-            Else
-                lblTCP_Status.Text = "Connection failed."
             End If
+            ' Shown both when the connect could not start and when it did not complete in its
+            ' wait; a completed connect replaces it with "Connected." below.
+            lblTCP_Status.Text = "Connection failed."
         Else
             lblTCP_Status.Text = "No Network Interface."
         End If
@@ -306,7 +307,7 @@ Partial Public Class Configure
         sIP_Test = txtSlimIP_Oct1.Text & "." & txtSlimIP_Oct2.Text & "." & txtSlimIP_Oct3.Text & "." & txtSlimIP_Oct4.Text
         ' A rejected address restores the boxes from the saved octets. Hardware_Remote_IP then
         ' keeps the value read from txtRemoteIPAddr.
-        If sIP_Test = "0.0.0.0" Or sIP_Test = "127.0.0.1" Then
+        If sIP_Test = "0.0.0.0" Or sIP_Test = "127.0.0.1" Or Not OctetsValid(sIP_Test) Then
             MsgBox(sIP_Test & " is not a valid address.", , "Input Error")
             txtSlimIP_Oct1.Text = Hardware_Rem_IP_Oct(0)
             txtSlimIP_Oct2.Text = Hardware_Rem_IP_Oct(1)
@@ -325,7 +326,7 @@ Partial Public Class Configure
         sIP_Test = txtSubMsk_Oct1.Text & "." & txtSubMsk_Oct2.Text & "." & txtSubMsk_Oct3.Text & "." & txtSubMsk_Oct4.Text
         ' Same rejection rule as the device address. A rejected mask keeps the value from
         ' txtRemoteSubnet.
-        If sIP_Test = "0.0.0.0" Or sIP_Test = "127.0.0.1" Then
+        If sIP_Test = "0.0.0.0" Or sIP_Test = "127.0.0.1" Or Not OctetsValid(sIP_Test) Then
             MsgBox(sIP_Test & " is not a valid subnet mask.", , "Input Error")
             txtSubMsk_Oct1.Text = Hardware_Rem_SM_Oct(0)
             txtSubMsk_Oct2.Text = Hardware_Rem_SM_Oct(1)
@@ -355,11 +356,22 @@ Partial Public Class Configure
         End If
 
         sIP_Test = txtGateway_Oct1.Text & "." & txtGateway_Oct2.Text & "." & txtGateway_Oct3.Text & "." & txtGateway_Oct4.Text
+        ' A rejected gateway keeps the value from txtGatewayAddr.
+        If Not OctetsValid(sIP_Test) Then
+            MsgBox(sIP_Test & " is not a valid gateway address.", , "Input Error")
+            sIP_Test = Hardware_Gateway_IP
+        End If
         Hardware_Gateway_IP = sIP_Test
         Hardware_Rem_GW_Oct = Hardware_Gateway_IP.Split(".")
 
         'Save Remote TCP port to parameter variable
-        Hardware_TCP_Port = CInt(txtTCPport.Text)
+        Dim iPort As Integer
+        If Integer.TryParse(txtTCPport.Text, iPort) Then
+            Hardware_TCP_Port = iPort
+        Else
+            MsgBox(txtTCPport.Text & " is not a valid port.", , "Input Error")
+            txtTCPport.Text = Hardware_TCP_Port.ToString
+        End If
 
         'Assign Remote IP octets to map for writing to PLC
         sName_arr = Hardware_Remote_IP
@@ -422,6 +434,16 @@ Partial Public Class Configure
         Write_Log("Remote IP address changed to " & Hardware_Remote_IP & " @TCP Port " & txtTCPport.Text)
         bIPAddr_Changed = True
     End Sub
+
+    Private Function OctetsValid(ByVal sAddr As String) As Boolean
+        Dim parts() As String = sAddr.Split("."c)
+        If parts.Length <> 4 Then Return False
+        For Each p As String In parts
+            Dim n As Integer
+            If Not Integer.TryParse(p, n) OrElse n < 0 OrElse n > 255 Then Return False
+        Next
+        Return True
+    End Function
 
     Private Sub btnFindAddrTCP_Click(sender As System.Object, e As System.EventArgs) Handles btnFindAddrTCP.Click
         ' Counters are cleared before bit 38 is raised, so the search starts from zero.
