@@ -11,9 +11,9 @@ Partial Public Class Configure
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Any runtime error jumps to Update_PLC_err and leaves silently, with no message. This
-    ''' includes CInt failing on non-numeric octet text, after some values may already have been
-    ''' changed.
+    ''' Any runtime error jumps to Update_PLC_err and leaves silently, with no message. Octet text
+    ''' that is not a whole number from 0 to 255 is reported like an invalid address, and the boxes
+    ''' are reset before the stored address is changed.
     ''' </summary>
     Private Sub btnPLCupdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPLCupdate.Click
         '
@@ -32,7 +32,7 @@ Validate_addr:
         Dim Address As String = txtPLCIP_Oct1.Text & "." & txtPLCIP_Oct2.Text & "." & CStr(txtPLCIP_Oct3.Text) & "." & CStr(txtPLCIP_Oct4.Text)
         Dim Address_Array
         'Invalid address
-        If Address = "0.0.0.0" Or Address = "127.0.0.1" Then
+        If Address = "0.0.0.0" Or Address = "127.0.0.1" Or Not OctetsValid(Address) Then
             MsgBox(Address & " is not a valid address.", , "Input Error")
             'Reset Address
             txtPLCIP_Oct1.Text = iPLC_Address(0)
