@@ -22,8 +22,14 @@ Partial Public Class Configure
                 Write_Log("Logout timer disabled")
             Else
                 ' Val returns 0 for empty or non-numeric text, so such entries disable the timer
-                ' just like an explicit 0.
-                If Val(Me.txtLogoutMinutes.Text) = 0 Then
+                ' just like an explicit 0, as do negative minutes. More than 35791 minutes does not
+                ' fit the Integer interval, so it is refused, the saved value is put back and
+                ' nothing is saved.
+                If 60000 * Val(Me.txtLogoutMinutes.Text) > Integer.MaxValue Then
+                    MessageBox.Show("Logout Minutes Must Be Less Than 35792.", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Me.txtLogoutMinutes.Text = Software_Logout_Timer.ToString
+                    Exit Sub
+                ElseIf 60000 * Val(Me.txtLogoutMinutes.Text) < 1 Then
                     Main.tmrLogout.Enabled = False
                     Write_Monitor_Window("Logout timer disabled")
                     Write_Log("Logout timer disabled")
@@ -31,8 +37,8 @@ Partial Public Class Configure
                 Else
                     Main.tmrLogout.Enabled = True
                     ' Minutes are converted to milliseconds, so 5 gives 300000 and 1.5 gives
-                    ' 90000. Interval is an Integer and must be at least 1, so negative minutes or
-                    ' more than 35791 throw on assignment.
+                    ' 90000. Interval is an Integer and must be at least 1, so entries outside that
+                    ' range are handled above instead.
                     Main.tmrLogout.Interval = 60000 * Val(Me.txtLogoutMinutes.Text)
                     Write_Monitor_Window("Logout timer changed to " & Me.txtLogoutMinutes.Text & " minutes")
                     Write_Log("Logout timer changed to " & Me.txtLogoutMinutes.Text & " minutes")
@@ -44,8 +50,12 @@ Partial Public Class Configure
     End Sub
 
     Private Sub btnPNTCPupdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPNTCPupdate.Click
-        ' CInt rounds the port text and throws on empty or non-numeric text. Nothing here catches
-        ' it, and the throw comes before the write bit is set.
+        ' CInt rounds the port text. Empty or non-numeric text is refused before anything is
+        ' written or the write bit is set.
+        If Not IsNumeric(Me.txtPNTCPport.Text) Then
+            MessageBox.Show("TCP Port Must Be A Number.", "Invalid Port Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Write_Map(5, 6) = CInt(Me.txtPNTCPport.Text)
         Map(5, 6) = CInt(Me.txtPNTCPport.Text)
         txtPNTCPport.BackColor = Color.White
@@ -166,9 +176,10 @@ Partial Public Class Configure
                     ' gives 51.198..., which is formatted to "51.2" and stored as 512, because
                     ' gains are kept in tenths.
                     Vpeak = map_PeakTons(0) * 1.25 / 1024 * 2.5
-                    ' Val reads empty boxes as 0. If every box is empty, the Double division gives
-                    ' Infinity rather than an exception.
+                    ' Val reads empty boxes as 0. If the total is zero, the apply stops before
+                    ' dividing and nothing is committed.
                     TotalWeight = Val(txtLRLoad_Cell.Text) + Val(txtRRLoad_Cell.Text)
+                    If TotalWeight = 0 Then Throw New DivideByZeroException("Total load cell weight must not be zero.")
                     NewGain = Vpeak / 10 * 32767 / TotalWeight
                     strTemp = Format(NewGain, "0.0")
                     ' Row 0 gets the computed gain. The other rows take whatever gain the user
@@ -189,6 +200,7 @@ Partial Public Class Configure
                 Case 4
                     Vpeak = map_PeakTons(0) * 1.25 / 1024 * 2.5
                     TotalWeight = Val(txtLRLoad_Cell.Text) + Val(txtRRLoad_Cell.Text) + Val(txtLFLoad_Cell.Text) + Val(txtRFLoad_Cell.Text)
+                    If TotalWeight = 0 Then Throw New DivideByZeroException("Total load cell weight must not be zero.")
                     NewGain = Vpeak / 10 * 32767 / TotalWeight
                     strTemp = Format(NewGain, "0.0")
                     Write_Map(0, 9) = CInt(Val(strTemp) * 10)
@@ -210,6 +222,7 @@ Partial Public Class Configure
                 Case 7
                     Vpeak = map_PeakTons(0) * 1.25 / 1024 * 2.5
                     TotalWeight = Val(txtLRLoad_Cell.Text) + Val(txtRRLoad_Cell.Text) + Val(txtLFLoad_Cell.Text) + Val(txtRFLoad_Cell.Text)
+                    If TotalWeight = 0 Then Throw New DivideByZeroException("Total load cell weight must not be zero.")
                     NewGain = Vpeak / 10 * 32767 / TotalWeight
                     strTemp = Format(NewGain, "0.0")
                     Write_Map(0, 9) = CInt(Val(strTemp) * 10)
@@ -220,6 +233,7 @@ Partial Public Class Configure
 
                     Vpeak = Map(5, 25) * 1.25 / 1024 * 2.5
                     TotalWeight = Val(txtCH6Load_Cell.Text) + Val(txtCH7Load_Cell.Text)
+                    If TotalWeight = 0 Then Throw New DivideByZeroException("Total load cell weight must not be zero.")
                     NewGain = Vpeak / 10 * 32767 / TotalWeight
                     strTemp = Format(NewGain, "0.0")
                     Write_Map(5, 9) = CInt(Val(strTemp) * 10)
@@ -246,6 +260,7 @@ Partial Public Class Configure
 
                     Vpeak = map_PeakTons(0) * 1.25 / 1024 * 2.5
                     TotalWeight = Val(txtLRLoad_Cell.Text) + Val(txtRRLoad_Cell.Text) + Val(txtLFLoad_Cell.Text) + Val(txtRFLoad_Cell.Text)
+                    If TotalWeight = 0 Then Throw New DivideByZeroException("Total load cell weight must not be zero.")
                     NewGain = Vpeak / 10 * 32767 / TotalWeight
                     strTemp = Format(NewGain, "0.0")
                     Write_Map(0, 9) = CInt(Val(strTemp) * 10)
@@ -256,6 +271,7 @@ Partial Public Class Configure
 
                     Vpeak = map_PeakTons(5) * 1.25 / 1024 * 2.5
                     TotalWeight = Val(txtCH6Load_Cell.Text) + Val(txtCH7Load_Cell.Text) + Val(txtCH8Load_Cell.Text) + Val(txtCH9Load_Cell.Text)
+                    If TotalWeight = 0 Then Throw New DivideByZeroException("Total load cell weight must not be zero.")
                     NewGain = Vpeak / 10 * 32767 / TotalWeight
                     strTemp = Format(NewGain, "0.0")
                     Write_Map(5, 9) = CInt(Val(strTemp) * 10)
@@ -516,11 +532,11 @@ Partial Public Class Configure
         Else
             subTotal = resolverAngle - resolverFault
             ' Adding 360 keeps the result non-negative when the desired angle is below the current
-            ' reading, and one subtraction then wraps it. For example, offset 10, reading 350 and
+            ' reading, and the remainder by 360 then wraps it. For example, offset 10, reading 350 and
             ' desired 0 give 10 + (0 - 350) + 360 = 20.
             newOffset = resolverOffset + subTotal + 360
             If newOffset >= 360 Then
-                newOffset -= 360
+                newOffset = newOffset Mod 360
             End If
             ' bRev2 selects which map row holds the offset: row 4 when set, row 5 otherwise.
             If bRev2 = True Then
