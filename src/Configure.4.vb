@@ -31,10 +31,10 @@ Partial Public Class Configure
             While Not (file.EndOfStream)
                 strTemp = file.ReadLine
                 ' Keys are matched exactly and case-sensitively, and spaces around "=" are kept. A
-                ' value holding "=" keeps only the part before it, e.g. "Network_DB_Password=a=b"
-                ' yields "a". A known key with no "=" throws on strTempArr(1), which ends the loop
-                ' early.
-                strTempArr = strTemp.Split("=")
+                ' value holding "=" is kept whole, since only the first "=" splits, e.g.
+                ' "Network_DB_Password=a=b" yields "a=b". A known key with no "=" throws on
+                ' strTempArr(1), which ends the loop early.
+                strTempArr = strTemp.Split(New Char() {"="c}, 2)
                 Select Case strTempArr(0)
                     Case "Keypad"
                         Software_Keypad = strTempArr(1)
