@@ -24,6 +24,7 @@ Public Class DataDir_Message
 
 
         Dim StringNewPathOnly As String
+        Dim PrevDataDir As String = Data_Dir
 
         ' This path must match the one built in the Load handler, so the folder shown to the user
         ' is the one the files go to.
@@ -39,12 +40,14 @@ Public Class DataDir_Message
                 MsgBox(Data_Dir & " created!")
             End If
         Catch ex As Exception
-            ' A failure here is only reported; the copy below is still attempted.
+            ' A failure here is reported and the previous data location is kept.
             MsgBox(ex.Message, , "btnYes_Click()")
+            Data_Dir = PrevDataDir
+            Exit Sub
         End Try
 
-        ' Any copy failure is only logged. The remaining folders in this block are then skipped,
-        ' but the configuration is still saved below.
+        ' Any copy failure is logged and reported. The remaining folders in this block are then skipped,
+        ' and the previous data location is kept.
         Try
             '
             ' Copy ini files
@@ -99,10 +102,12 @@ Public Class DataDir_Message
         Catch ex As Exception
             Write_Monitor_Window(ex.ToString)
             Write_Log(ex.ToString)
+            MsgBox(ex.Message, , "btnYes_Click()")
+            Data_Dir = PrevDataDir
+            Exit Sub
         End Try
 
-        ' Runs whether or not the directory creation or copying succeeded, because both Try blocks
-        ' swallow their exceptions.
+        ' Runs only when the directory creation and copying succeeded.
         Configure.WriteSoftwareINI()
         MessageBox.Show("It Is Recommended That You Restart TalsaRo Now", "File copying complete.", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
