@@ -68,6 +68,7 @@ Partial Module Global_Functions
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Job_Update_Job_Setting()")
+            Exit Sub
         Finally
             objReader.Close()
             objWriter.Close()
