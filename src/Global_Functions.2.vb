@@ -36,11 +36,11 @@ Partial Module Global_Functions
 
                 file_line = Job_File_Reader.ReadLine()
 
-                ' Split breaks the line at every "=", so a value that itself contains "=" is cut
-                ' off at that point. A line with no "=" gives a one-element array. That is skipped
+                ' Split breaks the line at the first "=" only, so a value may itself contain "=".
+                ' A line with no "=" gives a one-element array. That is skipped
                 ' if the key is unknown, but a known key then throws on params(1), and the catch
                 ' below ends the load.
-                params = file_line.Split("=")
+                params = file_line.Split(New Char() {"="c}, 2)
 
                 ' A key must match with no spaces around the "=", or the line is ignored; blank
                 ' lines and unknown keys fall through every branch. A setpoint whose key is absent
@@ -764,10 +764,11 @@ Partial Module Global_Functions
 
         Catch ex As Exception
 
-            ' The error is shown but not rethrown, so the caller cannot tell that the load stopped
+            ' The error is shown and then rethrown, so the caller can tell that the load stopped
             ' partway. Slots read before the failing line already hold new values, and the rest
             ' keep old ones.
             MsgBox(ex.Message, , "Load_Existing_Job()")
+            Throw
 
         Finally
 
