@@ -364,6 +364,10 @@ Partial Module Global_Functions
         Catch ex As Exception
             ' Job_Created stays "No" on this path. The file was already truncated when it was
             ' opened, so what remains on disk may hold only part of the job.
+            Try
+                fsw.Dispose()
+            Catch
+            End Try
             MessageBox.Show("Write Job Settings Dat Error", "Job Settings Dat Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
