@@ -311,6 +311,8 @@ Partial Module Global_Functions
             ' Any exception from a write, the header check or the flush lands here. The message
             ' does not include the exception detail, and nothing is logged.
             MessageBox.Show("Write Job Settings Dat Error", "Job Settings Dat Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            sJobSettings.Dispose()
         End Try
     End Sub
 
