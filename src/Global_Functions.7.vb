@@ -574,8 +574,12 @@ Partial Module Global_Functions
             Call Write_Log(Job_Lookup & " was successfully renamed")
             Job_Changed = "Yes"
         Catch ex As Exception
-            ' On a write error only a message box is shown. Job_Changed stays "No" and no success
-            ' line is logged.
+            ' On a write error the writer is closed and a message box is shown. Job_Changed stays
+            ' "No" and no success line is logged.
+            Try
+                objWriter.Close()
+            Catch
+            End Try
             MessageBox.Show("Write Job Settings Dat Error", "Job Settings Dat Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
