@@ -84,8 +84,8 @@ Partial Public Class Main
             '****************************************************************************************************
             'Set Up The Timestamp Used For The File Name 
             '****************************************************************************************************
-            HardHit_Timestamp = DateTime.Now.ToString("yyyy-MM-dd hh:mm:ss")
-            HardHit_Timestamp_FileFormat = DateTime.Now.ToString("yyyy-MM-dd hh-mm-ss")
+            HardHit_Timestamp = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss")
+            HardHit_Timestamp_FileFormat = DateTime.Now.ToString("yyyy-MM-dd HH-mm-ss")
 
             ' Each non-empty status text loses its last six characters before storage, so any
             ' non-empty label must hold at least six characters. An empty label becomes Nothing,
@@ -598,7 +598,7 @@ Partial Public Class Main
                                 Serial.DiscardOutBuffer()
                                 SendSerial()
 
-                                Child_Configure.Label13.Visible = True
+                                Child_Configure.Label13.Visible = Write_bits(38)
 
                                 If Language = "English" Then
                                     Child_Configure.Label13.Text = "Checking For Slim At Baud Rate:" & Serial.BaudRate
