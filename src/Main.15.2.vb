@@ -89,10 +89,20 @@ Partial Public Class Main
                                         SendNew_Gain()
                                     Case 8 To 9
                                         Track_On_Off()
-                                    Case 10 To 11 And Not bCaptureMode(2)
-                                        Gain_On_Off()
-                                    Case 12 To 13 And (bCaptureMode(1) And Not bCaptureMode(3))
-                                        AutoZero_On_Off()
+                                    Case 10 To 11
+                                        If Not bCaptureMode(2) Then
+                                            Gain_On_Off()
+                                        Else
+                                            Write_bits(9) = False
+                                            Write_bits(10) = False
+                                        End If
+                                    Case 12 To 13
+                                        If bCaptureMode(1) And Not bCaptureMode(3) Then
+                                            AutoZero_On_Off()
+                                        Else
+                                            Write_bits(11) = False
+                                            Write_bits(12) = False
+                                        End If
                                     Case 14
                                         Clear_HighestLoad_0_4()
                                     Case 15
