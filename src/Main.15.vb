@@ -156,8 +156,8 @@ Partial Public Class Main
 
                                 Else
                                     ' The poll timer is stopped for the signature read and
-                                    ' restarted after it. If either read throws, execution jumps
-                                    ' to the Catch with the timer still disabled.
+                                    ' restarted after it. If either read throws, the Catch
+                                    ' restarts it.
                                     SendTimer.Enabled = False
                                     If bRev2 Then
                                         GetSWSXSigData()
@@ -215,6 +215,7 @@ Partial Public Class Main
                         End If
                     Catch ex As Exception
                         MsgBox(ex.ToString)
+                        SendTimer.Enabled = True
 
                     End Try
 
@@ -360,7 +361,7 @@ Partial Public Class Main
                                     Serial.DiscardOutBuffer()
                                     SendSerial()
 
-                                    Child_Configure.Label13.Visible = True
+                                    Child_Configure.Label13.Visible = Write_bits(38)
                                     If Language = "English" Then
                                         Child_Configure.Label13.Text = "Checking For Device At Baud Rate: " & Serial.BaudRate
                                     ElseIf Language = "Espanol" Then
@@ -447,7 +448,7 @@ Partial Public Class Main
                                     .Open()
 
                                     Serial.DiscardOutBuffer()
-                                    Child_Configure.Label13.Visible = True
+                                    Child_Configure.Label13.Visible = Write_bits(38)
                                     If Language = "English" Then
                                         Child_Configure.Label13.Text = "Checking For Device At Baud Rate: " & Serial.BaudRate
                                     ElseIf Language = "Espanol" Then
