@@ -23,6 +23,7 @@ Partial Public Class Main
         Dim CsumAccum As UInt32
         Dim GoodWrite As Boolean
         Dim iMax As Integer
+        Dim SentCommand As Integer
 
         CsumComplete = 0
         CsumAccum = 0
@@ -83,6 +84,7 @@ Partial Public Class Main
 
                             ElseIf WriteInteger <> 0 Then
 
+                                SentCommand = WriteInteger
                                 Select Case WriteInteger
                                     Case 1
                                         ResetSlim()
@@ -100,14 +102,22 @@ Partial Public Class Main
                                         SendNew_Gain()
                                     Case 8 To 9
                                         Track_On_Off()
-                                    Case 10 To 11 And (bCaptureMode(2) = False) 'only available with standard capacity curves
-                                        Gain_On_Off()
+                                    Case 10 To 11
+                                        If bCaptureMode(2) = False Then 'only available with standard capacity curves
+                                            Gain_On_Off()
+                                        Else
+                                            Write_bits(9) = False
+                                            Write_bits(10) = False
+                                        End If
                                     Case 12 To 13
 
                                         If bStandardCal Then
                                             'Disabled if Standard Cal Mode is selected.
                                             If bCaptureMode(1) And Not bCaptureMode(3) Then
                                                 AutoZero_On_Off()
+                                            Else
+                                                Write_bits(11) = False
+                                                Write_bits(12) = False
                                             End If
                                         Else
                                             AutoZero_On_Off()
@@ -527,15 +537,11 @@ Partial Public Class Main
 
                             If Hardware_Serial Then
                                 'Added to improve non-connection on spontaneous connect/disconnect of bluetooth module
-                                If Write_bits(21) = True Then
+                                If Write_bits(21) = True And SentCommand = 22 Then
                                     ' Write_bits(21) is Case 22, Change_BaudRate. The port is
                                     ' reopened only after that frame has gone out, so the command
                                     ' itself is sent at the old rate.
-                                    iloopcounter = 1
-
-                                    Do
-                                        iloopcounter += 1
-                                    Loop Until iloopcounter > 1000
+                                    Sleep(CInt(Math.Ceiling((SendLength + 1) * 10000.0 / Serial.BaudRate)))
 
                                     Try
                                         If Serial.IsOpen = True Then Serial.Close()  'close the open port (if open)
@@ -559,12 +565,12 @@ Partial Public Class Main
                                     End Try
                                 End If
                             End If
-                            Write_bits(21) = False
+                            If SentCommand = 22 Then Write_bits(21) = False
 
                             ' Write_bits(70) is Case 71, ChangeIPAddress. After that frame is
                             ' sent, an Ethernet session closes this form. A serial session keeps
                             ' running and only tells the user the monitor restarts.
-                            If Write_bits(70) = True Then
+                            If Write_bits(70) = True And SentCommand = 71 Then
                                 Write_bits(70) = False
 
                                 If Hardware_Enet Then
