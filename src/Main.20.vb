@@ -652,8 +652,11 @@ Partial Public Class Main
             bHexBytes(10) = 40
             bHexBytes(13) = 41
             bHexBytes(14) = 13
-            ' Same reply size the page 91 status poll expects for models 2 and 3.
-            Serial.ReceivedBytesThreshold = 49
+            ' Same reply size the page 91 status poll expects.
+            Serial.ReceivedBytesThreshold = 41
+            If Global_Variables.iMonModel = 3 OrElse Global_Variables.iMonModel = 2 Then
+                Serial.ReceivedBytesThreshold += 8
+            End If
             Global_Variables.TCPBytesExpected = Serial.ReceivedBytesThreshold
             SendLength = 14
             Global_Variables.Write_bits(24) = False
