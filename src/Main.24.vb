@@ -282,7 +282,7 @@ Partial Public Class Main
         bHexBytes(4) = &H2
         bHexBytes(5) = &H60
         bHexBytes(6) = &H2A
-        bHexBytes(7) = &H10
+        bHexBytes(7) = &HA
         bHexBytes(8) = &H1
         bHexBytes(9) = &H1
         bHexBytes(10) = &H0
@@ -372,8 +372,8 @@ Partial Public Class Main
     'This sub will set the CXMs functions back to the original settings when leaving the screen.
     'Writes the original CheckoutCapacity array back to the CxM.
     Sub LeaveCheckout()
-        ' Builds the same frame as CheckoutChangeCapacity, except that byte 7 is &HA here and &H10
-        ' there, and the ten stored words replace the fixed test values.
+        ' Builds the same frame as CheckoutChangeCapacity, except that the ten stored words
+        ' replace the fixed test values.
         bHexBytes(0) = Global_Variables.Slim_Address
         bHexBytes(1) = &H42
         bHexBytes(2) = &H0
