@@ -375,7 +375,7 @@ Partial Public Class Main
             ' screen shown instead of Tonnage.
             If cmdText.Length > 1 Then
 
-                Signature.OpenProject(cmdText(1)) ' The external application could be passing the project name in the CommandLine
+                Signature.OpenProject(cmdText) ' The external application could be passing the project name in the CommandLine
 
                 ' Page_ID was set to 1 just above, so this branch runs only if OpenProject changed
                 ' it.
@@ -507,9 +507,10 @@ Partial Public Class Main
                                   "Connect to the network and try again." & vbCrLf & vbCrLf & "Do you still wish to run TalsaRo?", _
                                   MsgBoxStyle.YesNo, "TalsaRo - Network Error")
 
-                ' Close does not end this method. The remaining startup steps still run after it.
+                ' Close does not end this method, so the method is left right after it.
                 If response = MsgBoxResult.No Then
                     Me.Close()   ' if No, the application closes
+                    Exit Sub
                 End If
             End If
 
