@@ -29,7 +29,14 @@ Partial Public Class Main
             ' the source that is actually read, so the two flags have to agree.
             If bDataReady Then
                 If bTCPconnected = True Then
-                    myTcpStream.Read(recBuff, 0, Bytesread)
+                    ' A short frame is dropped after a 250 ms wait for the rest, rather than
+                    ' blocking on Read.
+                    Dim iTcpGot As Integer = 0
+                    Do While iTcpGot < Bytesread
+                        If Not myTcpStream.DataAvailable Then System.Threading.Thread.Sleep(250)
+                        If Not myTcpStream.DataAvailable Then Exit Sub
+                        iTcpGot += myTcpStream.Read(recBuff, iTcpGot, CInt(Bytesread) - iTcpGot)
+                    Loop
                 Else
                     Serial.Read(recBuff, 0, Bytesread)
                     ' Drops anything past the frame so the next call starts on a fresh frame
