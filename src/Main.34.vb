@@ -47,7 +47,7 @@ Partial Public Class Main
                                 If loopstart <> TCPBytesExpected Then
                                     Thread.Sleep(250)
                                 End If
-                                If loopstart > TCPBytesExpected Then
+                                If loopstart >= TCPBytesExpected Then
                                     Exit Do
                                 End If
                             Loop
@@ -57,6 +57,7 @@ Partial Public Class Main
                             If TCPBytesExpected = 8 Then DataReceived = True
                         Catch ex As Exception
                             Write_Monitor_Window("Recv Error @GetTheData2 (" & Hex(ex.HResult) & "): " & ex.Message)
+                            Exit Sub
                         End Try
                     Else
                         Write_Monitor_Window("Cannot read from network stream...")
