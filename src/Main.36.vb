@@ -54,7 +54,7 @@ Partial Public Class Main
                             Thread.Sleep(250)
                         End If
 
-                        If (overallBytes > TCPBytesExpected) Then
+                        If (overallBytes >= TCPBytesExpected) Then
                             Exit Do
                         End If
                     Loop
