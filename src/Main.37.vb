@@ -74,7 +74,7 @@ Partial Public Class Main
                             System.Threading.Thread.Sleep(250)
                         End If
 
-                        If iReadByteLoop > TCPBytesExpected Then
+                        If iReadByteLoop >= TCPBytesExpected Then
                             Exit While
                         End If
                     End While
@@ -399,8 +399,8 @@ Partial Public Class Main
 
                     ' noLimit is nonzero only in angle mode, after missing points. A gap at point
                     ' 0 copies the next good point. A gap that runs to the end holds the last good
-                    ' point. An interior gap steps from the last good point by the difference
-                    ' between the last and next good points divided by the gap length plus one.
+                    ' point. An interior gap steps from the last good point toward the next good
+                    ' point by their difference divided by the gap length plus one.
                     If noLimit Then
                         PtNum = 0
                         PCnt = 0
@@ -428,8 +428,8 @@ Partial Public Class Main
                                 Else
                                     'find slope of interrupting point between the
                                     'last time (PtNum) and the start time (PCnt)
-                                    vvsub = (Sigs(nCurrentCorner + nCurrentDepth * 5, PtNum + LowEnvOffset) -
-                                             Sigs(nCurrentCorner + nCurrentDepth * 5, PCnt + LowEnvOffset)) / CSng(noLimit + 1)
+                                    vvsub = (Sigs(nCurrentCorner + nCurrentDepth * 5, PCnt + LowEnvOffset) -
+                                             Sigs(nCurrentCorner + nCurrentDepth * 5, PtNum + LowEnvOffset)) / CSng(noLimit + 1)
 
                                     'fill in values from last point to first point
                                     Do While lLoopCntC < PCnt
@@ -565,6 +565,7 @@ Partial Public Class Main
                         End If
 
                     Catch err1 As Exception
+                        Exit Sub
                     End Try
                 End If
 
