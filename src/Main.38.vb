@@ -53,6 +53,8 @@ Partial Public Class Main
                             Write_Monitor_Window("Cannot read from network stream...")
                         End If
                     Catch ex As Exception
+                        Write_Monitor_Window("Cannot read from network stream...")
+                        Exit Sub
                     End Try
                 End If
             End If
@@ -387,11 +389,16 @@ Partial Public Class Main
         sqlCmd = Nothing
         MyRdr = Nothing
 
-        ' Open and ExecuteReader are outside the Try, so their exceptions reach the caller. When
+        ' Exceptions from Open and ExecuteReader reach the caller. When
         ' there is no row, DBSlimAddress keeps its old value.
         connRdr.Open()
-        sqlCmd = New SqlClient.SqlCommand(cmdString, connRdr)
-        MyRdr = sqlCmd.ExecuteReader()
+        Try
+            sqlCmd = New SqlClient.SqlCommand(cmdString, connRdr)
+            MyRdr = sqlCmd.ExecuteReader()
+        Catch
+            connRdr.Close()
+            Throw
+        End Try
         Try
             While MyRdr.Read()
                 DBSlimAddress = MyRdr.GetInt32(0)
