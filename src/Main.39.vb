@@ -526,8 +526,12 @@ Partial Public Class Main
     Private Sub BkgndWorker_CSV_Maint_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BkgndWorker_CSV_Maint.RunWorkerCompleted
 
         ' If a delete throws, for instance on a locked file, the maintenance method stops there.
-        ' The exception arrives here in e.Error, which is not checked, and the timer restarts
-        ' anyway.
+        ' The exception arrives here in e.Error, which is written to the monitor window and the
+        ' log, and the timer restarts anyway.
+        If e.Error IsNot Nothing Then
+            Write_Monitor_Window("CSV signature maintenance failed: " & e.Error.Message)
+            Write_Log("CSV signature maintenance failed: " & e.Error.Message)
+        End If
         tmrMaintenance_CSV.Enabled = True
     End Sub
     Private Sub BkgndWorker_SWSX_Maint_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BkgndWorker_SWSX_Maint.DoWork
@@ -543,6 +547,10 @@ Partial Public Class Main
         End If
     End Sub
     Private Sub BkgndWorker_SWSX_Maint_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BkgndWorker_SWSX_Maint.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            Write_Monitor_Window("Signature maintenance failed: " & e.Error.Message)
+            Write_Log("Signature maintenance failed: " & e.Error.Message)
+        End If
         tmrMaintenance_SWSX.Enabled = True
     End Sub
 End Class
