@@ -465,6 +465,9 @@ Partial Public Class Main
 
         ' tcpClientConnected must already exist. A Nothing there throws, is caught below, and
         ' returns False.
+        If myTcpClient IsNot Nothing Then
+            myTcpClient.Close()
+        End If
         myTcpClient = Nothing
         Try
             myTcpClient = New TcpClient()
@@ -529,7 +532,12 @@ Partial Public Class Main
             tmrNetWatch.Stop()
             TCPBytesRead = 0
 
-            localAddr = IPAddress.Parse(GetIpV4())
+            Try
+                localAddr = IPAddress.Parse(GetIpV4())
+            Catch ex As Exception
+                tmrNetWatch.Start()
+                Exit Sub
+            End Try
             If (Connected) Then
                 If (netServerStart() = False) Then
                     bTCPconnected = False
