@@ -650,6 +650,7 @@ Partial Public Class Main
 
     Public Function netServerStart() As Boolean
 
+        If myTcpClient IsNot Nothing Then myTcpClient.Close()
         myTcpClient = Nothing
 
         Try
@@ -709,9 +710,9 @@ Partial Public Class Main
 
         End Try
 
-        tcpClientConnected.Set()
         Me.bNetworkConnected = True
         bTCPconnected = True
+        tcpClientConnected.Set()
 
     End Sub
 
@@ -727,7 +728,12 @@ Partial Public Class Main
 
             TCPBytesRead = 0
 
-            localAddr = IPAddress.Parse(Me.GetIpV4())
+            Try
+                localAddr = IPAddress.Parse(Me.GetIpV4())
+            Catch ex As Exception
+                tmrNetWatch.Start()
+                Exit Sub
+            End Try
 
             If Connected() = True Then
 
