@@ -58,9 +58,11 @@ Partial Public Class Main
                 Child_Configure.lblOPCStatus.BackColor = Color.LimeGreen
             Else
                 If Global_Variables.Language = "English" Then Child_Configure.lblOPCStatus.Text = "Invalid Connection" Else If Global_Variables.Language = "Espanol" Then Child_Configure.lblOPCStatus.Text = "Conexion no valida" Else Child_Configure.lblOPCStatus.Text = "Invalid Connection"
+                Child_Configure.lblOPCStatus.BackColor = Color.Red
             End If
         Else
             If Global_Variables.Language = "English" Then Child_Configure.lblOPCStatus.Text = "Invalid Connection" Else If Global_Variables.Language = "Espanol" Then Child_Configure.lblOPCStatus.Text = "Conexion no valida" Else Child_Configure.lblOPCStatus.Text = "Invalid Connection"
+            Child_Configure.lblOPCStatus.BackColor = Color.Red
         End If
     End Sub
 
