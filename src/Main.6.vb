@@ -305,7 +305,7 @@ Partial Public Class Main
             ' The raw count is scaled by capacity/1024, then by the decimal places. Example: peak
             ' 512, capacity 2000, Hardware_DP_Int 1 gives 512*2000/1024 = 1000, then /10 = 100.0.
             fWeight = Format((map_PeakTons(idx) * map_Capacity(idx) / 1024) / 10 ^ Hardware_DP_Int, Hardware_DP_String)
-            ExportString += fWeight.ToString
+            ExportString += fWeight.ToString(System.Globalization.CultureInfo.InvariantCulture)
             If idx <> iNum_Channels Then
                 ExportString += ","
             Else
@@ -402,7 +402,7 @@ Partial Public Class Main
 
         For idx = 0 To iNum_Channels
             fWeight = Format((map_HiSetpt(idx) * map_Capacity(idx) / 1024) / 10 ^ Hardware_DP_Int, Hardware_DP_String)
-            ExportString += fWeight.ToString
+            ExportString += fWeight.ToString(System.Globalization.CultureInfo.InvariantCulture)
             If idx <> iNum_Channels Then
                 ExportString += ","
             Else
@@ -413,7 +413,7 @@ Partial Public Class Main
         ' Low Setpoint
         For idx = 0 To iNum_Channels
             fWeight = Format((map_LoSetpt(idx) * map_Capacity(idx) / 1024) / 10 ^ Hardware_DP_Int, Hardware_DP_String)
-            ExportString += fWeight.ToString
+            ExportString += fWeight.ToString(System.Globalization.CultureInfo.InvariantCulture)
             If idx <> iNum_Channels Then
                 ExportString += ","
             Else
@@ -446,7 +446,7 @@ Partial Public Class Main
         ' Benchmark Tonnage
         For idx = 0 To iNum_Channels
             fWeight = Format((map_BMarkTons(idx) * map_Capacity(idx) / 1024) / 10 ^ Hardware_DP_Int, Hardware_DP_String)
-            ExportString += fWeight.ToString
+            ExportString += fWeight.ToString(System.Globalization.CultureInfo.InvariantCulture)
             If idx <> iNum_Channels Then
                 ExportString += ","
             Else
@@ -457,7 +457,7 @@ Partial Public Class Main
         ' Rev Setpoint
         For idx = 0 To iNum_Channels
             fWeight = Format((map_RevSetpt(idx) * map_Capacity(idx) / 1024) / 10 ^ Hardware_DP_Int, Hardware_DP_String)
-            ExportString += fWeight.ToString
+            ExportString += fWeight.ToString(System.Globalization.CultureInfo.InvariantCulture)
             If idx <> iNum_Channels Then
                 ExportString += ","
             Else
@@ -470,7 +470,7 @@ Partial Public Class Main
             ' Capacity is scaled only by the decimal places, with no /1024. Example: 2000 with
             ' Hardware_DP_Int 1 gives 200.0.
             fWeight = Format(map_Capacity(idx) / 10 ^ Hardware_DP_Int, Hardware_DP_String)
-            ExportString += fWeight.ToString
+            ExportString += fWeight.ToString(System.Globalization.CultureInfo.InvariantCulture)
             If idx <> iNum_Channels Then
                 ExportString += ","
             Else
