@@ -250,6 +250,10 @@ Partial Public Class Main
         strDataDIR = Data_Dir
 
         ' Open the text file 
+        If Not File.Exists(strDataDIR & "\SizeAndPosition.ini") Then
+            WriteSizeANDPositionINI()
+            Exit Sub
+        End If
         Dim tr As New StreamReader(strDataDIR & "\SizeAndPosition.ini")
         j = 0
 
