@@ -74,18 +74,18 @@ Partial Public Class Main
                 Case 25 'Enter LoadCell of LR load cell
                     Child_Configure.txtLRLoad_Cell.Text = z
                     ' In a VB string comparison, Nothing also equals "", so an empty entry is
-                    ' caught here. Only the exact text "0" counts as zero, so "0.0" or "00" get
-                    ' past this check.
-                    If z = "0" Or z = Nothing Then
+                    ' caught here. Any text that reads as zero, such as "0.0" or "00", is caught
+                    ' as well.
+                    If Val(z) = 0 Or z = Nothing Then
                         MessageBox.Show("Load Cell Value For " & Software_Corner_Name(1) & " Cannot Be Zero or Nothing", "Invalid Load Cell Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Sub
                     End If
                     ' A regular font on the load cell box marks an accepted entry. The rejected
                     ' path above exits before this and leaves the font as it was.
                     Child_Configure.txtLRLoad_Cell.Font = New Font(Child_Configure.txtLRLoad_Cell.Font, FontStyle.Regular)
-                    ' Only the exact text "0" is replaced with 20 before the tonnage is used as a
-                    ' divisor.
-                    If Child_Configure.txtLRtonnage.Text = "0" Then
+                    ' A tonnage that reads as zero, including empty or non-numeric text, is
+                    ' replaced with 20 before the tonnage is used as a divisor.
+                    If Val(Child_Configure.txtLRtonnage.Text) = 0 Then
                         Child_Configure.txtLRtonnage.Text = "20"
                     End If
                     ' New gain = load cell x current gain / tonnage. For example, 25 x 1.6 / 20
@@ -832,14 +832,14 @@ Partial Public Class Main
                         Write_Monitor_Window("Logout timer disabled")
                         Write_Log("Logout timer disabled")
                     Else
-                        ' The timer is enabled before the interval is set. If setting the interval
-                        ' throws, the timer stays enabled with its previous interval, and the INI
+                        ' The interval is set before the timer is enabled. If setting the interval
+                        ' throws, the timer keeps its previous state and interval, and the INI
                         ' write below is skipped.
-                        Me.tmrLogout.Enabled = True
                         ' The interval is in milliseconds: 15 minutes gives 900000. Fractions
                         ' work, so 0.5 gives 30000. A negative entry, or one above 35791 minutes
                         ' (beyond Int32 milliseconds), makes this assignment throw.
                         Me.tmrLogout.Interval = 60000 * Val(z)
+                        Me.tmrLogout.Enabled = True
                         Write_Monitor_Window("Logout timer changed to " & z & " minutes")
                         Write_Log("Logout timer changed to " & z & " minutes")
                     End If
