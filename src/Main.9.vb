@@ -843,10 +843,13 @@ Partial Public Class Main
                     Dim iNumber As Integer = 4
 
                     ' The divisor stays 4 unless map_MaxChan is above 4, in which case it becomes
-                    ' map_MaxChan - 5. Example: map_MaxChan = 9 gives 4, and map_MaxChan = 7 gives
-                    ' 2.
+                    ' map_MaxChan - 5, or 1 when that would be 0. Example: map_MaxChan = 9 gives 4,
+                    ' and map_MaxChan = 7 gives 2.
                     If map_MaxChan > 4 Then
                         iNumber = map_MaxChan - 5
+                    End If
+                    If iNumber = 0 Then
+                        iNumber = 1
                     End If
 
                     dCap(0) = Val(z) * 10 ^ Hardware_DP_Int
