@@ -261,8 +261,12 @@ Partial Public Class Main
 
         Dim objReader As System.IO.StreamReader
 
-        ' The reader is opened outside the Try, so a missing file throws to the caller instead of
-        ' reaching the message box.
+        ' The reader is opened outside the Try. A missing file is first written fresh from the
+        ' current window, which then reads it back.
+        If Not System.IO.File.Exists(Data_Dir & "\SizeAndPosition.ini") Then
+            Call WriteSizeANDPositionINI()
+            Exit Sub
+        End If
         objReader = New System.IO.StreamReader(Data_Dir & "\SizeAndPosition.ini")
         strreadline = ""
 
@@ -316,14 +320,14 @@ Partial Public Class Main
 
         ' Half the difference between the outer and client width is taken as one border. With
         ' Width 817 and a client width of 800, 8.5 rounds to even and gives 8, so Window_Width
-        ' comes out as 816, one less than Me.Width.
+        ' is taken from Me.Width to keep the odd pixel.
         Border_Width = CType(((Me.Width - Me.ClientSize.Width) / 2), Integer)
         ' Whatever height is left after the client area and two borders counts as the caption.
         ' With Height 639, a client height of 600 and a border of 8, that is 23, and Window_Height
         ' adds back up to 639.
         Caption_Height = Me.Height - Me.ClientSize.Height - (2 * Border_Width)
 
-        Window_Width = Me.ClientSize.Width + (Border_Width * 2)
+        Window_Width = Me.Width
         Window_Height = Me.ClientSize.Height + (Border_Width * 2) + Caption_Height
 
         Window_Left = Me.Left
