@@ -116,13 +116,15 @@ Public Class PercentPad
 
     ''' <summary>
     ''' Val reads leading digits and stops, so "5." gives 5 and empty text gives 0. An empty entry
-    ''' therefore passes the range check. The text itself, not the number, is what gets sent on.
+    ''' would therefore pass the range check alone, so the text must also parse as one number.
+    ''' The text itself, not the number, is what gets sent on.
     ''' </summary>
     Private Sub btnEnter_Click(sender As System.Object, e As System.EventArgs) Handles btnEnter.Click
         '**************************************************************************************************************
         '*   RETRIEVE VALUE FROM PERCENT PAD ON ENTER BUTTON CLICK AND CLOSE KEYPAD
         '**************************************************************************************************************
-        If Val(txtPercentEntry.Text) < 0 Or Val(txtPercentEntry.Text) > 99 Then
+        Dim pctValue As Double
+        If Not Double.TryParse(txtPercentEntry.Text, System.Globalization.NumberStyles.AllowDecimalPoint, System.Globalization.CultureInfo.InvariantCulture, pctValue) Or Val(txtPercentEntry.Text) < 0 Or Val(txtPercentEntry.Text) > 99 Then
             ' The pad stays open after this message so the entry can be corrected.
             MessageBox.Show("Invalid Percentage Entry.  Value Must Be Greater Than Or Equal To '0' And Less Than '100'", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
@@ -175,7 +177,8 @@ Public Class PercentPad
         '**************************************************************************************************************
         If e.KeyChar = ControlChars.Cr Then
             ' Same range rule as the ENTER button; keep the two in step.
-            If Val(txtPercentEntry.Text) < 0 Or Val(txtPercentEntry.Text) > 99 Then
+            Dim pctValue As Double
+            If Not Double.TryParse(txtPercentEntry.Text, System.Globalization.NumberStyles.AllowDecimalPoint, System.Globalization.CultureInfo.InvariantCulture, pctValue) Or Val(txtPercentEntry.Text) < 0 Or Val(txtPercentEntry.Text) > 99 Then
                 MessageBox.Show("Invalid Percentage Entry.  Value Must Be Greater Than Or Equal To '0' And Less Than '100'", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
                 Main.Percentpad_Update(Me.Tag, txtPercentEntry.Text)
