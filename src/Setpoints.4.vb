@@ -26,13 +26,15 @@ Partial Public Class Setpoints
         ' Asc gives the character code, so "5" (53) is let through while "a" (97) is dropped.
         ' Setting Handled to True stops the character reaching the box.
         e.Handled = TrapKey(Asc(e.KeyChar))
-        ' This runs for every keystroke, including rejected ones, so the box turns yellow even
-        ' when nothing was typed into it. sender is an Object, so backcolor is resolved at run
-        ' time and needs Option Strict Off.
-        sender.backcolor = Color.Yellow
-        ' This is also called on every keystroke, so any new box added to the Handles list
-        ' starts the apply-or-cancel prompt.
-        Call Setpoints_Apply_Or_Cancel()
+        If Not e.Handled Then
+            ' This runs only for accepted keystrokes, so the box turns yellow only when a
+            ' character reaches it. sender is an Object, so backcolor is resolved at run
+            ' time and needs Option Strict Off.
+            sender.backcolor = Color.Yellow
+            ' This is also called on every accepted keystroke, so any new box added to the
+            ' Handles list starts the apply-or-cancel prompt.
+            Call Setpoints_Apply_Or_Cancel()
+        End If
 
     End Sub
     '***************************************** End Control Code ********************************
