@@ -18,12 +18,13 @@ Partial Public Class Signature
         End If
 
 
-        time_formated(0) = DateTime.Now.Year
-        time_formated(1) = DateTime.Now.Month
-        time_formated(2) = DateTime.Now.Day
-        time_formated(3) = DateTime.Now.Hour
-        time_formated(4) = DateTime.Now.Minute
-        time_formated(5) = DateTime.Now.Second
+        Dim Save_Time As DateTime = DateTime.Now
+        time_formated(0) = Save_Time.Year
+        time_formated(1) = Save_Time.Month
+        time_formated(2) = Save_Time.Day
+        time_formated(3) = Save_Time.Hour
+        time_formated(4) = Save_Time.Minute
+        time_formated(5) = Save_Time.Second
         ' Parts are joined without zero padding. Hyphens separate the time parts because a colon
         ' is not allowed in a Windows file name. Single-digit parts give names of varying length
         ' that do not sort by time as text.
@@ -51,11 +52,10 @@ Partial Public Class Signature
         Dim bytes_read As Integer
         Dim curve_ID As Integer
         Dim Data_Curve_Size As Integer
-        ' From here on, any runtime error skips the failing statement and execution continues with
-        ' no message. A Convert.ToByte on a value outside 0 to 255 leaves that byte at its earlier
-        ' contents, and a failed append leaves a shorter file. Any code added below this line
-        ' behaves the same way.
-        On Error Resume Next
+        ' From here on, any runtime error stops the save, removes the partly written file and
+        ' shows an error message. This includes a Convert.ToByte on a value outside 0 to 255 and a
+        ' failed append. Any code added below this line behaves the same way.
+        On Error GoTo Save_Error
         curve_ID = 0
         bytes_read = 0
 
@@ -258,7 +258,7 @@ Partial Public Class Signature
                     byCurve_Single_Header(6) = Convert.ToByte(35)
                     byCurve_Single_Header(7) = Convert.ToByte(0)
                     ' Hardware_DP_Int must lie in 0 to 255 for Convert.ToByte. Outside that range
-                    ' the byte keeps its earlier value, because of On Error Resume Next.
+                    ' the save stops with an error message.
                     byCurve_Single_Header(8) = Convert.ToByte(Hardware_DP_Int)
                     ' Slots come in groups of three, one per curve of this layout, in this order:
                     ' live, comparison, high envelope, low envelope, benchmark envelope, position.
@@ -1370,6 +1370,20 @@ Partial Public Class Signature
                     End Select
                 Next c
         End Select
+        Exit Sub
+
+Save_Error:
+        Delete_Partial_Signature_File(Auto_Signature_File)
+        MessageBox.Show("Error Saving Signature.  Please Try Resaving.", "Saving Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+    End Sub
+
+    Private Sub Delete_Partial_Signature_File(ByVal File_Name As String)
+        Try
+            If My.Computer.FileSystem.FileExists(File_Name) Then
+                My.Computer.FileSystem.DeleteFile(File_Name)
+            End If
+        Catch ex As Exception
+        End Try
     End Sub
 
 End Class
