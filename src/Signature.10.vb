@@ -11,10 +11,11 @@ Partial Public Class Signature
     ''' address arithmetic.
     ''' </summary>
     Public Sub Save_HardHit_Signature_File(ByVal sFileName As String)
-        ' Any run-time error below moves on to the next statement instead of ending the method.
-        ' This covers file-system errors from WriteAllBytes and array indexes out of range. The
-        ' remaining writes still run, and no error reaches the caller.
-        On Error Resume Next
+        ' Any run-time error below moves on to the next statement instead of ending the method,
+        ' for example an array index out of range, except a failed create or write of the file:
+        ' that ends the save at Save_Failed below, which removes the part written and names the
+        ' file in the monitoring window and the log. No error reaches the caller.
+        On Error GoTo Save_Failed
         Dim Setpoint_Size As Integer
         Dim NumChannels As Integer = 0
         Setpoint_Size = 0
@@ -1853,10 +1854,16 @@ Partial Public Class Signature
                 Next c
 
         End Select
+        Exit Sub
 
-
-
-
+Save_Failed:
+        ' Only a failed create or write of the file ends the save; any other error resumes at the
+        ' next statement.
+        If Not (TypeOf Err.GetException() Is IO.IOException Or TypeOf Err.GetException() Is UnauthorizedAccessException) Then Resume Next
+        Dim Save_Error As String = "Signature not saved: " & sFileName & " (" & Err.Description & ")"
+        Delete_Partial_Signature_File(sFileName)
+        Write_Monitor_Window(Save_Error)
+        Write_Log(Save_Error)
     End Sub
 
 
