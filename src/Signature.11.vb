@@ -35,21 +35,24 @@ Partial Public Class Signature
         Dim File_Name As String
         ' The time parts are not zero-padded, so 9:05:07 becomes "9-5-7". Names therefore do not
         ' sort in time order as text. Two saves within the same second produce the same name, and
-        ' the later one replaces the earlier one at 163.
-        time_formated(0) = CStr(DateTime.Now.Year)
-        time_formated(1) = CStr(DateTime.Now.Month)
-        time_formated(2) = CStr(DateTime.Now.Day)
-        time_formated(3) = CStr(DateTime.Now.Hour)
-        time_formated(4) = CStr(DateTime.Now.Minute)
-        time_formated(5) = CStr(DateTime.Now.Second)
+        ' the later one replaces the earlier one at 163. All six parts come from one reading of
+        ' the clock.
+        Dim Save_Time As Date = DateTime.Now
+        time_formated(0) = CStr(Save_Time.Year)
+        time_formated(1) = CStr(Save_Time.Month)
+        time_formated(2) = CStr(Save_Time.Day)
+        time_formated(3) = CStr(Save_Time.Hour)
+        time_formated(4) = CStr(Save_Time.Minute)
+        time_formated(5) = CStr(Save_Time.Second)
         time_formated(6) = time_formated(0) + "-" + time_formated(1) + "-" + time_formated(2) + " " + time_formated(3) + "-" + time_formated(4) + "-" + time_formated(5)
         File_Name = Data_Dir + "\Signature\" + Signature_Header_File_Name + "\L-" + time_formated(6) + ".sig"
 
         ' From here on, any run-time error is skipped and execution carries on at the next
-        ' statement with no message. A failed write or an out-of-range index leaves the file with
-        ' everything written before it, plus any later writes that succeed. Errors from the folder
-        ' lookup and creation above still reach the caller.
-        On Error Resume Next
+        ' statement with no message, for example an out-of-range index. A failed create or write
+        ' of the file instead jumps to Save_Failed, which removes the partly written file and
+        ' names it in the monitoring window and the log; that error does not reach the caller.
+        ' Errors from the folder lookup and creation above still reach the caller.
+        On Error GoTo Save_Failed
 
         ' Curve_Name_Count is the byte position within a data block, stepping by two.
         Dim Curve_Name_Count As Integer = 0
@@ -1340,6 +1343,16 @@ Partial Public Class Signature
 
                 Next Curve_Count
         End Select
+        Exit Sub
+
+Save_Failed:
+        ' Only a failed create or write of the file ends the save; any other error resumes at the
+        ' next statement.
+        If Not (TypeOf Err.GetException() Is IO.IOException Or TypeOf Err.GetException() Is UnauthorizedAccessException) Then Resume Next
+        Dim Save_Error As String = "Signature not saved: " & File_Name & " (" & Err.Description & ")"
+        Delete_Partial_Signature_File(File_Name)
+        Write_Monitor_Window(Save_Error)
+        Write_Log(Save_Error)
     End Sub
 
 End Class
