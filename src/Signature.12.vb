@@ -57,16 +57,30 @@ Partial Public Class Signature
                 Else
                     My.Computer.FileSystem.CreateDirectory(sub_dest_dir)
                 End If
-                ' Only files at the top of each subfolder move, so deeper folders make the delete
-                ' below throw.
+                ' Files at the top of each subfolder move here, and deeper folders are moved by the
+                ' nested call below before the delete.
                 For Each sub_Dir_Files As String In My.Computer.FileSystem.GetFiles(sub_source_dir, FileIO.SearchOption.SearchTopLevelOnly, "*.*")
                     File = Path.GetFileName(sub_Dir_Files)
                     My.Computer.FileSystem.MoveFile(sub_Dir_Files, Path.Combine(sub_source_dir, sub_dest_dir, File), True)
                 Next
+                Move_Directories(sub_source_dir, sub_dest_dir)
                 My.Computer.FileSystem.DeleteDirectory(sub_source_dir, FileIO.DeleteDirectoryOption.ThrowIfDirectoryNonEmpty)
             Next
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Move_Directories() Error")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Removes a signature file whose save failed part-way, so that no part-written file is left
+    ''' to be opened or loaded later. A file that cannot be removed is left as it is.
+    ''' </summary>
+    Private Sub Delete_Partial_Signature_File(ByVal File_Name As String)
+        Try
+            If My.Computer.FileSystem.FileExists(File_Name) Then
+                My.Computer.FileSystem.DeleteFile(File_Name)
+            End If
+        Catch ex As Exception
         End Try
     End Sub
 
