@@ -82,13 +82,16 @@ Partial Public Class Signature
         ' From here on, any failing statement is skipped and the next one runs. Errors from the
         ' folder checks, folder creation and moves above still reach the caller. Convert.ToByte
         ' throws for values outside 0 to 255, so an out-of-range value leaves its slot holding
-        ' what an earlier save put there, and the file is still written.
-        On Error Resume Next
+        ' what an earlier save put there, and the file is still written. A failed create or write
+        ' of the file instead ends the save at Save_Failed below, which removes the part written
+        ' and names the file in the monitoring window and the log; that error does not reach the
+        ' caller, the poll timer.
+        On Error GoTo Save_Failed
         File_Number = 0
         CurveCountChecker = 0
         ' Only as many bytes as listed are copied from each converted string into fixed header
-        ' positions. A string yielding fewer bytes leaves later slots unset under On Error Resume
-        ' Next.
+        ' positions. A string yielding fewer bytes leaves later slots unset, as the errors are
+        ' skipped.
         byHold = Global_Functions.StrToByteArray("TT")
         byFile_Header(0) = byHold(0)
         byFile_Header(1) = byHold(1)
@@ -1418,7 +1421,16 @@ Partial Public Class Signature
                     End Select
                 Next
         End Select
+        Exit Sub
 
+Save_Failed:
+        ' Only a failed create or write of the file ends the save; any other error resumes at the
+        ' next statement.
+        If Not (TypeOf Err.GetException() Is IOException Or TypeOf Err.GetException() Is UnauthorizedAccessException) Then Resume Next
+        Dim Save_Error As String = "Signature not saved: " & sFile & " (" & Err.Description & ")"
+        Delete_Partial_Signature_File(sFile)
+        Write_Monitor_Window(Save_Error)
+        Write_Log(Save_Error)
     End Sub
 
 End Class
