@@ -94,8 +94,15 @@ Partial Public Class Signature
             Exit Sub
         End If
 
-        ' The file is opened for appending.
+        ' The file is opened for appending. A file that cannot be opened leaves strOutput empty,
+        ' and the save then ends, naming the file in the monitoring window and the log.
         strOutput = My.Computer.FileSystem.OpenTextFileWriter(sFileName, True)
+        If strOutput Is Nothing Then
+            sFileContent = "Signature not saved: " & sFileName & " (" & Err.Description & ")"
+            Write_Monitor_Window(sFileContent)
+            Write_Log(sFileContent)
+            Exit Sub
+        End If
         sFileContent = ""
 
         If map_TriggerMode <= 1 Then
@@ -221,8 +228,14 @@ Partial Public Class Signature
         End If
 
         ' There is no existence check here, and the file is opened for appending, so an existing
-        ' file gets these rows added after its current content.
+        ' file gets these rows added after its current content. A file that cannot be opened
+        ' leaves strOutput empty, and the save then ends with the message a failed .sig save
+        ' shows.
         strOutput = My.Computer.FileSystem.OpenTextFileWriter(sFileName, True)
+        If strOutput Is Nothing Then
+            MessageBox.Show("Error Saving Signature.  Please Try Resaving.", "Saving Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         sFileContent = ""
 
