@@ -258,7 +258,8 @@ Partial Public Class Signature
     Public Sub Recall_Sig_From_Monitor()
 
         ' With On Error Resume Next, a failing statement is skipped and the rest still runs. That
-        ' includes the hard-hit save and re-enabling the buttons.
+        ' includes the hard-hit save; an error in that save is reported before the buttons are
+        ' re-enabled.
         On Error Resume Next
 
 
@@ -287,12 +288,15 @@ Partial Public Class Signature
 
                 ' This is the CCMC case: the upper byte of Map(2, 7) is &H50. The CCM curve is
                 ' then looked up through the position curve. A position outside 35 to 284 repeats
-                ' the previous point. At jj = 35 that is index 34, which this loop never writes.
+                ' the previous point. At jj = 35 there is no previous point, so the direct value is
+                ' used.
                 If (Map(2, 7) And &HFF00) = &H5000 Then '---------CCMC
                     If (PosCurve(v, jj) >= 35 And PosCurve(v, jj) <= 284) Then
                         iCCM_Curve(v, jj) = CCMCurve(v, PosCurve(v, jj))
-                    Else
+                    ElseIf jj > 35 Then
                         iCCM_Curve(v, jj) = iCCM_Curve(v, jj - 1)
+                    Else
+                        iCCM_Curve(v, jj) = CCMCurve(v, jj)
 
                     End If
                 Else
@@ -356,6 +360,7 @@ Partial Public Class Signature
 
         lblFileName.Text = "Downloaded From Press At " & Date.Now
         Dim Path_Info As String
+        Err.Clear()
         'Automatically collect the HardHit Signature from the press if the network is established plus HardHit Signal or HighEnv has occured.
         If (Monitor_Mode(13) = True) Or (Monitor_Mode(14) = True) Then
 
@@ -389,6 +394,10 @@ Partial Public Class Signature
                 End If
             End If
 
+        End If
+
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, Microsoft.VisualBasic.MsgBoxStyle.Exclamation, "Signature Error")
         End If
 
         ' The pending alarm-signature flag is cleared once a monitor signature has been recalled.
