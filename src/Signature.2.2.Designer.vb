@@ -83,13 +83,13 @@ Partial Class Signature
         'OpenOverlaySig
         '
         Me.OpenOverlaySig.DefaultExt = "sws"
-        Me.OpenOverlaySig.Filter = """Signature Files (*.swsx)|*.swsx|Pre-2009 Signature Files (*.sws; *.sig)|*.sws; *." &
-            "sig""."
+        Me.OpenOverlaySig.Filter = "Signature Files (*.swsx)|*.swsx|Pre-2009 Signature Files (*.sws; *.sig)|*.sws; *." &
+            "sig"
         '
         'OpenFile
         '
         Me.OpenFile.DefaultExt = "sws"
-        Me.OpenFile.Filter = "Signature Files (*.swsx)|*.swsx|Pre-2009 Signature Files (*.sws; *.sig)|*.sws; *.sig""."
+        Me.OpenFile.Filter = "Signature Files (*.swsx)|*.swsx|Pre-2009 Signature Files (*.sws; *.sig)|*.sws; *.sig"
         Me.OpenFile.InitialDirectory = "C:\Program Files\BranoLia\Signature Viewer\Samples"
         Me.OpenFile.ReadOnlyChecked = True
         '
