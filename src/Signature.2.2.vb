@@ -42,11 +42,10 @@ Partial Public Class Signature
             ' Each curve header is 32 bytes from 208, and its fields use the first 23 bytes. For
             ' example, curve 2 spans 272 to 303 and is read from 272 to 294.
             For iCurve = 0 To iFile_Header(4) - 1
-                ' Fields 0 to 2 parse the text form of the value as base 16, so text that is not
-                ' hex digits throws and ends the decode.
-                iCurve_Header(iCurve, 0) = Convert.ToInt32(CStr(Global_Variables.returnSignature(208 + iCurve * 32)), 16)
-                iCurve_Header(iCurve, 1) = Convert.ToInt32(CStr(Global_Variables.returnSignature(209 + iCurve * 32)), 16)
-                iCurve_Header(iCurve, 2) = Convert.ToInt32(CStr(Global_Variables.returnSignature(210 + iCurve * 32)), 16)
+                ' Fields 0 to 2 take the byte value itself, read back through its hex text.
+                iCurve_Header(iCurve, 0) = Convert.ToInt32(Hex(Global_Variables.returnSignature(208 + iCurve * 32)), 16)
+                iCurve_Header(iCurve, 1) = Convert.ToInt32(Hex(Global_Variables.returnSignature(209 + iCurve * 32)), 16)
+                iCurve_Header(iCurve, 2) = Convert.ToInt32(Hex(Global_Variables.returnSignature(210 + iCurve * 32)), 16)
                 ' Two-byte fields are passed with the byte at the higher address first.
                 iCurve_Header(iCurve, 3) = CInt(Global_Functions.Convert_Hex_BitShift(Global_Variables.returnSignature(212 + iCurve * 32), Global_Variables.returnSignature(211 + iCurve * 32)))
                 iCurve_Header(iCurve, 4) = Convert.ToInt32(Hex(Global_Variables.returnSignature(213 + iCurve * 32)), 16)
