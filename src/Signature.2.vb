@@ -375,12 +375,14 @@ Partial Public Class Signature
                 If bRev2 = True Then
                     ' Under this map flag and model, the CCM sample is looked up by the position
                     ' curve rather than by index. A position outside 35..284 repeats the previous
-                    ' sample.
+                    ' sample, or uses its own index at the first sample of the window.
                     If (Map(2, 7) And &HFF00) = &H5000 And (iMonModel = 10 Or iMonModel = 11) Then
                         If PosCurve(j, i) >= 35 And PosCurve(j, i) <= 284 Then
                             iCCM_Curve(j, i) = CCMCurve(j, PosCurve(j, i))
-                        Else
+                        ElseIf i > iStart_Sig Then
                             iCCM_Curve(j, i) = iCCM_Curve(j, i - 1)
+                        Else
+                            iCCM_Curve(j, i) = CCMCurve(j, i)
                         End If
                     Else
                         iCCM_Curve(j, i) = CCMCurve(j, i)
