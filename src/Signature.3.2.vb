@@ -23,7 +23,7 @@ Partial Public Class Signature
             If returnSignature(4030) = 0 Then
                 sTest &= Hex(returnSignature(4030)) & "0"
             Else
-                sTest &= Hex(returnSignature(4030))
+                sTest &= Hex(returnSignature(4030)).PadLeft(2, "0"c)
             End If
             If sTest = Nothing Then
                 sMain_Header_Setpoints(0, 0) = 0
@@ -40,7 +40,7 @@ Partial Public Class Signature
             If returnSignature(4032) = 0 Then
                 sTest &= Hex(returnSignature(4032)) & "0"
             Else
-                sTest &= Hex(returnSignature(4032))
+                sTest &= Hex(returnSignature(4032)).PadLeft(2, "0"c)
             End If
             If sTest = Nothing Then
                 sMain_Header_Setpoints(1, 0) = 0
@@ -59,7 +59,7 @@ Partial Public Class Signature
                 If returnSignature(4040) = 0 Then
                     sTest &= Hex(returnSignature(4040)) & "0"
                 Else
-                    sTest &= Hex(returnSignature(4040))
+                    sTest &= Hex(returnSignature(4040)).PadLeft(2, "0"c)
                 End If
                 If sTest = Nothing Then
                     sMain_Header_Setpoints(5, 0) = 0
@@ -75,7 +75,7 @@ Partial Public Class Signature
                 If returnSignature(4042) = 0 Then
                     sTest &= Hex(returnSignature(4042)) & "0"
                 Else
-                    sTest &= Hex(returnSignature(4042))
+                    sTest &= Hex(returnSignature(4042)).PadLeft(2, "0"c)
                 End If
                 If sTest = Nothing Then
                     sMain_Header_Setpoints(6, 0) = 0
