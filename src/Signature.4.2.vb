@@ -32,9 +32,9 @@ Partial Public Class Signature
             Next
 
             For i = 0 To iFile_Header(4) - 1
-                iCurve_Header(i, 0) = Convert.ToInt32(CStr(returnOverlay(208 + (i * 32))), 16)
-                iCurve_Header(i, 1) = Convert.ToInt32(CStr(returnOverlay(209 + (i * 32))), 16)
-                iCurve_Header(i, 2) = Convert.ToInt32(CStr(returnOverlay(210 + (i * 32))), 16)
+                iCurve_Header(i, 0) = Convert.ToInt32(Hex(returnOverlay(208 + (i * 32))), 16)
+                iCurve_Header(i, 1) = Convert.ToInt32(Hex(returnOverlay(209 + (i * 32))), 16)
+                iCurve_Header(i, 2) = Convert.ToInt32(Hex(returnOverlay(210 + (i * 32))), 16)
                 ' For each two-byte field, the byte at the higher offset supplies the leading hex
                 ' digits and the lower offset the trailing ones.
                 iCurve_Header(i, 3) = Convert.ToInt32((Hex(returnOverlay(212 + (i * 32))) & Add_Zero_Overlay_Hex(211 + (i * 32))), 16)       'Curve Color
