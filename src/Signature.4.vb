@@ -225,10 +225,10 @@ Partial Public Class Signature
             ' Eleven setpoints (rows 0 to 10), 4 bytes each, read from the highest address down.
             ' For example, j = 4 reads bytes 1723 to 1720 into row 1.
             For lx = 1719 + j To 1716 + j Step -1
-                ' Hex of a zero byte is the single digit "0", so a second "0" is appended to keep
+                ' Hex of a byte below 16 is a single digit, so a leading "0" is added to keep
                 ' that byte two digits wide.
-                If returnSignature(lx) = 0 Then
-                    sTemp = sTemp & Hex(returnSignature(lx)) & "0"
+                If Len(Hex(returnSignature(lx))) = 1 Then
+                    sTemp = sTemp & "0" & Hex(returnSignature(lx))
                 Else
                     sTemp = sTemp & Hex(returnSignature(lx))
                 End If
@@ -267,8 +267,8 @@ Partial Public Class Signature
                 ' The hi band sits 256 bytes after the first band, and the lo band a further 256
                 ' bytes on.
                 For lx = 1975 + j To 1972 + j Step -1
-                    If returnSignature(lx) = 0 Then
-                        sTemp = sTemp & Hex(returnSignature(lx)) & "0"
+                    If Len(Hex(returnSignature(lx))) = 1 Then
+                        sTemp = sTemp & "0" & Hex(returnSignature(lx))
                     Else
                         sTemp = sTemp & Hex(returnSignature(lx))
                     End If
@@ -282,8 +282,8 @@ Partial Public Class Signature
 
                 'Lo Setpoints
                 For lx = 2231 + j To 2228 + j Step -1
-                    If returnSignature(lx) = 0 Then
-                        sTemp = sTemp & Hex(returnSignature(lx)) & "0"
+                    If Len(Hex(returnSignature(lx))) = 1 Then
+                        sTemp = sTemp & "0" & Hex(returnSignature(lx))
                     Else
                         sTemp = sTemp & Hex(returnSignature(lx))
                     End If
