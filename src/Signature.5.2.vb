@@ -164,10 +164,10 @@ Partial Public Class Signature
                         lblHiEnv_Signal.Text = Math.Round(Capacity(3) / (10 ^ Updated_DP) * ((iSignature_Curve(3, Degree - My_Degree) - 1024) / 1024), Updated_DP)
                         lblLowEnv_Signal.Text = Math.Round(Capacity(4) / (10 ^ Updated_DP) * ((iSignature_Curve(4, Degree - My_Degree) - 1024) / 1024), Updated_DP)
 
-                        lblOverlay_Load.Text = Math.Round(Capacity(6) / (10 ^ Updated_DP) * ((iOverlay_Curve(6, Degree - My_Degree) - 1024) / 1024), Updated_DP)
-                        lblOverlay_CCM.Text = Math.Round(Capacity(7) / (10 ^ Updated_DP) * ((iOverlay_Curve(7, Degree - My_Degree) - 1024) / 1024), Updated_DP)
-                        lblOverlay_HiEnv.Text = Math.Round(Capacity(8) / (10 ^ Updated_DP) * ((iOverlay_Curve(8, Degree - My_Degree) - 1024) / 1024), Updated_DP)
-                        lblOverlay_LowEnv.Text = Math.Round(Capacity(9) / (10 ^ Updated_DP) * ((iOverlay_Curve(9, Degree - My_Degree) - 1024) / 1024), Updated_DP)
+                        lblOverlay_Load.Text = Math.Round(Capacity(6) / (10 ^ Updated_DP) * ((iSignature_Curve(6, Degree - My_Degree) - 1024) / 1024), Updated_DP)
+                        lblOverlay_CCM.Text = Math.Round(Capacity(7) / (10 ^ Updated_DP) * ((iSignature_Curve(7, Degree - My_Degree) - 1024) / 1024), Updated_DP)
+                        lblOverlay_HiEnv.Text = Math.Round(Capacity(8) / (10 ^ Updated_DP) * ((iSignature_Curve(8, Degree - My_Degree) - 1024) / 1024), Updated_DP)
+                        lblOverlay_LowEnv.Text = Math.Round(Capacity(9) / (10 ^ Updated_DP) * ((iSignature_Curve(9, Degree - My_Degree) - 1024) / 1024), Updated_DP)
 
                     End If
 
