@@ -111,9 +111,9 @@ Partial Public Class Signature
             For i = 0 To iFile_Header(4) - 1 'loops to check curve headers in file
                 ' Each curve header is 32 bytes, the first starting at 208 (192 + 16); the third
                 ' curve's header starts at 272.
-                iCurve_Header(i, 0) = Convert.ToInt32(returnOverlay(192 + 16 + (i * 32)), 16)   ' if 2, cap vs time; if 0 vs set pt
-                iCurve_Header(i, 1) = Convert.ToInt32(returnOverlay(192 + 17 + (i * 32)), 16)   ' channel number
-                iCurve_Header(i, 2) = Convert.ToInt32(returnOverlay(192 + 18 + (i * 32)), 16)   ' capacity had to hex the value because of the endian type
+                iCurve_Header(i, 0) = Convert.ToInt32(Hex(returnOverlay(192 + 16 + (i * 32))), 16)   ' if 2, cap vs time; if 0 vs set pt
+                iCurve_Header(i, 1) = Convert.ToInt32(Hex(returnOverlay(192 + 17 + (i * 32))), 16)   ' channel number
+                iCurve_Header(i, 2) = Convert.ToInt32(Hex(returnOverlay(192 + 18 + (i * 32))), 16)   ' capacity had to hex the value because of the endian type
                 ' Two-byte fields are little-endian: the byte at the higher offset forms the
                 ' leading hex digits. The low byte must come out as two digits, so a high 01 and a
                 ' low 05 must join as "105", which is 261.
@@ -228,24 +228,24 @@ Partial Public Class Signature
         For c = 4 To 43
             sMain_Header_Overlay(3) = sMain_Header_Overlay(3) & Convert.ToChar(returnOverlay(c))
         Next c
-        Trim(sMain_Header_Overlay(3))
+        sMain_Header_Overlay(3) = Trim(sMain_Header_Overlay(3))
 
         For c = 44 To 83
             sMain_Header_Overlay(4) = sMain_Header_Overlay(4) & Convert.ToChar(returnOverlay(c))
         Next c
-        Trim(sMain_Header_Overlay(4))
+        sMain_Header_Overlay(4) = Trim(sMain_Header_Overlay(4))
         For c = 84 To 123
             sMain_Header_Overlay(5) = sMain_Header_Overlay(5) & Convert.ToChar(returnOverlay(c))
         Next c
-        Trim(sMain_Header_Overlay(5))
+        sMain_Header_Overlay(5) = Trim(sMain_Header_Overlay(5))
         For c = 124 To 163
             sMain_Header_Overlay(6) = sMain_Header_Overlay(6) & Convert.ToChar(returnOverlay(c))
         Next c
-        Trim(sMain_Header_Overlay(6))
+        sMain_Header_Overlay(6) = Trim(sMain_Header_Overlay(6))
         For c = 164 To 203
             sMain_Header_Overlay(7) = sMain_Header_Overlay(7) & Convert.ToChar(returnOverlay(c))
         Next c
-        Trim(sMain_Header_Overlay(7))
+        sMain_Header_Overlay(7) = Trim(sMain_Header_Overlay(7))
         For c = 204 To 207
             sMain_Header_Overlay(8) = sMain_Header_Overlay(8) & Convert.ToChar(returnOverlay(c))
         Next c
@@ -320,10 +320,10 @@ Partial Public Class Signature
         returnhex_One = Nothing
         For k = 0 To 40 Step 4
             ' Eleven four-byte capacity groups sit at 1716 to 1759, each read from its highest
-            ' byte down. A zero byte is written as "00" so it still takes two digits.
+            ' byte down. A byte below 16 gets a leading "0" so it still takes two digits.
             For i = 1719 + k To 1716 + k Step -1  ' Hit the section for Capacity
-                If returnOverlay(i) = 0 Then
-                    returnhex_One = returnhex_One & Hex(returnOverlay(i)) & "0"
+                If returnOverlay(i) < 16 Then
+                    returnhex_One = returnhex_One & "0" & Hex(returnOverlay(i))
                 Else
                     returnhex_One = returnhex_One & Hex(returnOverlay(i))
                 End If
@@ -487,7 +487,7 @@ Partial Public Class Signature
                 End If
                 returnhex_One = Nothing
             Next k
-            nTmSigInverval = (iSigTime(1) - iSigTime(0))
+            nTmSigInverval = (iSigTime_Overlay(1) - iSigTime_Overlay(0))
         End If
 
     End Sub
