@@ -12,11 +12,9 @@ Partial Public Class Signature
     ''' holds the curve count, and that count drives both later passes.
     ''' </summary>
     Sub Save_Signature_File(ByVal sFileName As String)
-        ' Under On Error Resume Next a failing statement is skipped and the save carries on. A
-        ' CByte overflow leaves that buffer byte as it was, a short StrToByteArray result leaves
-        ' the missing bytes as they were, and a failed append leaves the file short. None of this
-        ' is reported to the caller.
-        On Error Resume Next
+        ' Errors are not trapped here. A CByte overflow, a short StrToByteArray result or a failed
+        ' write stops the save at that statement and the error is raised to the caller.
+        On Error GoTo 0
         Dim ichnls As Integer
         Dim iTotal_Curve_Bytes As Integer = 0
         ichnls = 0
