@@ -302,10 +302,19 @@ Partial Public Class Signature
                                     lblHiEnv.Text = "CH3 / CH8"
                                     lblLowEnv.Text = "CH4 / CH9"
                                 End If
-                                lblLoad_Signal.Text = Format(iSignature(6, Degree - iDegree, 0) / 10 ^ Updated_DP, Sig_DP_String)
-                                lblCCM_Signal.Text = Format(iSignature(7, Degree - iDegree, 0) / 10 ^ Updated_DP, Sig_DP_String)
-                                lblHiEnv_Signal.Text = Format(iSignature(8, Degree - iDegree, 0) / 10 ^ Updated_DP, Sig_DP_String)
-                                lblLowEnv_Signal.Text = Format(iSignature(9, Degree - iDegree, 0) / 10 ^ Updated_DP, Sig_DP_String)
+                                lblLoad_Signal.Text = Format(iSignature(1, Degree - iDegree, 0) / 10 ^ Updated_DP, Sig_DP_String)
+                                lblCCM_Signal.Text = Format(iSignature(2, Degree - iDegree, 0) / 10 ^ Updated_DP, Sig_DP_String)
+                                lblHiEnv_Signal.Text = Format(iSignature(3, Degree - iDegree, 0) / 10 ^ Updated_DP, Sig_DP_String)
+                                lblLowEnv_Signal.Text = Format(iSignature(4, Degree - iDegree, 0) / 10 ^ Updated_DP, Sig_DP_String)
+                                lblOverlay_Load.Text = Format(iSignature(6, Degree - iDegree, 0) / 10 ^ Updated_DP, Sig_DP_String)
+                                lblOverlay_CCM.Text = Format(iSignature(7, Degree - iDegree, 0) / 10 ^ Updated_DP, Sig_DP_String)
+                                If bTwoChan Then
+                                    lblOverlay_HiEnv.Text = "---"
+                                    lblOverlay_LowEnv.Text = "---"
+                                Else
+                                    lblOverlay_HiEnv.Text = Format(iSignature(8, Degree - iDegree, 0) / 10 ^ Updated_DP, Sig_DP_String)
+                                    lblOverlay_LowEnv.Text = Format(iSignature(9, Degree - iDegree, 0) / 10 ^ Updated_DP, Sig_DP_String)
+                                End If
 
                             End If
 
