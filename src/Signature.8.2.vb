@@ -33,11 +33,9 @@ Partial Public Class Signature
         Dim offset As Integer
         Dim m, channel_data_type As Integer
 
-        ' Every failing statement is skipped and the routine carries on, so no exception ever
-        ' reaches the caller. A failed Convert.ToByte leaves that byte of the shared buffer as it
-        ' was for the previous curve. A failed write leaves the file short while the appends that
-        ' follow still run.
-        On Error Resume Next
+        ' No error is skipped: a failed Convert.ToByte or a failed write ends the routine and the
+        ' exception reaches the caller, so a partial save is never reported as complete.
+        On Error GoTo 0
 
         offset = 0
         channel_data_type = 0
@@ -52,7 +50,7 @@ Partial Public Class Signature
         ' Only the characters of the literal are copied. The next fields start at 56, 76, 108 and
         ' 184, so the rest of each field's space keeps whatever byFile_Header already held. Each
         ' copy assumes StrToByteArray returns at least as many bytes as are indexed; a shorter
-        ' result makes the missing copies fail silently.
+        ' result raises an error that reaches the caller.
         byHold = StrToByteArray("COMPANY NAME") : byFile_Header(24) = byHold(0) : byFile_Header(25) = byHold(1) : byFile_Header(26) = byHold(2) : byFile_Header(27) = byHold(3) : byFile_Header(28) = byHold(4) : byFile_Header(29) = byHold(5)
         byFile_Header(30) = byHold(6) : byFile_Header(31) = byHold(7) : byFile_Header(32) = byHold(8) : byFile_Header(33) = byHold(9) : byFile_Header(34) = byHold(10) : byFile_Header(35) = byHold(11)
         byHold = StrToByteArray("DIE NAME") : byFile_Header(56) = byHold(0) : byFile_Header(57) = byHold(1) : byFile_Header(58) = byHold(2) : byFile_Header(59) = byHold(3) : byFile_Header(60) = byHold(4) : byFile_Header(61) = byHold(5) : byFile_Header(62) = byHold(6) : byFile_Header(63) = byHold(7)
@@ -137,7 +135,7 @@ Partial Public Class Signature
                     ' and dual mode byte 0 is always 1.
                     byCurve_Single_Header(0) = Convert.ToByte(1) 'CH1
                     ' Bytes 3-8 are identical for every curve in every mode. Hardware_DP_Int must
-                    ' lie in 0-255, or Convert.ToByte fails and byte 8 keeps its previous value.
+                    ' lie in 0-255, or Convert.ToByte raises an error that ends the save.
                     byCurve_Single_Header(3) = Convert.ToByte(250)
                     byCurve_Single_Header(4) = Convert.ToByte(0)
                     byCurve_Single_Header(5) = Convert.ToByte(2)
