@@ -37,12 +37,13 @@ Partial Public Class Signature
         ' The six parts are kept separately and then joined. None is zero-padded, so single-digit
         ' months, days, hours, minutes and seconds appear as one digit, and the names do not sort
         ' by time as plain text.
-        time_formated(0) = Date.Now.Year
-        time_formated(1) = Date.Now.Month
-        time_formated(2) = Date.Now.Day
-        time_formated(3) = Date.Now.Hour
-        time_formated(4) = Date.Now.Minute
-        time_formated(5) = Date.Now.Second
+        Dim save_time As Date = Date.Now
+        time_formated(0) = save_time.Year
+        time_formated(1) = save_time.Month
+        time_formated(2) = save_time.Day
+        time_formated(3) = save_time.Hour
+        time_formated(4) = save_time.Minute
+        time_formated(5) = save_time.Second
 
         ' Hyphens separate the time parts because a colon is not allowed in a Windows file name.
         ' The layout is year-month-day, one space, then hour-minute-second.
