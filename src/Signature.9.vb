@@ -7,10 +7,12 @@ Partial Public Class Signature
 
     Public Sub Save_Signature_File(ByVal sFileName As String)
 
-        ' Any statement that raises an error is skipped, and execution carries on with the next
-        ' one. A failed conversion or write leaves the old bytes in place and never reaches the
-        ' caller. The only error the user ever sees is the Case Else message.
-        On Error Resume Next
+        ' A statement that raises an error is skipped, and execution carries on with the next
+        ' one, so a failed conversion leaves the old byte in place. A failed create or write of
+        ' the file instead ends the save at Save_Failed below, which removes the part written and
+        ' shows the same message as the Case Else for an unrecognised channel layout. No error
+        ' reaches the caller.
+        On Error GoTo Save_Failed
 
         Dim iPlace As Integer = 0
         Dim iTotal_Number_Curves As Integer = 0
@@ -228,7 +230,7 @@ Partial Public Class Signature
 
                     byCurve_Single_Header(7) = Convert.ToByte(0)
                     ' Hardware_DP_Int must fit in a byte. Otherwise byte 8 keeps its previous
-                    ' value under On Error Resume Next.
+                    ' value, as the error is skipped.
                     byCurve_Single_Header(8) = Convert.ToByte(Hardware_DP_Int)
 
 
@@ -1177,8 +1179,8 @@ Partial Public Class Signature
                                     ' 1024 / 100 + 1024 = 1536. CInt rounds halves to even, so a
                                     ' sample of 25 at a capacity of 2048 gives 1036.5, which
                                     ' becomes 1036. A zero capacity makes the division or the CInt
-                                    ' fail. Under On Error Resume Next, Hi_Lo_Byte is then skipped
-                                    ' and the bytes from the previous Hi_Lo_Byte call are stored
+                                    ' fail. That error is skipped, so Hi_Lo_Byte is not called and
+                                    ' the bytes from the previous Hi_Lo_Byte call are stored
                                     ' instead.
                                     Hi_Lo_Byte(CInt(Sigs(c, byCurve_Single_Header(6) + (d / 2)) * 1024 / map_Capacity(c) + 1024))
                                 End If
@@ -1487,8 +1489,14 @@ Partial Public Class Signature
 
 
         End Select
+        Exit Sub
 
-
+Save_Failed:
+        ' Only a failed create or write of the file ends the save; any other error resumes at the
+        ' next statement.
+        If Not (TypeOf Err.GetException() Is IOException Or TypeOf Err.GetException() Is UnauthorizedAccessException) Then Resume Next
+        Delete_Partial_Signature_File(sFileName)
+        MessageBox.Show("Error Saving Signature.  Please Try Resaving.", "Saving Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
 
