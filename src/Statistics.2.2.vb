@@ -77,7 +77,7 @@ Partial Public Class Statistics
         For channel = 0 To 4
             ' Unlike the other clears, this writes a non-zero value. For any non-zero Map(channel,
             ' 21) the expression works out to 1024, e.g. 50 * 1024 / 50 = 1024.
-            Write_Map(channel, 34) = CInt((Map(channel, 21) * 1024) / Map(channel, 21))
+            If Map(channel, 21) <> 0 Then Write_Map(channel, 34) = CInt((Map(channel, 21) * 1024) / Map(channel, 21))
         Next
         Write_bits(14) = True
     End Sub
@@ -131,7 +131,7 @@ Partial Public Class Statistics
     Private Sub btnClear_Inner_LowestLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear_Inner_LowestLoad.Click
         For channel = 5 To 9
             ' Same reset value as the outer group, 1024 whenever Map(channel, 21) is non-zero.
-            Write_Map(channel, 34) = CInt((Map(channel, 21) * 1024) / Map(channel, 21))
+            If Map(channel, 21) <> 0 Then Write_Map(channel, 34) = CInt((Map(channel, 21) * 1024) / Map(channel, 21))
         Next
         Write_bits(45) = True
     End Sub
