@@ -62,6 +62,12 @@ Partial Public Class job_display
                 Set_Backcolor_To_White()
             ElseIf TabControl1.SelectedTab.Text = Job_tab_DeleteJob Then
 
+                'check for selected job
+                If lstJob_Delete.SelectedItem Is Nothing Then
+                    MsgBox("You must select a job to delete")
+                    Return
+                End If
+
                 'see if job being deleted is currently loaded
                 If lstJob_Delete.SelectedItem.ToString = Main.txtJobNumber.Text & "." & Main.txtJobName.Text & ".dat" Or lstJob_Delete.SelectedItem.ToString = Main.txtJobName.Text & ".dat" Or lstJob_Delete.SelectedItem.ToString = Main.txtJobNumber.Text & ".dat" Then
                     ' The same three file name forms as on the edit tab block a delete.
@@ -103,7 +109,8 @@ Partial Public Class job_display
                         A = 1
                         jobnm = Mid(lstJob_Delete.SelectedItem.ToString, A, Lengt - (A + 3))
                     Else
-                        jobnm = Microsoft.VisualBasic.Left(lstJob_Delete.SelectedItem.ToString, A - 2)
+                        ' A is the length of the leading job number, so "006.Gadget.dat" gives "006".
+                        jobnm = Microsoft.VisualBasic.Left(lstJob_Delete.SelectedItem.ToString, A)
                     End If
                 End If
 
