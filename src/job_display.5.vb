@@ -7,14 +7,16 @@ Partial Public Class job_display
     ''' numbers here must match every other reader of the table.
     ''' </summary>
     Private Sub lstJobEdit_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstJobEdit.SelectedIndexChanged
-        ' The reader is opened before the Try block. If the list has no selected item, or the file
-        ' cannot be opened, the exception leaves this handler without the MsgBox or the Close in
-        ' Finally. The file path is Data_Dir & "\Job\" & the list text.
-        Dim mySR As New System.IO.StreamReader(Data_Dir & "\Job\" & lstJobEdit.SelectedItem.ToString)
+        ' Nothing is read when the list has no selected item. The reader is opened inside the Try
+        ' block, so a file that cannot be opened is reported by the MsgBox below.
+        ' The file path is Data_Dir & "\Job\" & the list text.
+        If lstJobEdit.SelectedItem Is Nothing Then Exit Sub
+        Dim mySR As System.IO.StreamReader = Nothing
         Dim SRead As String = ""
         Dim j As Integer = 0
         Dim V As Object
         Try
+            mySR = New System.IO.StreamReader(Data_Dir & "\Job\" & lstJobEdit.SelectedItem.ToString)
             ' Only the tonnage mode slot is cleared before reading. Every other slot keeps the
             ' previous job's value when this file has no line for it, so a file without
             ' Tonnage_Mode leaves the combo blank instead of showing the last job's mode.
@@ -23,12 +25,12 @@ Partial Public Class job_display
             ' whatever text follows "=" reaches the table and the boxes.
             Do Until mySR.EndOfStream
                 SRead = mySR.ReadLine
-                ' Each line is split on every "=" and only V(1) is kept, so a value that itself
-                ' contains "=" is cut at its first one. For example, "Description=a=b" stores "a".
+                ' Each line is split at its first "=" only, so a value that itself contains "="
+                ' is kept whole. For example, "Description=a=b" stores "a=b".
                 ' A line with no "=" gives a one-element array; if that line exactly equals a key
                 ' such as "Name", reading V(1) throws, and the Catch below skips the rest of the
                 ' file and all text box updates.
-                V = SRead.Split("=")
+                V = SRead.Split(New Char() {"="c}, 2)
                 ' Keys are matched exactly and by case, and spaces around "=" stay in the key and
                 ' value, so "Name = x" matches nothing. Unmatched keys, blank lines and comment
                 ' lines are ignored. If a key appears twice, the later line wins.
@@ -761,7 +763,7 @@ Partial Public Class job_display
         Finally
             ' Runs after both success and a caught error, so the job file is released before
             ' another job is selected.
-            mySR.Close()
+            If mySR IsNot Nothing Then mySR.Close()
         End Try
     End Sub
 End Class
