@@ -56,9 +56,12 @@ Partial Public Class job_display
 
         Directory_Files = Detected_Dir.GetFiles("*.dat")
 
-        ' With no .dat files the text box is left unchanged. A missing Job folder makes GetFiles
+        ' With no .dat files the text box is set to 000. A missing Job folder makes GetFiles
         ' throw.
-        If Directory_Files.Length = 0 Then Exit Sub
+        If Directory_Files.Length = 0 Then
+            txtJobNumber.Text = Free_No_Value
+            Exit Sub
+        End If
         ' Free_No = "Yes" means the candidate number is already used by a file, so the loop keeps
         ' trying the next value. The loop stops at the first value no file matches. For example,
         ' with 000.dat, 001.dat and 003.dat, the result is 2.
