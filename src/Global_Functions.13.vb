@@ -391,6 +391,10 @@ Partial Module Global_Functions
         Catch ex As Exception
             ' By the time this runs, the old file has already been truncated. The file on disk may
             ' therefore hold only part of the settings. The exception detail is not shown.
+            Try
+                s.Close()
+            Catch
+            End Try
             MessageBox.Show("Write Job Settings Dat Error", "Job Settings Dat Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 

@@ -351,6 +351,10 @@ Partial Module Global_Functions
         Catch ex
             ' The exception detail is not shown or logged, and the caller is not told that the
             ' save failed; the only sign is this message box.
+            Try
+                strFile.Close()
+            Catch
+            End Try
             MessageBox.Show("Write Job Settings Dat Error", "Job Settings Dat Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 

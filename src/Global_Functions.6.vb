@@ -502,6 +502,10 @@ SkipToExit:
             Job_Created = "Yes"
         Catch ex As Exception
             ' On a write error nothing is logged, and Job_Created keeps the "No" set at the start.
+            Try
+                textWriter.Close()
+            Catch
+            End Try
             MessageBox.Show("Write Job Settings Dat Error", "Job Settings Dat Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub

@@ -354,6 +354,10 @@ Partial Public Class job_display
         Catch ex As Exception
             ' Only the generic message is shown. The exception detail is not logged, and the input
             ' boxes keep their text.
+            Try
+                oWrite.Close()
+            Catch
+            End Try
             MessageBox.Show("Write Job Settings Dat Error", "Job Settings Dat Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub

@@ -340,6 +340,10 @@ dbl_break:
         Catch ex As Exception
             ' Any error while writing shows this box and ends the save. By this point the
             ' previously selected job file has already been deleted.
+            Try
+                File.Close()
+            Catch
+            End Try
             MessageBox.Show("Write Job Settings Dat Error", "Job Settings Dat Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
