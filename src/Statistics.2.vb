@@ -99,9 +99,8 @@ Partial Public Class Statistics
     Private Sub btnClear_LowestLoad_Click(sender As Object, e As EventArgs) Handles btnClear_LowestLoad.Click
         For channel = 0 To 4
             ' For any nonzero capacity this comes to 1024, so lowest load is reset to 1024 rather
-            ' than to 0 like the other fields. With a zero capacity there is no valid quotient,
-            ' and the click throws.
-            Write_Map(channel, 34) = CInt((map_Capacity(channel) * 1024) / map_Capacity(channel))
+            ' than to 0 like the other fields. A channel with a zero capacity is left unchanged.
+            If map_Capacity(channel) <> 0 Then Write_Map(channel, 34) = CInt((map_Capacity(channel) * 1024) / map_Capacity(channel))
         Next
         Write_bits(14) = True
     End Sub
@@ -151,8 +150,8 @@ Partial Public Class Statistics
 
     Private Sub btnClear_Inner_LowestLoad_Click(sender As Object, e As EventArgs) Handles btnClear_Inner_LowestLoad.Click
         For channel = 5 To 9
-            ' Same reset to 1024 as the outer group, with the same throw on a zero capacity.
-            Write_Map(channel, 34) = CInt((map_Capacity(channel) * 1024) / map_Capacity(channel))
+            ' Same reset to 1024 as the outer group, skipping a zero capacity the same way.
+            If map_Capacity(channel) <> 0 Then Write_Map(channel, 34) = CInt((map_Capacity(channel) * 1024) / map_Capacity(channel))
         Next
         Write_bits(45) = True
     End Sub
