@@ -844,6 +844,7 @@ Partial Public Class Main
                 'Show error message
                 If MsgBox("No network interface was detected." & vbCrLf & "Connect to the network and try again." & vbCrLf & vbCrLf & "Do you still wish to run TalsaRo?", MsgBoxStyle.YesNo, "TalsaRo - Network Error") = MsgBoxResult.No Then
                     Me.Close()
+                    Exit Sub
                 End If
 
             End If
