@@ -498,8 +498,10 @@ Partial Public Class Main
             bHexBytes(13) = &H29
             bHexBytes(14) = &HD
 
-            ' Legacy frames set the reply size directly instead of calling CalculateRecieveBytes.
-            Serial.ReceivedBytesThreshold = 49
+            ' Legacy frames set the reply size directly instead of calling CalculateRecieveBytes:
+            ' the page 91 reply, 41 bytes, or 49 for models 2 and 3.
+            Serial.ReceivedBytesThreshold = 41
+            If iMonModel = 3 OrElse iMonModel = 2 Then Serial.ReceivedBytesThreshold += 8
             TCPBytesExpected = Serial.ReceivedBytesThreshold
 
             SendLength = 14
