@@ -76,10 +76,9 @@ Partial Public Class Main
                     Exit Sub
                 Case 25
                     Child_Configure.txtLRLoad_Cell.Text = z
-                    ' The typed text stays in the load-cell box even when rejected. VB compares a
-                    ' String with Nothing as an empty string, so an empty entry is refused here as
-                    ' well as "0".
-                    If z = "0" Or z = Nothing Then
+                    ' The typed text stays in the load-cell box even when rejected. Any entry that
+                    ' reads as zero, such as "0", "00", "0.0" or an empty entry, is refused here.
+                    If Val(z) = 0 Or z = Nothing Then
                         MessageBox.Show("Load Cell Value For " &
                                         Software_Corner_Name(1) &
                                         " Cannot Be Zero or Nothing", "Invalid Load Cell Entry",
@@ -92,10 +91,10 @@ Partial Public Class Main
                     ' check.
                     Child_Configure.txtLRLoad_Cell.Font = New Font(Child_Configure.txtLRLoad_Cell.Font, FontStyle.Regular)
 
-                    ' Only the exact text "0" is replaced. The default of 20 keeps the standard
-                    ' formula from dividing by that zero. The default is applied even when the
-                    ' non-standard branch runs, and that branch never reads the tonnage box.
-                    If Child_Configure.txtLRtonnage.Text = "0" Then
+                    ' A tonnage that reads as zero, empty text included, is replaced. The default
+                    ' of 20 keeps the standard formula from dividing by zero. It is applied even
+                    ' when the non-standard branch runs, and that branch never reads the tonnage box.
+                    If Val(Child_Configure.txtLRtonnage.Text) = 0 Then
                         Child_Configure.txtLRtonnage.Text = "20"
                     End If
 
@@ -132,8 +131,8 @@ Partial Public Class Main
                         dCh1MaxTons = (CDbl(map_PeakTons(1) * map_Capacity(1) * map_CalNum(1)) / 102396.875)
                         dCh1MaxLoad = dCh1MaxTons * 1.25 / 1024.0 * 2.5
                         ' The gain is inversely proportional to the load-cell entry, so doubling
-                        ' the entry halves the gain. The zero check above keeps the exact entry
-                        ' "0" from reaching this division.
+                        ' the entry halves the gain. The zero check above keeps any entry that
+                        ' reads as zero from reaching this division.
                         dGainVal = dCh1MaxLoad / 10.0 * 32767.0 / Val(Child_Configure.txtLRLoad_Cell.Text)
                         ' The gain is shown with one decimal place. The PPT check below reads that
                         ' rounded text back, so it judges the value as displayed, not the
@@ -174,7 +173,7 @@ Partial Public Class Main
                     ' Same sequence as case 25 for corner 2, using the RR boxes, map_*(2) and
                     ' NewGainCh2.
                     Child_Configure.txtRRLoad_Cell.Text = z
-                    If z = "0" Or z = Nothing Then
+                    If Val(z) = 0 Or z = Nothing Then
                         MessageBox.Show("Load Cell Value For " &
                                         Software_Corner_Name(2) &
                                         " Cannot Be Zero or Nothing", "Invalid Load Cell Entry",
@@ -185,7 +184,7 @@ Partial Public Class Main
 
                     Child_Configure.txtRRLoad_Cell.Font = New Font(Child_Configure.txtRRLoad_Cell.Font, FontStyle.Regular)
 
-                    If Child_Configure.txtRRtonnage.Text = "0" Then
+                    If Val(Child_Configure.txtRRtonnage.Text) = 0 Then
                         Child_Configure.txtRRtonnage.Text = "20"
                     End If
 
@@ -232,7 +231,7 @@ Partial Public Class Main
                 ' NewGainCh3.
                 Case 27
                     Child_Configure.txtLFLoad_Cell.Text = z
-                    If z = "0" Or z = Nothing Then
+                    If Val(z) = 0 Or z = Nothing Then
                         MessageBox.Show("Load Cell Value For " &
                                         Software_Corner_Name(3) &
                                         " Cannot Be Zero or Nothing", "Invalid Load Cell Entry",
@@ -243,7 +242,7 @@ Partial Public Class Main
 
                     Child_Configure.txtLFLoad_Cell.Font = New Font(Child_Configure.txtLFLoad_Cell.Font, FontStyle.Regular)
 
-                    If Child_Configure.txtLFtonnage.Text = "0" Then
+                    If Val(Child_Configure.txtLFtonnage.Text) = 0 Then
                         Child_Configure.txtLFtonnage.Text = "20"
                     End If
 
@@ -290,7 +289,7 @@ Partial Public Class Main
                 Case 28
 
                     Child_Configure.txtRFLoad_Cell.Text = z
-                    If z = "0" Or z = Nothing Then
+                    If Val(z) = 0 Or z = Nothing Then
                         MessageBox.Show("Load Cell Value For " &
                                         Software_Corner_Name(4) &
                                         " Cannot Be Zero or Nothing", "Invalid Load Cell Entry",
@@ -301,7 +300,7 @@ Partial Public Class Main
 
                     Child_Configure.txtRFLoad_Cell.Font = New Font(Child_Configure.txtRFLoad_Cell.Font, FontStyle.Regular)
 
-                    If Child_Configure.txtRFtonnage.Text = "0" Then
+                    If Val(Child_Configure.txtRFtonnage.Text) = 0 Then
                         Child_Configure.txtRFtonnage.Text = "20"
                     End If
 
@@ -955,7 +954,7 @@ Partial Public Class Main
                 ' NewGainCh6.
                 Case 130
                     Child_Configure.txtCH6Load_Cell.Text = z
-                    If z = "0" Or z = Nothing Then
+                    If Val(z) = 0 Or z = Nothing Then
                         MessageBox.Show("Load Cell Value For " &
                                         Software_Corner_Name(6) &
                                         " Cannot Be Zero or Nothing", "Invalid Load Cell Entry",
@@ -966,7 +965,7 @@ Partial Public Class Main
 
                     Child_Configure.txtCH6Load_Cell.Font = New Font(Child_Configure.txtCH6Load_Cell.Font, FontStyle.Regular)
 
-                    If Child_Configure.txtCH6tonnage.Text = "0" Then
+                    If Val(Child_Configure.txtCH6tonnage.Text) = 0 Then
                         Child_Configure.txtCH6tonnage.Text = "20"
                     End If
 
@@ -1010,7 +1009,7 @@ Partial Public Class Main
                 ' NewGainCh7.
                 Case 131
                     Child_Configure.txtCH7Load_Cell.Text = z
-                    If z = "0" Or z = Nothing Then
+                    If Val(z) = 0 Or z = Nothing Then
                         MessageBox.Show("Load Cell Value For " &
                                         Software_Corner_Name(7) &
                                         " Cannot Be Zero or Nothing", "Invalid Load Cell Entry",
@@ -1021,7 +1020,7 @@ Partial Public Class Main
 
                     Child_Configure.txtCH7Load_Cell.Font = New Font(Child_Configure.txtCH7Load_Cell.Font, FontStyle.Regular)
 
-                    If Child_Configure.txtCH7tonnage.Text = "0" Then
+                    If Val(Child_Configure.txtCH7tonnage.Text) = 0 Then
                         Child_Configure.txtCH7tonnage.Text = "20"
                     End If
 
@@ -1066,7 +1065,7 @@ Partial Public Class Main
                 ' NewGainCh8.
                 Case 132
                     Child_Configure.txtCH8Load_Cell.Text = z
-                    If z = "0" Or z = Nothing Then
+                    If Val(z) = 0 Or z = Nothing Then
                         MessageBox.Show("Load Cell Value For " &
                                         Software_Corner_Name(8) &
                                         " Cannot Be Zero or Nothing", "Invalid Load Cell Entry",
@@ -1077,7 +1076,7 @@ Partial Public Class Main
 
                     Child_Configure.txtCH8Load_Cell.Font = New Font(Child_Configure.txtCH8Load_Cell.Font, FontStyle.Regular)
 
-                    If Child_Configure.txtCH8tonnage.Text = "0" Then
+                    If Val(Child_Configure.txtCH8tonnage.Text) = 0 Then
                         Child_Configure.txtCH8tonnage.Text = "20"
                     End If
 
@@ -1122,7 +1121,7 @@ Partial Public Class Main
                 ' NewGainCh9.
                 Case 133
                     Child_Configure.txtCH9Load_Cell.Text = z
-                    If z = "0" Or z = Nothing Then
+                    If Val(z) = 0 Or z = Nothing Then
                         MessageBox.Show("Load Cell Value For " &
                                         Software_Corner_Name(9) &
                                         " Cannot Be Zero or Nothing", "Invalid Load Cell Entry",
@@ -1133,7 +1132,7 @@ Partial Public Class Main
 
                     Child_Configure.txtCH9Load_Cell.Font = New Font(Child_Configure.txtCH9Load_Cell.Font, FontStyle.Regular)
 
-                    If Child_Configure.txtCH9tonnage.Text = "0" Then
+                    If Val(Child_Configure.txtCH9tonnage.Text) = 0 Then
                         Child_Configure.txtCH9tonnage.Text = "20"
                     End If
 
@@ -1697,11 +1696,11 @@ Partial Public Class Main
                         Write_Monitor_Window("Logout timer disabled")
                         Write_Log("Logout timer disabled")
                     Else
-                        tmrLogout.Enabled = True
                         ' Example: 15 minutes gives 60000 * 15 = 900000 ms. The product is a
                         ' Double converted to the Integer Interval, and a value too large for
-                        ' Integer throws and is reported by the Catch.
+                        ' Integer throws and is reported by the Catch before the timer is enabled.
                         tmrLogout.Interval = 60000I * Val(z)
+                        tmrLogout.Enabled = True
                         Write_Monitor_Window("Logout timer changed to " & z & " minutes")
                         Write_Log("Logout timer changed to " & z & " minutes")
                     End If
