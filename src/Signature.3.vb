@@ -139,9 +139,9 @@ Partial Public Class Signature
                 ' The record for curve c starts at 208 + 32*c, so curve 2 begins at 272 and its
                 ' data start address sits at 293 and 294. Each two-byte field passes the higher
                 ' address first to Convert_Hex_BitShift.
-                iCurve_Header(c, 0) = Convert.ToInt32(returnSignature(208 + (c * 32)), 16)
-                iCurve_Header(c, 1) = Convert.ToInt32(returnSignature(209 + (c * 32)), 16)
-                iCurve_Header(c, 2) = Convert.ToInt32(returnSignature(210 + (c * 32)), 16)
+                iCurve_Header(c, 0) = Convert.ToInt32(Hex(returnSignature(208 + (c * 32))), 16)
+                iCurve_Header(c, 1) = Convert.ToInt32(Hex(returnSignature(209 + (c * 32))), 16)
+                iCurve_Header(c, 2) = Convert.ToInt32(Hex(returnSignature(210 + (c * 32))), 16)
                 iCurve_Header(c, 3) = Convert_Hex_BitShift(returnSignature(212 + (c * 32)), returnSignature(211 + (c * 32)))
                 iCurve_Header(c, 4) = Convert.ToInt32(Hex(returnSignature(213 + (c * 32))), 16)
                 iCurve_Header(c, 5) = Convert_Hex_BitShift(returnSignature(215 + (c * 32)), returnSignature(214 + (c * 32)))
