@@ -163,10 +163,9 @@ Partial Public Class Main
         Try
             While sr.EndOfStream = False
                 sString = sr.ReadLine()
-                ' Only the text between the first and second "=" is kept. The key must match
-                ' "Data_Dir" exactly, with no spaces and the same case. If several lines match,
-                ' the last one wins.
-                SplitLine = sString.Split("=")
+                ' Everything after the first "=" is kept. The key must match "Data_Dir" exactly,
+                ' with no spaces and the same case. If several lines match, the last one wins.
+                SplitLine = sString.Split(New Char() {"="c}, 2)
 
                 If SplitLine(0) = "Data_Dir" Then
                     ' This changes Data_Dir as a side effect, and SetUpDataDirectory then copies
