@@ -305,9 +305,10 @@ Partial Public Class Configure
             'Check to see if we are only monitoring 2 channels
             Dim divisor As Integer = 4
             If map_MaxChan > 4 Then
-                ' Above four channels, the second group's divisor is map_MaxChan - 5. With
-                ' map_MaxChan of 7, a total of 300 gives shares of 150.
+                ' Above four channels, the second group's divisor is map_MaxChan - 5, or 1 when
+                ' that would be 0. With map_MaxChan of 7, a total of 300 gives shares of 150.
                 divisor = map_MaxChan - 5
+                If divisor = 0 Then divisor = 1
             End If
             'Set values
             t(0) = Val(txtCap5.Text)
