@@ -1755,9 +1755,10 @@ Partial Public Class Main
                     Child_Configure.txtGateway_Oct3.BackColor = Color.Yellow
                     Child_Configure.txtGateway_Oct4.BackColor = Color.Yellow
                 Case 243
-                    ' Zero, empty, and anything from 1000 up are refused before any box changes,
-                    ' so the previous ratio stays displayed and nothing is queued.
-                    If Val(z) = 0 Or z = Nothing Then
+                    ' Zero (after rounding to hundredths), empty, and anything from 1000 up are
+                    ' refused before any box changes, so the previous ratio stays displayed and
+                    ' nothing is queued.
+                    If Math.Round(Val(z), 2) = 0 Or z = Nothing Then
                         MessageBox.Show("Turns Ratio Cannot Be Zero or Nothing", "Invalid Entry",
                                        MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Sub
