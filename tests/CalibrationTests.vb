@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Configure's Calibration page as Master: Show Gain opens the load-cell column; a load-cell value
 ''' typed on NumPad (Tag 25) gives the channel's new gain from the gain and tonnage the page shows
-''' (load cell x gain / tonnage, one more decimal below a fifth of capacity); zero is refused.
+''' (load cell x gain / tonnage, one more decimal below a fifth of capacity); an entry reading
+''' zero (00) is refused.
 ''' </summary>
 Public Class CalibrationTests
 
@@ -22,7 +23,7 @@ Public Class CalibrationTests
         Dim newGain = Math.Round(500 * gain / Val(tons), 2).ToString()
         Assert.Equal(newGain, OnUi(Function() configure.NewGainCh1.Text))
 
-        Assert.Contains("Cannot Be Zero", Answer(Sub() typeLoadCell(Function(pad) {pad.btn0, pad.btnEnter}), "OK"))
+        Assert.Contains("Cannot Be Zero", Answer(Sub() typeLoadCell(Function(pad) {pad.btn0, pad.btn0, pad.btnEnter}), "OK"))
         Assert.Equal(newGain, OnUi(Function() configure.NewGainCh1.Text))
     End Sub
 

@@ -2,7 +2,8 @@
 ''' Configure's Comms / Network page as Master over TCP: an octet over 255 typed on NumPad is
 ''' refused; a new baud rate is sent to the monitor once and the polls go on (issue 15.2); the
 ''' comm mode None while an alarm stands closes the link and Ethernet reconnects (issue 24); the
-''' TCP/IP update writes the hardware INI and the monitor's registers, then the program closes.
+''' TCP/IP update writes the hardware INI and the monitor's registers (an emptied port box is
+''' refused and the port kept), then the program closes.
 ''' </summary>
 Public Class CommsTests
 
@@ -43,8 +44,15 @@ Public Class CommsTests
         Assert.Contains("Must be 0 - 255", Answer(Sub() typeOctet(Function(pad) {pad.btn3, pad.btn0, pad.btn0, pad.btnEnter}), "OK"))
         Assert.Equal("1", OnUi(Function() configure.txtSlimIP_Oct4.Text))
         typeOctet(Function(pad) {pad.btn7, pad.btnEnter})
-        Assert.Contains("TCP/IP Configuration has changed", Answer(Sub() configure.btnTCPupdate.PerformClick(), "OK"))
-        Assert.Contains("Remote IP=127.0.0.7", File.ReadAllText(Path.Combine(DataDir, "TalsaRo_Hardware.ini")))
+        ' The port box emptied from the keyboard: the update refuses it and keeps the port.
+        Dim port = OnUi(Function() configure.txtTCPport.Text)
+        OnUi(Sub() configure.txtTCPport.Text = "")
+        Assert.Contains("is not a valid port", Answer(Sub() configure.btnTCPupdate.PerformClick(), "OK"))
+        Assert.Equal(port, OnUi(Function() configure.txtTCPport.Text))
+        Assert.Contains("TCP/IP Configuration has changed", Answer(Sub() Return, "OK"))
+        Dim ini = File.ReadAllText(Path.Combine(DataDir, "TalsaRo_Hardware.ini"))
+        Assert.Contains("Remote IP=127.0.0.7", ini)
+        Assert.Contains("TCP Port=" & port, ini)
         Assert.Equal(7, Reg(6, 5) And &HFF)
         Assert.True(WaitUntil(Function() main.IsDisposed, 5), "the program closes")
     End Sub
