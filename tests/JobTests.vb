@@ -23,28 +23,30 @@ Public Class JobTests
                                   Forms.NumPad.btnEnter.PerformClick()
                               End Sub)
                      End Sub
-        Dim create = Sub(number As String, name As String)
+        Dim alphaPad = Sub(box As TextBox, text As String)
+                           ClickOn(box)
+                           OnUi(Sub()
+                                    Forms.AlphaPad.txtEntry.Text = text
+                                    Forms.AlphaPad.btnEnter.PerformClick()
+                                End Sub)
+                       End Sub
+        Dim create = Sub(number As String, name As String, description As String)
                          numPad(jobs.txtJobNumber, number)
-                         For Each box In {jobs.txtJobName, jobs.txtJobDescription}
-                             ClickOn(box)
-                             OnUi(Sub()
-                                      Forms.AlphaPad.txtEntry.Text = name
-                                      Forms.AlphaPad.btnEnter.PerformClick()
-                                  End Sub)
-                         Next
+                         alphaPad(jobs.txtJobName, name)
+                         alphaPad(jobs.txtJobDescription, description)
                      End Sub
         Dim jobFile = Function(name As String) Path.Combine(DataDir, "Job", name & ".dat")
 
         ' Create from the monitor's values (CH1 high: 717/1024 of 500 tons); an incomplete form and a
-        ' number in use are refused.
+        ' number in use are refused. A description holding "=" stays whole through the edit and load.
         tab(Function() jobs.TabPage2)
         Assert.Contains("All forms must be filled out", refused())
-        create("5", "Widget")
+        create("5", "Widget", "Die=4")
         apply()
         Assert.Contains("HighSet_1=350.1", File.ReadAllLines(jobFile("005.Widget")))
-        create("5", "Gadget")
+        create("5", "Gadget", "Gadget")
         Assert.Contains("Job Number already exist", refused())
-        create("6", "Gadget")
+        create("6", "Gadget", "Gadget")
         apply()
         Assert.True(File.Exists(jobFile("006.Gadget")))
 
@@ -61,6 +63,7 @@ Public Class JobTests
         apply()
         Assert.True(WaitUntil(Function() Reg(1, 22) = 819, 10), "CH1's high setpoint reaches the monitor")
         Assert.Contains("Lookup=005.Widget", File.ReadAllLines(Path.Combine(DataDir, "TalsaRo_Job.ini")))
+        Assert.Equal("Die=4", OnUi(Function() main.txtJobDescription.Text))
         tab(Function() jobs.TabPage3)
         OnUi(Sub() jobs.lstJobEdit.SelectedItem = "005.Widget.dat")
         Assert.Contains("Can't edit a loaded job", refused())

@@ -33,6 +33,18 @@ Public Class StatisticsTests
                                     Return Enumerable.Range(0, 5).All(Function(c) rows.All(Function(r) Monitor.Regs(c, r) = If(r = 34, 1024, 0)))
                                 End SyncLock
                             End Function, 10))
+
+        ' A channel of zero capacity (CH3, read on the Setpoints screen) is skipped; the others'
+        ' lowest load still clears.
+        SyncLock Monitor
+            Monitor.Regs(3, 21) = 0
+            Monitor.Regs(1, 34) = 300
+        End SyncLock
+        OnUi(Sub() main.btnSetpoints.PerformClick())
+        Assert.True(WaitFor(Function() ZenleTro.map_Capacity(3) = 0, 10))
+        OnUi(Sub() main.btnStatistics.PerformClick())
+        OnUi(Sub() stats.btnClear_LowestLoad.PerformClick())
+        Assert.True(WaitUntil(Function() Reg(1, 34) = 1024, 10), "CH1's lowest load clears")
     End Sub
 
 End Class
