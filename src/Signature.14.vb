@@ -492,13 +492,11 @@ Partial Public Class Signature
             'convert to a hex value then change it to an integer (sig file has hex values stored the header info)
             For i As Integer = 0 To iFile_Header(4) - 1
 
-                ' Fields 0 to 2 turn the byte into decimal text and parse that text as hex, so a
-                ' byte of 16 becomes &H16 = 22. Fields 4 and 6 use Hex(), which keeps the byte
-                ' value unchanged.
-                iSaveBenchmark_Header(i, 0) = Convert.ToInt32(CStr(returnSavedBenchmark(208 + i * 32)), 16)
-                iSaveBenchmark_Header(i, 1) = Convert.ToInt32(CStr(returnSavedBenchmark(209 + i * 32)), 16)
+                ' Fields 0, 1, 2, 4 and 6 use Hex(), which keeps the byte value unchanged.
+                iSaveBenchmark_Header(i, 0) = Convert.ToInt32(Hex(returnSavedBenchmark(208 + i * 32)), 16)
+                iSaveBenchmark_Header(i, 1) = Convert.ToInt32(Hex(returnSavedBenchmark(209 + i * 32)), 16)
 
-                iSaveBenchmark_Header(i, 2) = Convert.ToInt32(CStr(returnSavedBenchmark(210 + i * 32)), 16)
+                iSaveBenchmark_Header(i, 2) = Convert.ToInt32(Hex(returnSavedBenchmark(210 + i * 32)), 16)
                 ' The two-byte fields pass the higher-addressed byte first.
                 iSaveBenchmark_Header(i, 3) = Convert_Hex_BitShift(returnSavedBenchmark(212 + i * 32), returnSavedBenchmark(211 + i * 32))
                 iSaveBenchmark_Header(i, 4) = Convert.ToInt32(Hex(returnSavedBenchmark(213 + i * 32)), 16)
