@@ -2,7 +2,7 @@
 ''' The factory checkout: logged in with the factory code (not as Master), Configure's Hardware /
 ''' Trigger page offers the checkout button; on the checkout screen track mode, the outputs test
 ''' and an output reach the monitor; Exit Checkout puts the monitor back (track off, function 0),
-''' returns to Configure without a message and reads TalsaRo_Job_Settings.ini again (issue 15.3).
+''' returns to Configure without a message and reads TalsaRo_Job_Settings.ini again.
 ''' </summary>
 Public Class CheckoutTests
 

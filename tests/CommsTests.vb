@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Configure's Comms / Network page as Master over TCP: an octet over 255 typed on NumPad is
-''' refused; a new baud rate is sent to the monitor once and the polls go on (issue 15.2); the
-''' comm mode None while an alarm stands closes the link and Ethernet reconnects (issue 24); the
+''' refused; a new baud rate is sent to the monitor once and the polls go on; the
+''' comm mode None while an alarm stands closes the link and Ethernet reconnects; the
 ''' TCP/IP update writes the hardware INI and the monitor's registers (an emptied port box is
 ''' refused and the port kept), then the program closes.
 ''' </summary>

@@ -4,7 +4,7 @@ Imports MySql.Data.MySqlClient
 ''' The hard-hit log against the MariaDB that .ci/run starts (src/Database/prepare-db): with
 ''' Network on, Main_Load creates alnolor.hardhit and tmrAlarm writes a row for an alarm the
 ''' monitor raised, and the alarm signature is saved under Network_Path_Name\<press>\Hardhit with the
-''' name the row gives (issue 14.3: HH, not hh, which differs from 13:00 and before 01:00). The
+''' name the row gives (HH, not hh, which differs from 13:00 and before 01:00). The
 ''' press name is the run's own, to find the row.
 ''' </summary>
 Public Class HardHitTests

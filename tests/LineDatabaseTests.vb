@@ -3,7 +3,7 @@ Imports LineDatabaseStandIn
 Imports MySql.Data.MySqlClient
 
 ''' <summary>
-''' Issue 22: started with /a=2 the program is instance 2 of a line of presses and shares the line
+''' Started with /a=2 the program is instance 2 of a line of presses and shares the line
 ''' database swline through its Status row (SlimAddress 2). The line database is SQL Server in the
 ''' original; here it is the line database stand-in, run in this host over the MariaDB that .ci/run
 ''' starts (src/Database/prepare-db), named by the instance's hardware INI (Line Database).

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Configure's Hardware / Trigger page as Master: the press type buttons First Level and Standard
 ''' each send the press type and capture mode (high bytes of Map(1,7) and Map(2,7)) to the monitor,
-''' and the page shows the monitor's press type back after its poll (issue 15.1: Standard threw).
+''' and the page shows the monitor's press type back after its poll (Standard threw).
 ''' No job is loaded in the test run, so each click also says the job was not updated.
 ''' </summary>
 Public Class PressTypeTests

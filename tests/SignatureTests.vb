@@ -5,7 +5,7 @@ Imports System.Reflection
 ''' The Signatures screen: each stroke's signature fetched from the monitor, saved as .sig and
 ''' CSV through Save (AlphaPad, then the save dialog), opened again through File (the screen
 ''' pauses), recalled from the monitor's store through Signature_Select, and drawn with the
-''' setpoint markers only while "Show Setpoint Markers on Graph" is ticked (issue 14.4). CH1's
+''' setpoint markers only while "Show Setpoint Markers on Graph" is ticked. CH1's
 ''' load at the 180-degree cursor (lblLoad_Signal) tells the strokes apart.
 ''' </summary>
 Public Class SignatureTests

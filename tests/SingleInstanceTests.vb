@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 21: a second start of the program with a signature file hands the file to the copy
+''' A second start of the program with a signature file hands the file to the copy
 ''' already running (which holds "SW7mutex" and listens on its pipe) and ends; the running copy
 ''' opens the file on its Signatures screen.
 ''' </summary>

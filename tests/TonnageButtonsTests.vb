@@ -4,7 +4,7 @@
 ''' reverse loads), Zero Display (WB20 clears the peaks or, in reverse, the reverse loads), Learn
 ''' Mode (WB3/WB4, learn bit; then the learned signature is fetched and saved as
 ''' Signature\<job>\L-<time>.sig) and Reset Monitor (WB0 clears the alarm). Five channels: the
-''' five-channel panel pnl4 is shown (issue 14.1).
+''' five-channel panel pnl4 is shown.
 ''' </summary>
 Public Class TonnageButtonsTests
 
@@ -47,7 +47,7 @@ Public Class TonnageButtonsTests
         Assert.True(WaitUntil(Function() Enumerable.Range(0, 5).All(Function(c) Monitor.Regs(c, 25) = 0), 5), "peaks zeroed")
         Assert.True(WaitFor(Function() ton.lblLR_Tonnage.Text = "0.0", 5))
 
-        ' Learn, in a session whose Signatures screen was never opened (issue 14.2): No leaves the
+        ' Learn, in a session whose Signatures screen was never opened: No leaves the
         ' monitor alone; Yes, a stroke, Learn again: the full learned file, with no message.
         Assert.Contains("Learn New Benchmark", Answer(Sub() ton.btnLearn.PerformClick(), "No"))
         Assert.False(OnUi(Function() ZenleTro.Write_bits(3)))

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Live tonnage with the ten channels the monitor reports (issue 14.1): after the first full map
+''' Live tonnage with the ten channels the monitor reports: after the first full map
 ''' the Tonnage screen shows the ten-channel panel pnl8 instead of pnl4, and each stroke's peaks
 ''' of CH0-9, outer and inner slide, as the monitor holds them.
 ''' </summary>
