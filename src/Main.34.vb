@@ -513,12 +513,6 @@ Partial Public Class Main
                 Else
                     ' On a mismatch no state is updated and DataReceived stays False.
                     Write_Monitor_Window("Received checksum wrong...")
-                    Dim tmpXX As String = ""
-                    For idx As Integer = 0 To 255
-                        tmpXX = tmpXX & recBuff(idx).ToString & " "
-                    Next
-                    Dim joe As Boolean
-                    joe = True
                 End If
             End If
         Catch ex As Exception
