@@ -481,20 +481,20 @@ Partial Public Class Configure
             btnChannels6.BackColor = Color.WhiteSmoke
             btnChannels8.BackColor = Color.WhiteSmoke
 
-            Dim test As Integer = 0
+            Dim currentWord As Integer = 0
             Dim write As Integer = 0
 
             ' bRev2 selects which Map entry holds the channel word. The read here and the write
             ' below must use the same entry so that the low byte is carried over.
             If bRev2 Then
-                test = Map(0, 7)
+                currentWord = Map(0, 7)
             Else
-                test = Map(0, 0)
+                currentWord = Map(0, 0)
             End If
 
             ' Keeps only the low byte of the current word and puts the channel code above it; 512
             ' is 2 << 8. With a current word of &H1234 this gives 512 + &H34 = 564.
-            write = 512 + (test And &HFF)
+            write = 512 + (currentWord And &HFF)
 
             If bRev2 Then
                 Write_Map(0, 7) = write
@@ -553,18 +553,18 @@ Partial Public Class Configure
             btnChannels6.BackColor = Color.WhiteSmoke
             btnChannels8.BackColor = Color.WhiteSmoke
 
-            Dim test As Integer = 0
+            Dim currentWord As Integer = 0
             Dim write As Integer = 0
 
             If bRev2 Then
-                test = Map(0, 7)
+                currentWord = Map(0, 7)
             Else
-                test = Map(0, 0)
+                currentWord = Map(0, 0)
             End If
 
             ' 1024 is 4 << 8, and the low byte of the current word is kept, as it is for two
             ' channels.
-            write = 1024 + (test And &HFF)
+            write = 1024 + (currentWord And &HFF)
 
             If bRev2 Then
                 Write_Map(0, 7) = write
@@ -617,18 +617,18 @@ Partial Public Class Configure
             btnChannels6.BackColor = Color.Orange
             btnChannels8.BackColor = Color.WhiteSmoke
 
-            Dim test As Integer = 0
+            Dim currentWord As Integer = 0
             Dim write As Integer = 0
 
             If bRev2 Then
-                test = Map(0, 7)
+                currentWord = Map(0, 7)
             Else
-                test = Map(0, 0)
+                currentWord = Map(0, 0)
             End If
 
             ' 1792 is 7 << 8, so the six-channel choice stores code 7, the same value given to
             ' iNum_Channels below.
-            write = 1792 + (test And &HFF)
+            write = 1792 + (currentWord And &HFF)
 
             If bRev2 Then
                 Write_Map(0, 7) = write

@@ -234,15 +234,15 @@ Partial Public Class Main
                         If FillMap = True Then
                             StartColumn = 3
                             Dim xidx As Integer
-                            Dim tmp0 As Integer
+                            Dim byteOffset As Integer
                             Dim brd As Integer
-                            tmp0 = 0
+                            byteOffset = 0
                             For brd = 0 To 12
                                 For xidx = 0 To 31
-                                    Map(brd, xidx) = recBuff(1 + tmp0)
+                                    Map(brd, xidx) = recBuff(1 + byteOffset)
                                     Map(brd, xidx) <<= 8
-                                    Map(brd, xidx) += recBuff(tmp0)
-                                    tmp0 += 2
+                                    Map(brd, xidx) += recBuff(byteOffset)
+                                    byteOffset += 2
                                 Next
                             Next
                         Else
@@ -259,23 +259,23 @@ Partial Public Class Main
                         bCommStarted = True
                         iNum_Channels = map_MaxChan
                         iTonFilter = map_TonFilter
-                        Dim JobResX, Ipadd1res, IpSubresx As String
+                        Dim gatewayIp, remoteIp, remoteSubnet As String
                         If iMonModel = 10 Or iMonModel = 11 Then
                             ' IP addresses come two octets per Map word, high byte first. For
                             ' example, a word of C0A8h gives "192.168".
-                            JobResX = (Map(6, 6) >> 8).ToString & "." & (Map(6, 6) And 255).ToString & "." & (Map(7, 6) >> 8).ToString & "." & (Map(7, 6) And 255).ToString
+                            gatewayIp = (Map(6, 6) >> 8).ToString & "." & (Map(6, 6) And 255).ToString & "." & (Map(7, 6) >> 8).ToString & "." & (Map(7, 6) And 255).ToString
                             ' The hardware INI is rewritten only when a value read from the
                             ' monitor differs from the stored one.
-                            If JobResX <> Hardware_Gateway_IP Then
-                                Hardware_Gateway_IP = JobResX
+                            If gatewayIp <> Hardware_Gateway_IP Then
+                                Hardware_Gateway_IP = gatewayIp
                                 Configure.WriteHardwareINI(True)
                             End If
-                            Ipadd1res = (Map(6, 4) >> 8).ToString & "." & (Map(6, 4) And 255).ToString & "." & (Map(6, 5) >> 8).ToString & "." & (Map(6, 5) And 255).ToString
-                            IpSubresx = (Map(7, 4) >> 8).ToString & "." & (Map(7, 4) And 255).ToString & "." & (Map(7, 5) >> 8).ToString & "." & (Map(7, 5) And 255).ToString
+                            remoteIp = (Map(6, 4) >> 8).ToString & "." & (Map(6, 4) And 255).ToString & "." & (Map(6, 5) >> 8).ToString & "." & (Map(6, 5) And 255).ToString
+                            remoteSubnet = (Map(7, 4) >> 8).ToString & "." & (Map(7, 4) And 255).ToString & "." & (Map(7, 5) >> 8).ToString & "." & (Map(7, 5) And 255).ToString
                             Dim remoteport As Integer = Map(5, 5)
-                            If (Ipadd1res <> Hardware_Remote_IP) Or (IpSubresx <> Hardware_Remote_SubNet) Or (remoteport <> Hardware_TCP_Port) Then
-                                Hardware_Remote_IP = Ipadd1res
-                                Hardware_Remote_SubNet = IpSubresx
+                            If (remoteIp <> Hardware_Remote_IP) Or (remoteSubnet <> Hardware_Remote_SubNet) Or (remoteport <> Hardware_TCP_Port) Then
+                                Hardware_Remote_IP = remoteIp
+                                Hardware_Remote_SubNet = remoteSubnet
                                 Hardware_TCP_Port = remoteport
                                 Configure.WriteHardwareINI(True)
                             End If
@@ -409,16 +409,16 @@ Partial Public Class Main
                     lblSPM.Text = CStr(map_SPM)
                     Mode_Update()
 
-                    Dim tmp11, tmp1 As Integer
-                    tmp11 = map_PressType
+                    Dim pressType, captureMode As Integer
+                    pressType = map_PressType
                     ' Capture mode is held in the upper bits, so it is shifted down by 4 before
                     ' comparing.
-                    tmp1 = map_CaptureMode >> 4
+                    captureMode = map_CaptureMode >> 4
                     ' The tonnage screen is rebuilt only when the press type or capture mode
                     ' changes.
-                    If (tmp11 <> iPress_Type) Or (tmp1 <> iCaptureMode) Then
-                        iPress_Type = tmp11
-                        iCaptureMode = tmp1
+                    If (pressType <> iPress_Type) Or (captureMode <> iCaptureMode) Then
+                        iPress_Type = pressType
+                        iCaptureMode = captureMode
                         If iNum_Channels > 4 Then Update_Tonnage_Screen_8Channel() Else Update_Tonnage_Screen()
                     End If
 

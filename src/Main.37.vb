@@ -221,13 +221,13 @@ Partial Public Class Main
                 nCurAgLowCrv = (mySigHeader.nCorners + 1) * nNumDepths * 2
 
                 Dim noLimit As Integer = 0
-                Dim vvsub As Single
+                Dim slope As Single
                 Dim Fa As Integer
                 Dim PtNum As Integer
                 Dim PCnt As Integer
 
                 Fa = 0
-                vvsub = 0
+                slope = 0
                 LowRange = 0
                 HiRange = 249
                 LowEnvOffset = 0
@@ -428,13 +428,13 @@ Partial Public Class Main
                                 Else
                                     'find slope of interrupting point between the
                                     'last time (PtNum) and the start time (PCnt)
-                                    vvsub = (Sigs(nCurrentCorner + nCurrentDepth * 5, PCnt + LowEnvOffset) -
+                                    slope = (Sigs(nCurrentCorner + nCurrentDepth * 5, PCnt + LowEnvOffset) -
                                              Sigs(nCurrentCorner + nCurrentDepth * 5, PtNum + LowEnvOffset)) / CSng(noLimit + 1)
 
                                     'fill in values from last point to first point
                                     Do While lLoopCntC < PCnt
                                         Sigs(nCurrentCorner + nCurrentDepth * 5, lLoopCntC + LowEnvOffset) =
-                                            Sigs(nCurrentCorner + nCurrentDepth * 5, PtNum + LowEnvOffset) + vvsub
+                                            Sigs(nCurrentCorner + nCurrentDepth * 5, PtNum + LowEnvOffset) + slope
                                         PtNum = lLoopCntC
                                         ' This advances the For loop variable, so the outer loop
                                         ' resumes after the filled gap instead of revisiting it.

@@ -403,7 +403,7 @@ Partial Public Class Main
     End Sub
 
     Public Sub Maintain_Signatures_CSV()
-        Dim upto As Integer
+        Dim jobNoInt As Integer
 
         Dim signaturedirectory As String
         Dim count As Integer
@@ -414,9 +414,9 @@ Partial Public Class Main
         If (Job_Setpoints(0) = vbNullString) Then
             ' The job number is stored byte-swapped: &H0700 gives 7, saved as "007", and &H0102
             ' gives 513. The format pads to three digits but never truncates.
-            upto = (map_JobNo And &HFF00) >> 8
-            upto = upto + ((map_JobNo And 255) << 8)
-            jobnum = String.Format("{0:000}", upto)
+            jobNoInt = (map_JobNo And &HFF00) >> 8
+            jobNoInt = jobNoInt + ((map_JobNo And 255) << 8)
+            jobnum = String.Format("{0:000}", jobNoInt)
         Else
             jobnum = Job_Setpoints(0)
         End If
@@ -458,7 +458,7 @@ Partial Public Class Main
     ''' Software_Sig_Limit on its own, so the folder can hold up to twice the limit in total.
     ''' </summary>
     Public Sub Maintain_Signatures_SWSX()
-        Dim upto As Integer
+        Dim jobNoInt As Integer
 
         Dim signaturedirectory As String
         Dim count As Integer
@@ -467,9 +467,9 @@ Partial Public Class Main
 
         'If the job isn't loaded into Job_Setpoints 0 yet--which it never will be during startup-- then do this manually
         If (Job_Setpoints(0) = vbNullString) Then
-            upto = (map_JobNo And &HFF00) >> 8
-            upto = upto + ((map_JobNo And 255) << 8)
-            jobnum = String.Format("{0:000}", upto)
+            jobNoInt = (map_JobNo And &HFF00) >> 8
+            jobNoInt = jobNoInt + ((map_JobNo And 255) << 8)
+            jobnum = String.Format("{0:000}", jobNoInt)
         Else
             jobnum = Job_Setpoints(0)
         End If

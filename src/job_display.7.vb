@@ -16,7 +16,7 @@ Partial Public Class job_display
 
         Dim temp As String
         Dim Timer(9, 1) As Integer
-        Dim Test As String
+        Dim jobLogName As String
         Dim File_Size As String
         File_Size = ""
 
@@ -78,9 +78,9 @@ Partial Public Class job_display
         ' Job_Settings(0) decides whether the log lines identify the job by name or by number. It
         ' does not affect the file name.
         If Job_Settings(0) = "Name" Then
-            Test = txtJobName.Text
+            jobLogName = txtJobName.Text
         Else
-            Test = txtJobNumber.Text
+            jobLogName = txtJobNumber.Text
         End If
 
         ' Base of both the file name and the section header written as the first line.
@@ -338,8 +338,8 @@ Partial Public Class job_display
 
             ' Logging sits inside the Try, so a failure here shows the write error message even
             ' though the file is already complete.
-            Write_Monitor_Window("(" & Test & ") was successfully created")
-            Write_Log("(" & Test & ") was successfully created")
+            Write_Monitor_Window("(" & jobLogName & ") was successfully created")
+            Write_Log("(" & jobLogName & ") was successfully created")
 
             ' Resets any yellow highlights left by a failed attempt, including the tonnage mode
             ' box.
