@@ -29,7 +29,7 @@ Validate_addr:
         If txtPLCIP_Oct2.Text = Nothing Then txtPLCIP_Oct2.Text = "0"
         If txtPLCIP_Oct3.Text = Nothing Then txtPLCIP_Oct3.Text = "0"
         If txtPLCIP_Oct4.Text = Nothing Then txtPLCIP_Oct4.Text = "0"
-        Dim Address As String = txtPLCIP_Oct1.Text & "." & txtPLCIP_Oct2.Text & "." & CStr(txtPLCIP_Oct3.Text) & "." & CStr(txtPLCIP_Oct4.Text)
+        Dim Address As String = txtPLCIP_Oct1.Text & "." & txtPLCIP_Oct2.Text & "." & txtPLCIP_Oct3.Text & "." & txtPLCIP_Oct4.Text
         Dim Address_Array
         'Invalid address
         If Address = "0.0.0.0" Or Address = "127.0.0.1" Or Not OctetsValid(Address) Then

@@ -155,10 +155,10 @@ Partial Module Global_Functions
             ' Otherwise fixed angles are written, so the file always carries all four keys.
             If bRev2 = True Then
                 'Write Zone stop degrees if Python Rev > 2
-                s.WriteLine("Zone_1_Stop_Degree=" & CStr(Map(0, 45).ToString))
-                s.WriteLine("Zone_2_Stop_Degree=" & CStr(Map(1, 45).ToString))
-                s.WriteLine("Zone_3_Stop_Degree=" & CStr(Map(2, 45).ToString))
-                s.WriteLine("Zone_4_Stop_Degree=" & CStr(Map(3, 45).ToString))
+                s.WriteLine("Zone_1_Stop_Degree=" & Map(0, 45).ToString)
+                s.WriteLine("Zone_2_Stop_Degree=" & Map(1, 45).ToString)
+                s.WriteLine("Zone_3_Stop_Degree=" & Map(2, 45).ToString)
+                s.WriteLine("Zone_4_Stop_Degree=" & Map(3, 45).ToString)
             Else
                 'Write default stop degree settings if Python Rev < 2
                 s.WriteLine("Zone_1_Stop_Degree=140")

@@ -465,7 +465,7 @@ Partial Public Class Main
                     ' shown. Job_Loading blocks a second load from starting while one is running.
                     If (OPC_INI_Values(0) <> "True") And (Software_Serial_Job_Load = "True") Then 'Check if jobnumber has been changed from the monitor
                         If Not Job_Loading Then
-                            JobNumber = CType((map_JobNo And 65280) >> 8, Integer)
+                            JobNumber = (map_JobNo And 65280) >> 8
                             JobNumber = JobNumber + ((map_JobNo And 255) << 8)
                             If Val(txtJobNumber.Text) <> JobNumber Then
                                 Job_Loading = True

@@ -638,7 +638,7 @@ Partial Public Class Main
                     WritePrivateProfileString(sSection, sKeyName, sValue, sIniFile)
 
                     Dim BaudRate As String
-                    BaudRate = CStr(sValue)
+                    BaudRate = sValue
 
                     ' A rate not listed here leaves the radio buttons as they were.
                     Select Case BaudRate
