@@ -98,12 +98,12 @@ Partial Public Class Main
                                         ' above 500 up to 1000 is low, and 500 or less is out.
                                         ' With 750 the file is still saved and the low flag is
                                         ' set. With 400 no file is saved.
-                                        If FreeBytes > 1000 Then
+                                        If FreeBytes > SigStoreLowMBytes Then
                                             bSigFreeSpaceGood = True
                                             bSigFreeSpaceLow = False
                                             bSigFreeSpaceOut = False
                                             tmrDaily.Enabled = False
-                                        ElseIf FreeBytes > 500 Then
+                                        ElseIf FreeBytes > SigStoreOutMBytes Then
                                             ' The low message shows only on a move down from the
                                             ' good band. A first reading in the low band, or a
                                             ' rise from out to low, shows nothing.
@@ -177,12 +177,12 @@ Partial Public Class Main
                                         Else        'append to file until max bytes and then stop
                                             Dim FreeBytes As Double
                                             FreeBytes = Get_Sig_Storage_Free_Space()
-                                            If FreeBytes > 1000 Then
+                                            If FreeBytes > SigStoreLowMBytes Then
                                                 bSigFreeSpaceGood = True
                                                 bSigFreeSpaceLow = False
                                                 bSigFreeSpaceOut = False
                                                 tmrDaily.Enabled = False
-                                            ElseIf FreeBytes > 500 Then
+                                            ElseIf FreeBytes > SigStoreOutMBytes Then
                                                 If bSigFreeSpaceGood Then
                                                     SigStorageLow_Msg.Show()
                                                     tmrDaily.Enabled = True
@@ -334,19 +334,19 @@ Partial Public Class Main
 
                                         Case 0, 1
                                             .BaudRate = 38400
-                                            SendTimer.Interval = 350
+                                            SendTimer.Interval = sendTimerInterval_Slow
                                         Case 2, 3
                                             .BaudRate = 57600
-                                            SendTimer.Interval = 100
+                                            SendTimer.Interval = sendTimerInterval_Fast
                                         Case 4, 5
                                             .BaudRate = 115200
-                                            SendTimer.Interval = 100
+                                            SendTimer.Interval = sendTimerInterval_Fast
                                         Case 6, 7
                                             .BaudRate = 230400
-                                            SendTimer.Interval = 100
+                                            SendTimer.Interval = sendTimerInterval_Fast
                                         Case 8, 9
                                             .BaudRate = 460800
-                                            SendTimer.Interval = 100
+                                            SendTimer.Interval = sendTimerInterval_Fast
                                         Case 10
                                             MsgBox("Tonnage Monitor Not Found")
                                             Write_bits(38) = False
@@ -427,13 +427,13 @@ Partial Public Class Main
 
                                         Case 0
                                             .BaudRate = 9600
-                                            SendTimer.Interval = 350
+                                            SendTimer.Interval = sendTimerInterval_Slow
                                         Case 1
                                             .BaudRate = 38400
-                                            SendTimer.Interval = 100
+                                            SendTimer.Interval = sendTimerInterval_Fast
                                         Case 2
                                             .BaudRate = 115200
-                                            SendTimer.Interval = 100
+                                            SendTimer.Interval = sendTimerInterval_Fast
                                         Case 3
                                             MsgBox("Tonnage Monitor Not Found")
                                             Write_bits(38) = False

@@ -556,9 +556,9 @@ Partial Public Class Main
                                         ' The send interval follows the new rate: 350 ms at 9600
                                         ' baud, 100 ms at any other rate.
                                         If BaudRate = 9600 Then 'baud rate matched to charge interval of SLIM
-                                            SendTimer.Interval = 350
+                                            SendTimer.Interval = sendTimerInterval_Slow
                                         Else
-                                            SendTimer.Interval = 100
+                                            SendTimer.Interval = sendTimerInterval_Fast
                                         End If
                                     Catch ex As Exception 'OK, it didn't switch. Maybe it's in use?
                                         MsgBox(ex.ToString)

@@ -232,9 +232,9 @@ Partial Public Class Main
                     .Open()
                 End With
                 If Global_Variables.BaudRate = 9600 Then
-                    SendTimer.Interval = 350
+                    SendTimer.Interval = sendTimerInterval_Slow
                 Else
-                    SendTimer.Interval = 100
+                    SendTimer.Interval = sendTimerInterval_Fast
                 End If
             Catch ex As Exception
                 MsgBox("Unable To Open Com Port " & Serial.PortName & " At " & Serial.BaudRate & " Baud", MsgBoxStyle.OkOnly)
@@ -264,9 +264,9 @@ Partial Public Class Main
                 .Open()
             End With
             If Global_Variables.BaudRate = 9600 Then
-                SendTimer.Interval = 350
+                SendTimer.Interval = sendTimerInterval_Slow
             Else
-                SendTimer.Interval = 100
+                SendTimer.Interval = sendTimerInterval_Fast
             End If
         End If
         If Global_Variables.bRev2 Then

@@ -777,9 +777,9 @@ Partial Public Class Main
                 ' Timer period depends on link speed: 350 ms at 9600 baud, 100 ms at any other
                 ' rate.
                 If BaudRate = 9600 Then
-                    SendTimer.Interval = 350
+                    SendTimer.Interval = sendTimerInterval_Slow
                 Else
-                    SendTimer.Interval = 100
+                    SendTimer.Interval = sendTimerInterval_Fast
                 End If
 
                 SendTimer.Enabled = True

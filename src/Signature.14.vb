@@ -341,7 +341,7 @@ Partial Public Class Signature
 
             ' Each pass deletes the single file with the oldest creation time, then checks the
             ' free space again. The loop also stops when no file is left.
-            Do While Get_Sig_Storage_Free_Space() < 500
+            Do While Get_Sig_Storage_Free_Space() < SigStoreOutMBytes
                 For Each FileInfo In dirInfo.GetFiles()
 
                     If mInfo Is Nothing OrElse FileInfo.CreationTime < mInfo.CreationTime Then mInfo = FileInfo
