@@ -106,13 +106,7 @@ Public Class ChooseCommsSetup
         Hardware_Gateway_IP = txtGateway_Oct1.Text & "." & txtGateway_Oct2.Text & "." & txtGateway_Oct3.Text & "." & txtGateway_Oct4.Text
         Hardware_Rem_GW_Oct = Hardware_Gateway_IP.Split(".")
 
-        Dim iPort As Integer
-        If Integer.TryParse(txtTCPport.Text, iPort) Then
-            Hardware_TCP_Port = iPort
-        Else
-            MsgBox(txtTCPport.Text & " is not a valid port.", , "Input Error")
-            txtTCPport.Text = Hardware_TCP_Port.ToString
-        End If
+        Configure.Read_TCP_Port(txtTCPport)
 
         Configure.WriteHardwareINI(True)
 

@@ -365,13 +365,7 @@ Partial Public Class Configure
         Hardware_Rem_GW_Oct = Hardware_Gateway_IP.Split(".")
 
         'Save Remote TCP port to parameter variable
-        Dim iPort As Integer
-        If Integer.TryParse(txtTCPport.Text, iPort) Then
-            Hardware_TCP_Port = iPort
-        Else
-            MsgBox(txtTCPport.Text & " is not a valid port.", , "Input Error")
-            txtTCPport.Text = Hardware_TCP_Port.ToString
-        End If
+        Read_TCP_Port(txtTCPport)
 
         'Assign Remote IP octets to map for writing to PLC
         sName_arr = Hardware_Remote_IP
@@ -433,6 +427,20 @@ Partial Public Class Configure
         Write_Monitor_Window("Remote IP address changed to " & Hardware_Remote_IP & " @TCP Port " & txtTCPport.Text)
         Write_Log("Remote IP address changed to " & Hardware_Remote_IP & " @TCP Port " & txtTCPport.Text)
         bIPAddr_Changed = True
+    End Sub
+
+    ''' <summary>
+    ''' Takes the port in box as Hardware_TCP_Port. Text that is not a whole number is refused,
+    ''' and the box shows the kept port again.
+    ''' </summary>
+    Friend Shared Sub Read_TCP_Port(ByVal box As TextBox)
+        Dim iPort As Integer
+        If Integer.TryParse(box.Text, iPort) Then
+            Hardware_TCP_Port = iPort
+        Else
+            MsgBox(box.Text & " is not a valid port.", , "Input Error")
+            box.Text = Hardware_TCP_Port.ToString
+        End If
     End Sub
 
     Private Function OctetsValid(ByVal sAddr As String) As Boolean

@@ -1348,11 +1348,9 @@ Partial Public Class Signature
 Save_Failed:
         ' Only a failed create or write of the file ends the save; any other error resumes at the
         ' next statement.
-        If Not (TypeOf Err.GetException() Is IO.IOException Or TypeOf Err.GetException() Is UnauthorizedAccessException) Then Resume Next
-        Dim Save_Error As String = "Signature not saved: " & File_Name & " (" & Err.Description & ")"
+        If Not Is_File_Error(Err.GetException()) Then Resume Next
+        Report_Signature_Not_Saved(File_Name, Err.Description)
         Delete_Partial_Signature_File(File_Name)
-        Write_Monitor_Window(Save_Error)
-        Write_Log(Save_Error)
     End Sub
 
 End Class

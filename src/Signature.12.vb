@@ -84,6 +84,23 @@ Partial Public Class Signature
         End Try
     End Sub
 
+    ''' <summary>
+    ''' True for a failed create or write of a signature file, the only errors that end a save.
+    ''' </summary>
+    Private Function Is_File_Error(ByVal ex As Exception) As Boolean
+        Return TypeOf ex Is IOException Or TypeOf ex Is UnauthorizedAccessException
+    End Function
+
+    ''' <summary>
+    ''' Names a signature file that a background save could not write, with the reason, in the
+    ''' monitoring window and the log.
+    ''' </summary>
+    Private Sub Report_Signature_Not_Saved(ByVal File_Name As String, ByVal Reason As String)
+        Dim Save_Error As String = "Signature not saved: " & File_Name & " (" & Reason & ")"
+        Write_Monitor_Window(Save_Error)
+        Write_Log(Save_Error)
+    End Sub
+
 #End Region
 
 End Class

@@ -1426,11 +1426,9 @@ Partial Public Class Signature
 Save_Failed:
         ' Only a failed create or write of the file ends the save; any other error resumes at the
         ' next statement.
-        If Not (TypeOf Err.GetException() Is IOException Or TypeOf Err.GetException() Is UnauthorizedAccessException) Then Resume Next
-        Dim Save_Error As String = "Signature not saved: " & sFile & " (" & Err.Description & ")"
+        If Not Is_File_Error(Err.GetException()) Then Resume Next
+        Report_Signature_Not_Saved(sFile, Err.Description)
         Delete_Partial_Signature_File(sFile)
-        Write_Monitor_Window(Save_Error)
-        Write_Log(Save_Error)
     End Sub
 
 End Class

@@ -98,9 +98,7 @@ Partial Public Class Signature
         ' and the save then ends, naming the file in the monitoring window and the log.
         strOutput = My.Computer.FileSystem.OpenTextFileWriter(sFileName, True)
         If strOutput Is Nothing Then
-            sFileContent = "Signature not saved: " & sFileName & " (" & Err.Description & ")"
-            Write_Monitor_Window(sFileContent)
-            Write_Log(sFileContent)
+            Report_Signature_Not_Saved(sFileName, Err.Description)
             Exit Sub
         End If
         sFileContent = ""

@@ -1494,7 +1494,7 @@ Partial Public Class Signature
 Save_Failed:
         ' Only a failed create or write of the file ends the save; any other error resumes at the
         ' next statement.
-        If Not (TypeOf Err.GetException() Is IOException Or TypeOf Err.GetException() Is UnauthorizedAccessException) Then Resume Next
+        If Not Is_File_Error(Err.GetException()) Then Resume Next
         Delete_Partial_Signature_File(sFileName)
         MessageBox.Show("Error Saving Signature.  Please Try Resaving.", "Saving Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
