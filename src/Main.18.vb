@@ -375,7 +375,7 @@ Partial Public Class Main
             bHexBytes(29) = AscW(Chr(arrayByte(1) + 48))
             bHexBytes(30) = AscW(Chr(arrayByte(2) + 48))
             bHexBytes(31) = AscW(Chr(arrayByte(3) + 48))
-            bHexBytes(32) = &H47
+            bHexBytes(32) = &H4B
             bHexBytes(33) = &H27
             bHexBytes(34) = &H28
             bHexBytes(37) = &H29
