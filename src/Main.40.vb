@@ -492,20 +492,24 @@ Partial Public Class Main
                                      ' The exact text "Restore" is treated as a command. Any other
                                      ' text, including Nothing, goes to HandleFile as a file path,
                                      ' so a file path equal to "Restore" cannot be passed on.
-                                     If attachmentPath = "Restore" Then
-                                         If Me.WindowState = FormWindowState.Minimized Then
-                                             ShowWindow(Me.Handle, 9)
-                                         Else
-                                             ' TopMost is set True here and not reset in this
-                                             ' code, so the window stays above other windows
-                                             ' afterwards.
-                                             Me.TopMost = True
-                                             Me.Show()
-                                             Me.BringToFront()
-                                         End If
-                                     Else
-                                         HandleFile(attachmentPath)
-                                     End If
+                                     ' The form and its screens belong to the UI thread, so the message is
+                                     ' handled there.
+                                     Me.Invoke(Sub()
+                                                   If attachmentPath = "Restore" Then
+                                                       If Me.WindowState = FormWindowState.Minimized Then
+                                                           ShowWindow(Me.Handle, 9)
+                                                       Else
+                                                           ' TopMost is set True here and not reset in this
+                                                           ' code, so the window stays above other windows
+                                                           ' afterwards.
+                                                           Me.TopMost = True
+                                                           Me.Show()
+                                                           Me.BringToFront()
+                                                       End If
+                                                   Else
+                                                       HandleFile(attachmentPath)
+                                                   End If
+                                               End Sub)
                                  End Using
                              Catch ex As OperationCanceledException
                                  Return
