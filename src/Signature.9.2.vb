@@ -29,8 +29,8 @@ Partial Public Class Signature
         Else 'Neither one found, create new directory with the Part Number.
             key_used = CStr(Job_Setpoints(0)) & "." & CStr(Job_Setpoints(1))
             ' The folder must exist before the first WriteAllBytes. This call runs before On Error
-            ' Resume Next, so a failure here ends the method with an exception instead of being
-            ' skipped.
+            ' GoTo Save_Failed, so a failure here ends the method with an exception instead of
+            ' being handled there.
             My.Computer.FileSystem.CreateDirectory(Data_Dir & "\Signature\" & key_used)
         End If
 
@@ -58,9 +58,10 @@ Partial Public Class Signature
         ' From here to the end, any statement that raises an error is skipped and execution moves
         ' on to the next one. For example, Convert.ToByte on a value above 255 or below 0 raises
         ' an overflow, so that byte is not assigned and the slot keeps whatever it held before.
-        ' The save still finishes and reports nothing. The folder checks above are not covered by
-        ' this.
-        On Error Resume Next
+        ' A failed create or write of the file instead jumps to Save_Failed, which removes the
+        ' partly written file and names it in the monitoring window and the log. The folder
+        ' checks above are not covered by this.
+        On Error GoTo Save_Failed
 
         ' x later holds the layout sum that picks a branch, and y holds the curve count. Both
         ' start at zero on each save.
@@ -1408,5 +1409,13 @@ Partial Public Class Signature
                     End Select
                 Next
         End Select
+        Exit Sub
+
+Save_Failed:
+        ' Only a failed create or write of the file ends the save; any other error resumes at the
+        ' next statement.
+        If Not Is_File_Error(Err.GetException()) Then Resume Next
+        Report_Signature_Not_Saved(path, Err.Description)
+        Delete_Partial_Signature_File(path)
     End Sub
 End Class
