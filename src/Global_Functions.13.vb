@@ -99,12 +99,10 @@ Partial Module Global_Functions
             Next
         Next
 
-        ' Append is False, so any existing settings file for this job is truncated on open. The
-        ' writer is created before the Try, so a missing directory or a locked file is not
-        ' reported by the error box below.
-        s = New StreamWriter(sFile_Path, False)
-
+        ' Append is False, so any existing settings file for this job is truncated on open. A
+        ' missing directory or a locked file is reported by the error box below.
         Try
+            s = New StreamWriter(sFile_Path, False)
             ' First line must be number.name
             s.WriteLine("[" & Job_Setpoints(0) & "." & Job_Setpoints(1) & "]")
             ' Write settings
@@ -389,8 +387,9 @@ Partial Module Global_Functions
 
 
         Catch ex As Exception
-            ' By the time this runs, the old file has already been truncated. The file on disk may
-            ' therefore hold only part of the settings. The exception detail is not shown.
+            ' When the file was opened before the error, the old file has already been truncated.
+            ' The file on disk may therefore hold only part of the settings. The exception detail
+            ' is not shown.
             Try
                 s.Close()
             Catch
