@@ -445,6 +445,7 @@ NextJobFile1:
                     Job_Loading = True
                     Load_Existing_Job(File_Name)
                     Call Signature.Load_Learned_Signature(File_Name)
+                    Job_Loaded = "Yes"
                 Else
                     Exit Sub
                 End If
@@ -480,7 +481,8 @@ NextJobFile1:
         Try
             ReadExtJobINI()
             My.Computer.FileSystem.DeleteFile(Data_Dir & "\ExtData\Ext_Job.ini")
-            Write_Job_INI(File_Name)
+            ' Only a job that was found or created and then loaded becomes the job of the INI.
+            If Job_Loaded = "Yes" Then Write_Job_INI(File_Name)
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
