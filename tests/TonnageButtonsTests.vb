@@ -62,6 +62,33 @@ Public Class TonnageButtonsTests
         Assert.Equal(5648, New FileInfo(learned()(0)).Length)
         Assert.Empty(OnUi(Function() Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()))
 
+        ' Learn with a job loaded (made on the job screen from the monitor's values) whose file
+        ' another program holds open: Learn off shows the job settings error, and polling goes on.
+        ClickOn(main.txtJobNumber)
+        Dim jobs = Screen(Of ZenleTro.job_display)()
+        OnUi(Sub() jobs.TabControl1.SelectedTab = jobs.TabPage2)      ' Create: number 000
+        For Each box In {jobs.txtJobName, jobs.txtJobDescription}
+            ClickOn(box)
+            OnUi(Sub()
+                     Forms.AlphaPad.txtEntry.Text = "Die"
+                     Forms.AlphaPad.btnEnter.PerformClick()
+                 End Sub)
+        Next
+        OnUi(Sub()
+                 jobs.btnApply.PerformClick()
+                 jobs.TabControl1.SelectedTab = jobs.TabPage1
+                 jobs.lstJob.SelectedItem = "000.Die.dat"
+                 jobs.btnApply.PerformClick()
+                 main.btnTonnage.PerformClick()
+             End Sub)
+        Using held = File.Open(Path.Combine(DataDir, "Job", "000.Die.dat"), FileMode.Open, FileAccess.Read, FileShare.None)
+            Answer(Sub() ton.btnLearn.PerformClick(), "Yes")
+            Assert.True(toggled(ton.btnLearn, 2), "learn on, job 000.Die loaded")
+            Press.Stroke()
+            Assert.Contains("Write Job Settings Dat Error", Answer(Sub() ton.btnLearn.PerformClick(), "OK"))
+        End Using
+        StrokeReachesTonnage()
+
         ' An alarm: Reset clears it, for the Operator too.
         Login("o")
         RaiseAlarm()
