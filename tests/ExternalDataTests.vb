@@ -19,6 +19,12 @@ Public Class ExternalDataTests
         Dim monitorHas = Function(col As Integer, row As Integer, mask As Integer, value As Integer) WaitUntil(Function() (Reg(col, row) And mask) = value, 10)
         Dim lookup = Function() File.ReadAllText(Path.Combine(DataDir, "TalsaRo_Job.ini"))
 
+        ' A refused Ext_Job.ini (number 6 with the all-numeric name 77) is taken and deleted, and
+        ' TalsaRo_Job.ini keeps the start's Lookup=0 (read on the UI thread, after the tick's write).
+        Dim before = lookup()
+        drop("Ext_Job.ini", "[Job]|Number=6|Lookup=77")
+        Assert.Equal(before, OnUi(Function() lookup()))
+
         ' Ext_Job.ini with an empty Job folder creates job 005 from the monitor's values and loads it.
         drop("Ext_Job.ini", "[Job]|Number=5|Lookup=Widget")
         Assert.Contains("HighSet_1=350.1", File.ReadAllLines(Path.Combine(DataDir, "Job", "005.Widget.dat")))
